@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Button3 As Button
+    Friend WithEvents DiffuserToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PlayToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents StreamingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FilmStreamingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MusiqueStreamingToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents LançerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LançerLeMiniLecteurToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LançerDictéeToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents LançerPlaylistToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Public WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents AjoutéUnMarqueurToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AxWindowsMediaPlayer2 As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents GunaMetroTrackBar1 As Guna.UI.WinForms.GunaMetroTrackBar
+    Friend WithEvents Timer7 As Timer
+    Friend WithEvents RaccourciToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LançerEbookToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TestToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DriveToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label3 As Label
+    Public WithEvents OpenFileDialog3 As OpenFileDialog
+    Friend WithEvents YoutubeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ListBox2 As ListBox
+    Friend WithEvents Timer13 As Timer
+    Friend WithEvents Timer14 As Timer
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Timer5min As Timer
+    Friend WithEvents Timer1min As Timer
+    Friend WithEvents Timer3min As Timer
+    Friend WithEvents Timer10min As Timer
+    Friend WithEvents Timer15min As Timer
+    Friend WithEvents Timer20min As Timer
+    Friend WithEvents Timer25min As Timer
+    Friend WithEvents Timer30min As Timer
+    Friend WithEvents Timer35min As Timer
+    Friend WithEvents Timer40min As Timer
+    Friend WithEvents Timer45min As Timer
+    Friend WithEvents Timer50min As Timer
+    Friend WithEvents Timer55min As Timer
+    Friend WithEvents Timer60min As Timer
+    Friend WithEvents Timer15 As Timer
+    Friend WithEvents Timer16 As Timer
+    Friend WithEvents PictureBox9 As PictureBox
+    Friend WithEvents Timer11 As Timer
+    Friend WithEvents Timer17 As Timer
+    Friend WithEvents NotifyIcon2 As NotifyIcon
+    Friend WithEvents Timer18 As Timer
+End Class

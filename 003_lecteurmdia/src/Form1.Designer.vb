@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AxWindowsMediaPlayer1 As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents FichierToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OuvrirUnFicherToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OptionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OuvrirLeLecteurCDToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents OuvrirLesOptionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents QuitterLeLecteurToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MédiaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VolumeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PleinToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PauseToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents StopToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VolumeToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents VolumeMuteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A10ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A20ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A30ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A40ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A50ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A60ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A70ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A80ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A90ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents A100ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As ToolStripMenuItem
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents PictureBox4 As PictureBox
+    Friend WithEvents PictureBox5 As PictureBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents PictureBox7 As PictureBox
+    Friend WithEvents ToolStripMenuItem12 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As ToolStripMenuItem
+End Class

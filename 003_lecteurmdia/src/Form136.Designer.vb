@@ -1,0 +1,56 @@
+Partial Class Form136
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GunaPanel1 As Guna.UI.WinForms.GunaPanel
+    Friend WithEvents GunaPictureBox1 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaPictureBox2 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents AxWindowsMediaPlayer1 As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents GunaPictureBox4 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaPictureBox3 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaPictureBox5 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaButton1 As Guna.UI.WinForms.GunaButton
+    Friend WithEvents GunaComboBox1 As Guna.UI.WinForms.GunaComboBox
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents GunaMetroTrackBar1 As Guna.UI.WinForms.GunaMetroTrackBar
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents GunaPictureBox8 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaPictureBox6 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaPictureBox10 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaPictureBox9 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaPictureBox11 As Guna.UI.WinForms.GunaPictureBox
+    Friend WithEvents GunaAdvenceButton2 As Guna.UI.WinForms.GunaAdvenceButton
+    Friend WithEvents GunaAdvenceButton1 As Guna.UI.WinForms.GunaAdvenceButton
+    Friend WithEvents PictureBox4 As PictureBox
+    Friend WithEvents PictureBox5 As PictureBox
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents TestToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents RaccourciToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BugEtModifycationToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AProposDuLecteurToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PictureBox9 As PictureBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Timer18 As Timer
+    Friend WithEvents Timer10min As Timer
+    Friend WithEvents Timer15min As Timer
+    Friend WithEvents Timer20min As Timer
+    Friend WithEvents Timer25min As Timer
+    Friend WithEvents Timer30min As Timer
+    Friend WithEvents Timer35min As Timer
+    Friend WithEvents Timer40min As Timer
+    Friend WithEvents Timer3min As Timer
+    Friend WithEvents Timer45min As Timer
+    Friend WithEvents Timer55min As Timer
+    Friend WithEvents Timer60min As Timer
+    Friend WithEvents Timer15 As Timer
+    Friend WithEvents Timer16 As Timer
+    Friend WithEvents Timer11 As Timer
+    Friend WithEvents Timer17 As Timer
+    Friend WithEvents NotifyIcon2 As NotifyIcon
+    Friend WithEvents Timer50min As Timer
+    Friend WithEvents NotifyIcon3 As NotifyIcon
+End Class

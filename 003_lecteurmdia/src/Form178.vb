@@ -1,0 +1,82 @@
+Public Class Form178
+    ''' <summary>
+    ''' Stays 1 until the worker completes; while it is 1, Closing cancels any close.
+    ''' </summary>
+    Dim dl As Integer = 1
+    Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+
+        ' Line order (flag 1, day, month, year, hour, minute) must match the indexes read back in
+        ' RunWorkerCompleted.
+        Dim sw As New IO.StreamWriter(lastedbackup)
+        sw.WriteLine(1)
+        sw.WriteLine(Today.Day)
+        sw.WriteLine(Today.Month)
+        sw.WriteLine(Today.Year)
+        sw.WriteLine(TimeOfDay.Hour)
+        sw.WriteLine(TimeOfDay.Minute)
+        sw.Close()
+
+        ' Parts are not zero-padded: day 5, month 3 at 9:07 gives "5-3-... a 9h7".
+        ' CreateFromDirectory throws if the file exists, as with two backups in one minute.
+        System.IO.Compression.ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\" & "lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
+    End Sub
+
+    Private Sub Form178_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim coloeur = IO.File.ReadAllLines(théme)
+
+        If coloeur(0) = 2 Then
+            Me.BackColor = Color.FromArgb(64, 64, 64)
+        Else
+
+        End If
+
+        BackgroundWorker1.RunWorkerAsync()
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Raised on the UI thread, as the worker is started from Load, so Form3 controls can be
+    ''' updated here.
+    ''' </summary>
+    Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        dl = 0
+        MsgBox("la backup c'est éffectuer avec sucées", vbInformation)
+        Form3.ListBox5.Items.Clear()
+        For Each f As String In IO.Directory.GetFiles(mesbacup)
+
+
+            Dim i As New IO.FileInfo(f)
+            Form3.ListBox5.Items.Add(i.Name)
+
+        Next
+
+        Dim oui = IO.File.ReadAllLines(lastedbackup)
+        If oui(0) = 1 Then
+            Form3.Label41.Text = "dernière backup: Le " & oui(1) & "/" & oui(2) & "/" & oui(3) & " a " & oui(4) & "h" & oui(5)
+            Form3.Label41.Show()
+        Else
+            Form3.Label41.Hide()
+        End If
+        Form3.Button25.Text = "modifier la backup"
+        Form3.Button26.Show()
+        Form3.Button31.Show()
+        Form177.Close()
+        Me.Close()
+
+    End Sub
+
+    Private Sub Form178_CausesValidationChanged(sender As Object, e As EventArgs) Handles Me.CausesValidationChanged
+
+    End Sub
+
+    Private Sub Form178_Closing(sender As Object, e As ComponentModel.CancelEventArgs) Handles Me.Closing
+        If dl = 1 Then
+            e.Cancel = True
+            MsgBox("une backup est en cous, merci de patianter", vbInformation)
+        Else
+
+        End If
+
+    End Sub
+End Class
