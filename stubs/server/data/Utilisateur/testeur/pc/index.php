@@ -1,0 +1,3 @@
+<?php
+echo "Erreur 404 page non trouvez";
+?>

@@ -1,0 +1,113 @@
+Imports System.Reflection
+Imports System.Threading
+
+' tests.exe <scenario> <program.exe> [arguments]: runs the program from its own start in this
+' process while the scenario (a Shared Sub of a test class, named "Class.Method") works its forms
+' from another thread. What the scenario sees goes into the file named by TEST_LOG.
+Module Driver
+    <STAThread>
+    Sub Main(args As String())
+        Dim parts = args(0).Split("."c)
+        Dim scenario = GetType(Driver).Assembly.GetType("tests." & parts(0)).GetMethod(parts(1))
+        Dim t As New Thread(Sub()
+                                Try
+                                    scenario.Invoke(Nothing, Nothing)
+                                    Log("done")
+                                Catch ex As Exception
+                                    Log("FAIL: " & If(ex.InnerException, ex).ToString())
+                                End Try
+                                Environment.Exit(0)
+                            End Sub)
+        t.IsBackground = True
+        t.Start()
+        Dim program = Assembly.LoadFrom(args(1))
+        program.EntryPoint.Invoke(Nothing, If(program.EntryPoint.GetParameters().Length = 0, Nothing, New Object() {args.Skip(2).ToArray()}))
+        Log("program ended")
+        t.Join(TimeSpan.FromSeconds(30))
+    End Sub
+
+    Public Sub Log(text As String)
+        SyncLock GetType(Driver)
+            File.AppendAllText(Environment.GetEnvironmentVariable("TEST_LOG"), text & vbLf)
+        End SyncLock
+    End Sub
+
+    ' The open form named so (a form's Name, or a message box: "MessageBox"), waited for.
+    Public Function WaitForm(name As String, Optional seconds As Integer = 30) As Form
+        Dim until = Date.Now.AddSeconds(seconds)
+        Do
+            Try
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                    If f.Visible AndAlso (f.Name = name OrElse f.GetType().Name = name & "Form") Then Return f
+                Next
+            Catch ex As InvalidOperationException
+            End Try
+            If Date.Now > until Then Throw New TimeoutException("no window " & name)
+            Thread.Sleep(100)
+        Loop
+    End Function
+
+    ' A member of a form that late binding cannot reach (the designers' Friend controls).
+    Public Function Ctl(owner As Object, name As String) As Object
+        Dim flags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.FlattenHierarchy
+        Dim prop = owner.GetType().GetProperty(name, flags)
+        If prop IsNot Nothing Then Return prop.GetValue(owner)
+        Return owner.GetType().GetField(name, flags).GetValue(owner)
+    End Function
+
+    ' Clicks a control from the scenario's thread without waiting for what the click shows.
+    Public Sub Click(owner As Object, name As String)
+        Dim c As Object = Ctl(owner, name)
+        CType(owner, Control).BeginInvoke(New Action(Sub() c.PerformClick()))
+    End Sub
+
+    ' Runs the action on the form's thread and returns what it gives.
+    Public Function OnUi(Of T)(f As Control, action As Func(Of T)) As T
+        Return CType(f.Invoke(action), T)
+    End Function
+
+    Public Sub OnUi(f As Control, action As Action)
+        f.Invoke(action)
+    End Sub
+
+    ' Answers the next message box with the button of that result and returns its text.
+    Public Function Answer(Optional result As DialogResult = DialogResult.OK) As String
+        Dim box = WaitForm("MessageBox")
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim text = CStr(box.GetType().GetField("msgbox_text", flags).GetValue(box))
+        Dim click = box.GetType().GetMethods(flags).First(Function(m) String.Equals(m.Name, result.ToString() & "Click", StringComparison.OrdinalIgnoreCase))
+        OnUi(box, Sub() click.Invoke(box, {box, EventArgs.Empty}))
+        Log("msgbox: " & text)
+        Thread.Sleep(200)
+        Return text
+    End Function
+
+    ' Accepts the open file or folder dialog with that path (a folder dialog's SelectedPath is set
+    ' before it opens).
+    Public Sub Choose(dialog As CommonDialog, Optional file As String = Nothing)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim form As Form = Nothing
+        WaitFor(Function()
+                    form = CType(GetType(CommonDialog).GetField("form", flags).GetValue(dialog), Form)
+                    Return form IsNot Nothing AndAlso form.Visible
+                End Function, "no dialog")
+        Thread.Sleep(300)
+        If TypeOf dialog Is FileDialog Then
+            OnUi(form, Sub()
+                           CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = file
+                           CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                       End Sub)
+        Else
+            OnUi(form, Sub() CType(GetType(FolderBrowserDialog).GetField("okButton", flags).GetValue(dialog), Button).PerformClick())
+        End If
+        Log("chose: " & file)
+    End Sub
+
+    Public Sub WaitFor(condition As Func(Of Boolean), what As String, Optional seconds As Integer = 30)
+        Dim until = Date.Now.AddSeconds(seconds)
+        Do Until condition()
+            If Date.Now > until Then Throw New TimeoutException(what)
+            Thread.Sleep(100)
+        Loop
+    End Sub
+End Module

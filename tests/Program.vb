@@ -1,0 +1,101 @@
+Imports System.Diagnostics
+
+' One user's machine for a test: a new HOME holding the player's data folder (~/.config/lecteur
+' média) and a Desktop; Run starts a program there through tests.exe with a scenario.
+Public Class Machine
+    Implements IDisposable
+
+    Public ReadOnly Home As String = Path.Combine(Path.GetTempPath(), "lm-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Bin As String = AppDomain.CurrentDomain.BaseDirectory
+
+    Public Sub New()
+        Directory.CreateDirectory(Desktop)
+    End Sub
+
+    Public ReadOnly Property Config As String
+        Get
+            Return Path.Combine(Home, ".config")
+        End Get
+    End Property
+
+    Public ReadOnly Property Data As String
+        Get
+            Return Path.Combine(Config, "lecteur média")
+        End Get
+    End Property
+
+    Public ReadOnly Property Desktop As String
+        Get
+            Return Path.Combine(Home, "Desktop")
+        End Get
+    End Property
+
+    ' Writes a file (its folders too) under HOME, one line per value.
+    Public Function Put(relative As String, ParamArray lines As String()) As String
+        Dim file = Path.Combine(Home, relative)
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        IO.File.WriteAllText(file, String.Join(vbCrLf, lines) & vbCrLf)
+        Return file
+    End Function
+
+    ' Runs program (a path, or a name in bin) with the scenario "Class.Method"; returns its log,
+    ' failing when the scenario failed or the program did not end.
+    Public Function Run(program As String, scenario As String, Optional args As String = "", Optional driver As String = Nothing, Optional seconds As Integer = 90) As String
+        Dim log = Path.Combine(Home, "test.log")
+        IO.File.WriteAllText(log, "")
+        Dim info As New ProcessStartInfo("mono", $"""{If(driver, Path.Combine(Bin, "tests.exe"))}"" {scenario} ""{Path.Combine(Bin, program)}"" {args}")
+        info.UseShellExecute = False
+        info.EnvironmentVariables("HOME") = Home
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        info.EnvironmentVariables("TEST_LOG") = log
+        info.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
+        info.EnvironmentVariables.Remove("XDG_DATA_HOME")
+        Using p = Process.Start(info)
+            If Not p.WaitForExit(seconds * 1000) Then
+                p.Kill()
+                Assert.Fail("timed out: " & IO.File.ReadAllText(log))
+            End If
+        End Using
+        Dim text = IO.File.ReadAllText(log)
+        If text.Contains("FAIL:") Then Assert.Fail(text)
+        Return text
+    End Function
+
+    ' Copies programs of bin, and the driver tests.exe beside them, into a folder of this machine,
+    ' so that they start from there.
+    Public Function Install(folder As String, ParamArray files As String()) As String
+        Dim target = Path.Combine(Home, folder)
+        Directory.CreateDirectory(target)
+        For Each name In files.Concat({"tests.exe"})
+            IO.File.Copy(Path.Combine(Bin, name), Path.Combine(target, name), True)
+        Next
+        Return target
+    End Function
+
+    ' The command lines of the processes still running on this machine (those with its HOME).
+    Public Function Started() As String
+        Dim found As New List(Of String)
+        For Each proc In Directory.GetDirectories("/proc")
+            Try
+                If IO.File.ReadAllText(proc & "/environ").Split(ChrW(0)).Contains("HOME=" & Home) Then
+                    found.Add(proc.Substring(6) & " " & IO.File.ReadAllText(proc & "/cmdline").Replace(ChrW(0), " "c))
+                End If
+            Catch ex As Exception
+            End Try
+        Next
+        Return String.Join(vbLf, found)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each line In Started().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Try
+                Process.GetProcessById(CInt(line.Split(" "c)(0))).Kill()
+            Catch ex As Exception
+            End Try
+        Next
+        Try
+            Directory.Delete(Home, True)
+        Catch ex As Exception
+        End Try
+    End Sub
+End Class
