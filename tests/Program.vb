@@ -38,15 +38,39 @@ Public Class Machine
         Return file
     End Function
 
-    ' Runs program (a path, or a name in bin) with the scenario "Class.Method"; returns its log,
-    ' failing when the scenario failed or the program did not end.
-    Public Function Run(program As String, scenario As String, Optional args As String = "", Optional driver As String = Nothing, Optional seconds As Integer = 90) As String
+    ' The programs as installed on this machine: a copy of bin (the player keeps its data beside
+    ' it, in "lecteur média", since it is built portable).
+    Public ReadOnly Property Programs As String
+        Get
+            Dim folder = Path.Combine(Home, "programme")
+            If Not Directory.Exists(folder) Then
+                Directory.CreateDirectory(folder)
+                For Each file In Directory.GetFiles(Bin).Where(Function(f) Not f.EndsWith(".pdb"))
+                    IO.File.Copy(file, Path.Combine(folder, Path.GetFileName(file)))
+                Next
+            End If
+            Return folder
+        End Get
+    End Property
+
+    Public ReadOnly Property PlayerData As String
+        Get
+            Return Path.Combine(Programs, "lecteur média")
+        End Get
+    End Property
+
+    ' Runs program (a path, or a name in Programs) with the scenario "Class.Method" through the
+    ' tests.exe beside it; returns its log, failing when the scenario failed or the program did
+    ' not end.
+    Public Function Run(program As String, scenario As String, Optional args As String = "", Optional seconds As Integer = 90) As String
+        program = Path.Combine(Programs, program)
         Dim log = Path.Combine(Home, "test.log")
         IO.File.WriteAllText(log, "")
-        Dim info As New ProcessStartInfo("mono", $"""{If(driver, Path.Combine(Bin, "tests.exe"))}"" {scenario} ""{Path.Combine(Bin, program)}"" {args}")
+        Dim info As New ProcessStartInfo("mono", $"""{Path.Combine(Path.GetDirectoryName(program), "tests.exe")}"" {scenario} ""{program}"" {args}")
         info.UseShellExecute = False
         info.EnvironmentVariables("HOME") = Home
         info.EnvironmentVariables("MONO_IOMAP") = "all"
+        info.EnvironmentVariables("LD_PRELOAD") = Path.Combine(Bin, "iomap.so")
         info.EnvironmentVariables("TEST_LOG") = log
         info.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
         info.EnvironmentVariables.Remove("XDG_DATA_HOME")
@@ -86,13 +110,18 @@ Public Class Machine
         Return String.Join(vbLf, found)
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    ' Ends the processes still running on this machine.
+    Public Sub Kill()
         For Each line In Started().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Try
                 Process.GetProcessById(CInt(line.Split(" "c)(0))).Kill()
             Catch ex As Exception
             End Try
         Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Kill()
         Try
             Directory.Delete(Home, True)
         Catch ex As Exception

@@ -18,7 +18,7 @@ Public Class UninstallerTests
     ' Runs the choice, then waits for the Desktop copy to remove the install folder.
     Private Shared Function Uninstall(m As Machine, choice As String) As String
         Dim install = Installed(m)
-        Dim log = m.Run(Path.Combine(install, "désinstallateur lecteur média.exe"), "UninstallerTests.Choose" & choice, driver:=Path.Combine(install, "tests.exe"))
+        Dim log = m.Run(Path.Combine(install, "désinstallateur lecteur média.exe"), "UninstallerTests.Choose" & choice)
         Dim until = Date.Now.AddSeconds(30)
         Do While Directory.Exists(install) AndAlso Date.Now < until
             Threading.Thread.Sleep(200)

@@ -21,7 +21,7 @@ Public Class UpdaterTests
             Dim folder = m.Install(".config/lecteur média/mis a jours", "lecteur média update.exe")
             File.WriteAllText(Path.Combine(folder, "appli.txt"), install & vbCrLf)
 
-            Dim log = m.Run(Path.Combine(folder, "lecteur média update.exe"), "UpdaterTests.CloseThenStart", driver:=Path.Combine(folder, "tests.exe"))
+            Dim log = m.Run(Path.Combine(folder, "lecteur média update.exe"), "UpdaterTests.CloseThenStart")
 
             Assert.Contains("msgbox: la mis a jour est en cours", log)
             Assert.Contains("title: mis a jours terminer", log)

@@ -8,7 +8,7 @@ Imports System.Security.Cryptography
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public Sub finiload()
+    Public Sub finiload() Handles MyBase.Load
 
         ' Missing account files are created holding 0, so the ReadAllLines(...)(0) calls below
         ' always find a first line.

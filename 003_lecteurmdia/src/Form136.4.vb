@@ -284,7 +284,7 @@ Partial Public Class Form136
         File.Delete(variable.compte & My.Computer.Name & ".txt")
     End Sub
 
-    Sub finiload()
+    Sub finiload() Handles MyBase.Load
         ' Both account markers are created holding 0 before they are read, and 0 means no account
         ' is signed in.
         If File.Exists(variable.compteco) Then

@@ -76,7 +76,7 @@ Public Class Form185
         Try
             My.Computer.Network.DownloadFile(
                      variable.ipsite & "/utilisateur/" & Form3.TextBox7.Text & "/" & ComboBox1.SelectedItem,
-                     variable.cozip & ComboBox1.SelectedItem, True)
+                     variable.cozip & ComboBox1.SelectedItem, "", "", False, 100000, True)
             veri()
         Catch ex As Exception
             Timer1.Start()
@@ -87,7 +87,7 @@ Public Class Form185
         Try
             My.Computer.Network.DownloadFile(
                      variable.ipsite & "/utilisateur/" & Form3.TextBox7.Text & "/" & ComboBox1.SelectedItem,
-                     variable.cozip & ComboBox1.SelectedItem, True)
+                     variable.cozip & ComboBox1.SelectedItem, "", "", False, 100000, True)
             veri()
         Catch ex As Exception
             Timer1.Start()

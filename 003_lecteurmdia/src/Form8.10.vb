@@ -6,7 +6,7 @@ Partial Public Class Form8
     ''' Close is refused while misdlno is 1 or the chat is visible. Otherwise line five of settings1
     ''' (index 4) equal to 1 asks for confirmation first, so the file needs at least five lines.
     ''' </summary>
-    Private Sub Form8_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub Form8_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim settings = IO.File.ReadAllLines(settings1)
         If misdlno = 1 Then
             e.Cancel = True
@@ -72,7 +72,7 @@ Partial Public Class Form8
         End If
     End Sub
 
-    Private Sub Form8_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Form8_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         ' KeyData includes modifiers, so Shift+Space or Ctrl+Space toggles nothing.
         If e.KeyData = Keys.Space And AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPaused Then

@@ -8,7 +8,7 @@ Partial Public Class Form8
     ''' always-on-top and list-visibility settings before starting Timer1. Any failure while reading
     ''' the files stops the load partway through.
     ''' </summary>
-    Private Sub Form8_Load(sender As Object, e As EventArgs)
+    Private Sub Form8_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim lines() As String
 
         ' ReadAllLines throws if the theme file does not exist. An empty file gives a zero-length

@@ -5,7 +5,7 @@ Partial Public Class Form8
     ''' Both branches do the same thing: unmute and set the volume to 1 on the 0–100 scale, so the
     ''' label reads "volume: 1%".
     ''' </summary>
-    Private Sub PictureBox5_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
         If AxWindowsMediaPlayer1.settings.mute = True Then
             AxWindowsMediaPlayer1.settings.mute = False
             AxWindowsMediaPlayer1.settings.volume = 1
@@ -89,23 +89,23 @@ Partial Public Class Form8
     Private Sub StopToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StopToolStripMenuItem.Click
         stop1()
     End Sub
-    Private Sub QuitteLeMiniLecteurToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub QuitteLeMiniLecteurToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QuitteLeMiniLecteurToolStripMenuItem.Click
         AxWindowsMediaPlayer1.Ctlcontrols.stop()
         Form1.Show()
         ' The window is hidden, not closed, so this instance keeps its state when shown again.
         Me.Hide()
     End Sub
-    Private Sub ToutQuiterToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ToutQuiterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToutQuiterToolStripMenuItem.Click
         Me.Close()
     End Sub
-    Private Sub MinimizerToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub MinimizerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MinimizerToolStripMenuItem.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
     Private Sub NormalToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NormalToolStripMenuItem.Click
         Me.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub OurirLeOptionToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OurirLeOptionToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OurirLeOptionToolStripMenuItem.Click
         Form9.ShowDialog()
     End Sub
     Private Sub ComboBox1_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedValueChanged

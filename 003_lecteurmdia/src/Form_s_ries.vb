@@ -29,7 +29,7 @@ Public Class séries
     ''' Opens the offline series window as a modal dialog. The handler is wired to Button4.
     ''' </summary>
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        formhorsconnexion.ShowDialog()
+        Form181.ShowDialog()
     End Sub
     Private Sub séries_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ListBox1.Hide()
@@ -351,7 +351,7 @@ Public Class séries
     ''' Opens formparrainagefilm as a modal dialog, which blocks this window until it closes.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        formparrainagefilm.ShowDialog()
+        Form189.ShowDialog()
     End Sub
 
     ''' <summary>

@@ -41,7 +41,7 @@ Partial Public Class playliststore
     ''' and libre de droit. A failing step starts its own timer, and that tick retries from that
     ''' step down the chain.
     ''' </summary>
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         ' Stopped first so each tick makes one attempt. Only the Catch restarts it, so retries
         ' repeat until a listing succeeds and then end.
         Timer2.Stop()
@@ -105,7 +105,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub Timer3_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         Timer3.Stop()
         Try
             ListBox3.Items.Clear()
@@ -156,7 +156,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub Timer4_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         Timer4.Stop()
         Try
             ListBox4.Items.Clear()
@@ -207,7 +207,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub Timer5_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
         Timer5.Stop()
         Try
             ListBox5.Items.Clear()
@@ -231,7 +231,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim mesLignes() As String = File.ReadAllLines(comtpeco2)
         ' The line is compared as a number, so "0" means signed out. A first line that is not
         ' numeric throws a cast exception.
@@ -241,7 +241,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub TéléchargeLaPlaylistSelectionnezToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TéléchargeLaPlaylistSelectionnezToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TéléchargeLaPlaylistSelectionnezToolStripMenuItem.Click
         listselected = ListBox1.SelectedItem
         ' With no selection, SelectedItem is Nothing, and VB's = treats Nothing as equal to "".
         ' This branch therefore also covers an empty selection.
@@ -288,7 +288,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub InformationSurLaPlaylistSelectionnezToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub InformationSurLaPlaylistSelectionnezToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InformationSurLaPlaylistSelectionnezToolStripMenuItem.Click
         If ListBox1.SelectedItem = "" Then
             MsgBox("merci de selectionnez une playlist", MsgBoxStyle.Exclamation)
         Else : payliststorelit = 0
@@ -296,7 +296,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         ' Same download flow as the ListBox1 handler, with the classique folder in the URL.
         listselected = ListBox2.SelectedItem
         If ListBox2.SelectedItem = "" Then
@@ -332,7 +332,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
         If ListBox2.SelectedItem = "" Then
             MsgBox("merci de selectionnez une playlist", MsgBoxStyle.Exclamation)
         Else : payliststorelit = 1
@@ -340,7 +340,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
         ' Same download flow, with the jazz folder in the URL.
         listselected = ListBox3.SelectedItem
         If ListBox3.SelectedItem = "" Then
@@ -374,7 +374,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
         If ListBox3.SelectedItem = "" Then
             MsgBox("merci de selectionnez une playlist", MsgBoxStyle.Exclamation)
 
@@ -383,7 +383,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
         ' Same download flow, with the rap folder in the URL.
         listselected = ListBox4.SelectedItem
         If ListBox4.SelectedItem = "" Then
@@ -417,7 +417,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
         If ListBox4.SelectedItem = "" Then
             MsgBox("merci de selectionnez une playlist", MsgBoxStyle.Exclamation)
         Else : payliststorelit = 3
@@ -425,7 +425,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
         ' Same download flow, with the youtube folder in the URL.
         listselected = ListBox5.SelectedItem
         If ListBox5.SelectedItem = "" Then
@@ -458,7 +458,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click
         If ListBox5.SelectedItem = "" Then
             MsgBox("merci de selectionnez une playlist", MsgBoxStyle.Exclamation)
         Else : payliststorelit = 4
@@ -493,7 +493,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub Timer6_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer6_Tick(sender As Object, e As EventArgs) Handles Timer6.Tick
         Timer6.Stop()
         Try
             ListBox6.Items.Clear()
@@ -516,7 +516,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem9.Click
         ' Same download flow, with the libre de droit folder in the URL.
         listselected = ListBox6.SelectedItem
         If ListBox6.SelectedItem = "" Then
@@ -549,7 +549,7 @@ Partial Public Class playliststore
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem10.Click
         If ListBox6.SelectedItem = "" Then
             MsgBox("merci de selectionnez une playlist", MsgBoxStyle.Exclamation)
         Else : payliststorelit = 5

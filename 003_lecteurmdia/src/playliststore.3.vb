@@ -35,7 +35,7 @@ Partial Public Class playliststore
     ''' Runs on the worker thread, so it must not touch controls. ExtractToDirectory creates the
     ''' destination folder if needed but throws if an extracted file already exists there.
     ''' </summary>
-    Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ZipFile.ExtractToDirectory(dosplaylist & "\" & listselected + ".zip", dosplaylist + "\" + listselected)
 
     End Sub
@@ -44,7 +44,7 @@ Partial Public Class playliststore
     ''' Runs after extraction. Resetting dl to 0 lets the form close again, and listselected is kept
     ''' until the message below has used it.
     ''' </summary>
-    Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Dim infos() As String
         infos = File.ReadAllLines(comtpeco2)
         ' A first line of 0 in comtpeco2 gets the plain title, anything else gets the user name.
@@ -87,7 +87,7 @@ Partial Public Class playliststore
     ''' While dl is 1 a download is in progress and closing is refused. Otherwise the retry timers
     ''' are stopped so their loops don't outlive the form.
     ''' </summary>
-    Private Sub playliststore_Closing(sender As Object, e As CancelEventArgs)
+    Private Sub playliststore_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         If (dl = 1) Then
             e.Cancel = True
             MsgBox("le téléchargement de la playliste: " & listselected & " est en cours", MsgBoxStyle.Exclamation)
@@ -171,7 +171,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub Timer8_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer8_Tick(sender As Object, e As EventArgs) Handles Timer8.Tick
         ' Stopped first so no second tick starts while the synchronous download blocks. Each
         ' failure restarts it, so it retries until success.
         Timer8.Stop()
@@ -186,7 +186,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub SupprimerLaPlaylisteSelectionnezDuStoreToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SupprimerLaPlaylisteSelectionnezDuStoreToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SupprimerLaPlaylisteSelectionnezDuStoreToolStripMenuItem.Click
         ' With no selection, SelectedItem is Nothing, which VB compares equal to an empty string,
         ' so this catches that case too.
         If (ListBox8.SelectedItem = "") Then
@@ -318,7 +318,7 @@ Partial Public Class playliststore
 
     End Sub
 
-    Private Sub Timer9_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer9_Tick(sender As Object, e As EventArgs) Handles Timer9.Tick
         ' Same steps as co2, retried until they succeed.
         Timer9.Stop()
         Try
@@ -382,7 +382,7 @@ Partial Public Class playliststore
         If (ListBox8.SelectedItem = "") Then
             MsgBox("merci de selectionnez une playliste", MsgBoxStyle.Exclamation)
         Else
-            utilisateurimf.ShowDialog()
+            Form194.ShowDialog()
         End If
     End Sub
 

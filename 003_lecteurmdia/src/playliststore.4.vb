@@ -330,13 +330,13 @@ Partial Public Class playliststore
         actualiser()
     End Sub
 
-    Private Sub ListBox1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ListBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles ListBox1.KeyDown
         If e.KeyData = Keys.F5 Then
             actualiser()
         End If
     End Sub
 
-    Private Sub playliststore_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub playliststore_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyData = Keys.F5 Then
             actualiser()
         End If

@@ -37,7 +37,7 @@ Partial Public Class playliststore
     Friend WithEvents ActualiserToolStripMenuItem5 As ToolStripMenuItem
     Friend WithEvents Timer24 As System.Windows.Forms.Timer
 
-    Private Sub playliststore_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub playliststore_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         If IO.File.Exists(variable.compte & "\photo.png") Then
@@ -211,7 +211,7 @@ Partial Public Class playliststore
         End Try
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Stopping first makes the timer one-shot. Only the Catch restarts it, so retries repeat
         ' at the designer interval until a listing succeeds.
         Timer1.Stop()

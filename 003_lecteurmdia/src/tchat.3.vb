@@ -46,7 +46,7 @@ Partial Public Class tchat
         End If
     End Sub
 
-    Private Sub Timer28_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer28_Tick(sender As Object, e As EventArgs) Handles Timer28.Tick
         Timer28.Stop()
         Try
             My.Computer.Network.UploadFile(cozip + utilisateurnom + ".txt", ipserver & "message/" & coderecup & "/" & utilisateurnom & "/" & utilisateurnom & ".txt")
@@ -56,7 +56,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         If TextBox2.Text = "" Then
             TextBox3.Clear()
             MsgBox("vous ne pouvez pas rien envoyer", MsgBoxStyle.Exclamation)
@@ -76,7 +76,7 @@ Partial Public Class tchat
         End If
     End Sub
 
-    Private Sub Timer29_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer29_Tick(sender As Object, e As EventArgs) Handles Timer29.Tick
         Timer29.Stop()
         Try
             My.Computer.Network.UploadFile(cozip + "message.txt", ipserver & "message/" & coderecup & "/message.txt")
@@ -88,13 +88,13 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub tchat_Closing(sender As Object, e As CancelEventArgs)
+    Private Sub tchat_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         TextBox1.Clear()
         TextBox2.Clear()
         TextBox3.Clear()
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
         If ListBox1.SelectedItem = "" Then
             MsgBox("merci de selectionnez un discution")
         Else
@@ -116,7 +116,7 @@ Partial Public Class tchat
         End If
     End Sub
 
-    Private Sub Timer30_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer30_Tick(sender As Object, e As EventArgs) Handles Timer30.Tick
         Timer30.Stop()
         Try
             My.Computer.Network.UploadFile(cozip + "message.txt", ipserver & "message/" & coderecup & "/message.txt")
@@ -179,7 +179,7 @@ Partial Public Class tchat
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         If ListBox2.SelectedItem = "" Then
             MsgBox("merci de selectionnez a amis", MsgBoxStyle.Exclamation)
         Else
@@ -194,7 +194,7 @@ Partial Public Class tchat
         End If
     End Sub
 
-    Private Sub Timer31_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer31_Tick(sender As Object, e As EventArgs) Handles Timer31.Tick
         Timer31.Stop()
         Try
             My.Computer.Network.DownloadFile(ipsite & "utilisateur/" & utilisateurnom & "/amis/mes amis/" & ListBox2.SelectedItem & "/code.txt", cozip + "/code.txt")
@@ -227,7 +227,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer32_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer32_Tick(sender As Object, e As EventArgs) Handles Timer32.Tick
         Timer32.Stop()
         Try
             Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/message.txt"), FtpWebRequest)
@@ -253,7 +253,7 @@ Partial Public Class tchat
 
     End Sub
 
-    Private Sub Timer33_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer33_Tick(sender As Object, e As EventArgs) Handles Timer33.Tick
         Timer33.Stop()
         Try
             Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & ListBox2.SelectedItem & "/" & ListBox2.SelectedItem & ".txt"), FtpWebRequest)
@@ -279,7 +279,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer34_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer34_Tick(sender As Object, e As EventArgs) Handles Timer34.Tick
         Timer34.Stop()
         Try
             Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & utilisateurnom & "/" & utilisateurnom & ".txt"), FtpWebRequest)

@@ -32,7 +32,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer35_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer35_Tick(sender As System.Object, e As System.EventArgs) Handles Timer35.Tick
         Timer35.Stop()
         Try
 
@@ -64,7 +64,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer36_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer36_Tick(sender As System.Object, e As System.EventArgs) Handles Timer36.Tick
         Timer36.Stop()
         Try
 
@@ -97,7 +97,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer37_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer37_Tick(sender As System.Object, e As System.EventArgs) Handles Timer37.Tick
         Timer37.Stop()
         Try
             Dim requete As System.Net.FtpWebRequest = System.Net.WebRequest.Create(ipserver & "message/" & delcoderecup & "/")
@@ -128,7 +128,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer38_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer38_Tick(sender As System.Object, e As System.EventArgs) Handles Timer38.Tick
         Timer38.Stop()
         Try
 

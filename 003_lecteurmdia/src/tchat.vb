@@ -11,7 +11,7 @@ Partial Public Class tchat
     Friend WithEvents Timer43 As Timer
     Friend WithEvents Timer44 As Timer
 
-    Private Sub tchat_Load(sender As Object, e As EventArgs)
+    Private Sub tchat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' théme must hold at least one line, and that line must convert to a number for the
         ' comparison. The value 2 applies the dark colours. This runs outside the Try, so a
         ' missing or empty file stops the load.
@@ -385,7 +385,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer5_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
         Timer5.Stop()
         Try
             Dim ftpRequest As FtpWebRequest = FtpWebRequest.Create(ipserver & "/Utilisateur/" & utilisateurnom & "/amis/demandes d'amis en attentes")
@@ -450,7 +450,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer6_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer6_Tick(sender As Object, e As EventArgs) Handles Timer6.Tick
         ' A retry does not clear the lists again; it adds to whatever ftp() left in them.
         Timer6.Stop()
         Try
@@ -518,7 +518,7 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Private Sub Timer7_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer7_Tick(sender As Object, e As EventArgs) Handles Timer7.Tick
         Timer7.Stop()
         Try
             Dim ftpRequest As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/amis/demandes d'amis/")

@@ -59,7 +59,7 @@ Module variable
     ''' <summary>
     ''' Declared without a type, so this field and ipsite are Object.
     ''' </summary>
-    Public ipserver = "ftp://ftpuser@192.168.1.37:21/"
+    Public ipserver = If(Configuration.ConfigurationManager.AppSettings("ipserver"), "ftp://ftpuser@192.168.1.37:21/")
     Public ipsite = "http://player-site.example:81/"
     Public compteco As String = compte & "compte.txt"
     Public comtpeco2 As String = compte & "connecter.txt"

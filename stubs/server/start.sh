@@ -2,6 +2,8 @@
 # with its certificate, and maps the host names of hosts.txt to 127.0.0.1. Needs root.
 here=$(cd "$(dirname "$0")" && pwd)
 run=/tmp/stubserver
+# the player's ipserver setting names this machine
+sed -i 's|key="ipserver" value="[^"]*"|key="ipserver" value="ftp://ftpuser@127.0.0.1:21/"|' "$here/../../bin/lecteur média.exe.config" 2>/dev/null
 (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null && exit 0
 rm -rf "$run" && mkdir -p "$run" && cp -r "$here/data" "$run/data"
 sh "$here/cert.sh" "$run/cert" > /dev/null

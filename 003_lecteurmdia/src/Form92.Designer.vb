@@ -1,0 +1,100 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class Form92
+    Inherits System.Windows.Forms.Form
+
+    'Form remplace la méthode Dispose pour nettoyer la liste des composants.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Name = "Label1"
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Arial", 12.0!)
+        Me.Label1.Location = New System.Drawing.Point(9, 9)
+        Me.Label1.Size = New System.Drawing.Size(260, 18)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "l'ordinateur vas s'arrêter dans"
+        '
+        'Label2
+        '
+        Me.Label2.Name = "Label2"
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Arial", 12.0!)
+        Me.Label2.Location = New System.Drawing.Point(110, 39)
+        Me.Label2.Size = New System.Drawing.Size(26, 18)
+        Me.Label2.TabIndex = 1
+        Me.Label2.Text = "60"
+        '
+        'Button1
+        '
+        Me.Button1.Name = "Button1"
+        Me.Button1.Font = New System.Drawing.Font("Arial", 12.0!)
+        Me.Button1.Location = New System.Drawing.Point(12, 65)
+        Me.Button1.Size = New System.Drawing.Size(110, 27)
+        Me.Button1.TabIndex = 2
+        Me.Button1.Text = "arrêter"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Button2
+        '
+        Me.Button2.Name = "Button2"
+        Me.Button2.Font = New System.Drawing.Font("Arial", 12.0!)
+        Me.Button2.Location = New System.Drawing.Point(150, 65)
+        Me.Button2.Size = New System.Drawing.Size(110, 27)
+        Me.Button2.TabIndex = 3
+        Me.Button2.Text = "annuler"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 1000
+        '
+        'Form92
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.ClientSize = New System.Drawing.Size(272, 104)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "arrêt de l'ordinateur"
+        Me.TopMost = True
+        Me.Name = "Form92"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Timer1 As Timer
+End Class

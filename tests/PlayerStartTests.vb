@@ -1,0 +1,41 @@
+' 003, "lecteur média.exe": the start of a new user, then of a known one.
+Public Class PlayerStartTests
+
+    <Fact>
+    Public Sub First_start_makes_the_profile_then_the_main_window_opens()
+        Using m As New Machine()
+            m.Run("lecteur média.exe", "PlayerStartTests.FirstProfile")
+            Dim profile = Path.Combine(m.PlayerData, "profils", "Alice")
+            Assert.True(File.Exists(Path.Combine(profile, "photo.png")))
+            Assert.Equal("1", File.ReadAllLines(Path.Combine(profile, "default.txt"))(0))
+            Assert.Contains("rememarage.exe", m.Started())
+            m.Kill()
+
+            Dim log = m.Run("lecteur média.exe", "PlayerStartTests.MainWindow")
+            Assert.Contains("profile: profil de Alice", log)
+            Assert.Contains("main: Form1", log)
+            Assert.True(File.Exists(Path.Combine(m.PlayerData, "settings1.txt")))
+
+            m.Put("programme/lecteur média/paramètres/interface.txt", "0")
+            Assert.Contains("main: Form136", m.Run("lecteur média.exe", "PlayerStartTests.MainWindow"))
+        End Using
+    End Sub
+
+    Public Shared Sub FirstProfile()
+        Dim f As Object = WaitForm("Form196")
+        OnUi(f, Sub() Ctl(f, "TextBox1").Text = "Alice")
+        Click(f, "Button1")
+        Threading.Thread.Sleep(10000)
+    End Sub
+
+    Public Shared Sub MainWindow()
+        Dim picker = WaitForm("Form197")
+        Log("profile: " & OnUi(Of String)(picker, Function() picker.Text))
+        Dim main As Form = Nothing
+        WaitFor(Function()
+                    main = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso (f.Name = "Form1" OrElse f.Name = "Form136"))
+                    Return main IsNot Nothing
+                End Function, "no main window", 60)
+        Log("main: " & main.Name)
+    End Sub
+End Class
