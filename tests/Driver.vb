@@ -32,13 +32,17 @@ Module Driver
         End SyncLock
     End Sub
 
-    ' The open form named so (a form's Name, or a message box: "MessageBox"), waited for.
+    ' The open form named so (a form's Name, or a message box: "MessageBox"), waited for, once
+    ' its Load has had time to end.
     Public Function WaitForm(name As String, Optional seconds As Integer = 30) As Form
         Dim until = Date.Now.AddSeconds(seconds)
         Do
             Try
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                    If f.Visible AndAlso (f.Name = name OrElse f.GetType().Name = name & "Form") Then Return f
+                    If f.Visible AndAlso (f.Name = name OrElse f.GetType().Name = name & "Form") Then
+                        Thread.Sleep(500)
+                        Return f
+                    End If
                 Next
             Catch ex As InvalidOperationException
             End Try
