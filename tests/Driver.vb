@@ -33,14 +33,14 @@ Module Driver
     End Sub
 
     ' The open form named so (a form's Name, or a message box: "MessageBox"), waited for, once
-    ' its Load has had time to end.
-    Public Function WaitForm(name As String, Optional seconds As Integer = 30) As Form
+    ' its Load has had time to end (unless settle is False).
+    Public Function WaitForm(name As String, Optional seconds As Integer = 30, Optional settle As Boolean = True) As Form
         Dim until = Date.Now.AddSeconds(seconds)
         Do
             Try
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
                     If f.Visible AndAlso (f.Name = name OrElse f.GetType().Name = name & "Form") Then
-                        Thread.Sleep(500)
+                        If settle Then Thread.Sleep(500)
                         Return f
                     End If
                 Next

@@ -9,7 +9,7 @@ Public Class UpdaterTests
             Dim install = Path.Combine(m.Home, "programme")
             Directory.CreateDirectory(install)
             File.WriteAllText(Path.Combine(install, "lecteur média.exe"), "ancienne")
-            Dim big(8 * 1024 * 1024) As Byte
+            Dim big(24 * 1024 * 1024) As Byte
             Call New Random(1).NextBytes(big)
             File.WriteAllBytes(Path.Combine(install, "ancien.dll"), big)
             m.Put(".config/lecteur média/théme.txt", "1")
@@ -34,7 +34,7 @@ Public Class UpdaterTests
     End Sub
 
     Public Shared Sub CloseThenStart()
-        Dim f As Object = WaitForm("Form1")
+        Dim f As Object = WaitForm("Form1", settle:=False)
         f.BeginInvoke(New Action(Sub() f.Close()))
         Answer()
         Dim button As Control = Ctl(f, "Button1")
