@@ -31,11 +31,6 @@ Public Class PlayerStartTests
     Public Shared Sub MainWindow()
         Dim picker = WaitForm("Form197")
         Log("profile: " & OnUi(Of String)(picker, Function() picker.Text))
-        Dim main As Form = Nothing
-        WaitFor(Function()
-                    main = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso (f.Name = "Form1" OrElse f.Name = "Form136"))
-                    Return main IsNot Nothing
-                End Function, "no main window", 60)
-        Log("main: " & main.Name)
+        Log("main: " & Player.MainWindow().Name)
     End Sub
 End Class

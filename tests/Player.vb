@@ -1,0 +1,29 @@
+' The player as a user has it after the first start: the profile that Form196 makes.
+Public Module Player
+
+    ' A machine whose player (portable: its data beside it) holds the profile Alice, so that it
+    ' starts through the profile picker Form197 and Form11 into its main window.
+    Public Function NewPlayer() As Machine
+        Dim m As New Machine()
+        Dim profile = Path.Combine(m.PlayerData, "profils", "Alice")
+        Directory.CreateDirectory(profile)
+        File.WriteAllText(Path.Combine(profile, "default.txt"), "1" & vbCrLf)
+        File.Copy(Path.Combine(m.Bin, "..", "003_lecteurmdia", "src", "My", "Resources", "blank.png"), Path.Combine(profile, "photo.png"))
+        Return m
+    End Function
+
+    ' In a scenario: the main window (Form1, or Form136 as interface.txt says) once it is open,
+    ' with the welcome screen that comes with it closed.
+    Public Function MainWindow() As Form
+        Dim main As Form = Nothing
+        WaitFor(Function()
+                    main = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso (f.Name = "Form1" OrElse f.Name = "Form136"))
+                    Return main IsNot Nothing
+                End Function, "no main window", 60)
+        Threading.Thread.Sleep(1500)
+        For Each welcome In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso (f.Name = "Form77" OrElse f.Name = "Form134")).ToArray()
+            OnUi(welcome, Sub() welcome.Hide())
+        Next
+        Return main
+    End Function
+End Module
