@@ -3,7 +3,8 @@ Imports System.Threading
 
 ' tests.exe <scenario> <program.exe> [arguments]: runs the program from its own start in this
 ' process while the scenario (a Shared Sub of a test class, named "Class.Method") works its forms
-' from another thread. What the scenario sees goes into the file named by TEST_LOG.
+' from another thread, with the program's own config file. What the scenario sees goes into the
+' file named by TEST_LOG.
 Module Driver
     <STAThread>
     Sub Main(args As String())
@@ -20,8 +21,14 @@ Module Driver
                             End Sub)
         t.IsBackground = True
         t.Start()
+        If File.Exists(args(1) & ".config") Then File.Copy(args(1) & ".config", GetType(Driver).Assembly.Location & ".config", True)
         Dim program = Assembly.LoadFrom(args(1))
-        program.EntryPoint.Invoke(Nothing, If(program.EntryPoint.GetParameters().Length = 0, Nothing, New Object() {args.Skip(2).ToArray()}))
+        Try
+            program.EntryPoint.Invoke(Nothing, If(program.EntryPoint.GetParameters().Length = 0, Nothing, New Object() {args.Skip(2).ToArray()}))
+        Catch ex As TargetInvocationException
+            Log("program failed: " & ex.InnerException.ToString())
+            Environment.Exit(1)
+        End Try
         Log("program ended")
         t.Join(TimeSpan.FromSeconds(30))
     End Sub
@@ -77,12 +84,15 @@ Module Driver
     ' Answers the next message box with the button of that result and returns its text.
     Public Function Answer(Optional result As DialogResult = DialogResult.OK) As String
         Dim box = WaitForm("MessageBox")
+        Dim host = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot box)
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim text = CStr(box.GetType().GetField("msgbox_text", flags).GetValue(box))
         Dim click = box.GetType().GetMethods(flags).First(Function(m) String.Equals(m.Name, result.ToString() & "Click", StringComparison.OrdinalIgnoreCase))
         OnUi(box, Sub() click.Invoke(box, {box, EventArgs.Empty}))
         Log("msgbox: " & text)
         Thread.Sleep(200)
+        ' Left to the finalizer, an answered message box makes Mono fail later (GDI+).
+        If host IsNot Nothing AndAlso Not host.IsDisposed Then OnUi(host, Sub() box.Dispose())
         Return text
     End Function
 

@@ -9,11 +9,12 @@ Public Module Player
         Directory.CreateDirectory(profile)
         File.WriteAllText(Path.Combine(profile, "default.txt"), "1" & vbCrLf)
         File.Copy(Path.Combine(m.Bin, "..", "003_lecteurmdia", "src", "My", "Resources", "blank.png"), Path.Combine(profile, "photo.png"))
+        ' The welcome screen (form77) was seen and not asked for again.
+        File.WriteAllText(Path.Combine(m.PlayerData, "start page.txt"), "14" & vbCrLf)
         Return m
     End Function
 
-    ' In a scenario: the main window (Form1, or Form136 as interface.txt says) once it is open,
-    ' with the welcome screen that comes with it closed.
+    ' In a scenario: the main window (Form1, or Form136 as interface.txt says) once it is open.
     Public Function MainWindow() As Form
         Dim main As Form = Nothing
         WaitFor(Function()
@@ -21,9 +22,6 @@ Public Module Player
                     Return main IsNot Nothing
                 End Function, "no main window", 60)
         Threading.Thread.Sleep(1500)
-        For Each welcome In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso (f.Name = "Form77" OrElse f.Name = "Form134")).ToArray()
-            OnUi(welcome, Sub() welcome.Hide())
-        Next
         Return main
     End Function
 End Module

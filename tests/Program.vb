@@ -65,21 +65,27 @@ Public Class Machine
     Public Function Run(program As String, scenario As String, Optional args As String = "", Optional seconds As Integer = 90) As String
         program = Path.Combine(Programs, program)
         Dim log = Path.Combine(Home, "test.log")
-        IO.File.WriteAllText(log, "")
-        Dim info As New ProcessStartInfo("mono", $"""{Path.Combine(Path.GetDirectoryName(program), "tests.exe")}"" {scenario} ""{program}"" {args}")
-        info.UseShellExecute = False
-        info.EnvironmentVariables("HOME") = Home
-        info.EnvironmentVariables("MONO_IOMAP") = "all"
-        info.EnvironmentVariables("LD_PRELOAD") = Path.Combine(Bin, "iomap.so")
-        info.EnvironmentVariables("TEST_LOG") = log
-        info.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
-        info.EnvironmentVariables.Remove("XDG_DATA_HOME")
-        Using p = Process.Start(info)
-            If Not p.WaitForExit(seconds * 1000) Then
-                p.Kill()
-                Assert.Fail("timed out: " & IO.File.ReadAllText(log))
-            End If
-        End Using
+        For attempt = 1 To 2
+            IO.File.WriteAllText(log, "")
+            Dim info As New ProcessStartInfo("mono", $"""{Path.Combine(Path.GetDirectoryName(program), "tests.exe")}"" {scenario} ""{program}"" {args}")
+            info.UseShellExecute = False
+            info.EnvironmentVariables("HOME") = Home
+            info.EnvironmentVariables("MONO_IOMAP") = "all"
+            info.EnvironmentVariables("LD_PRELOAD") = Path.Combine(Bin, "iomap.so")
+            info.EnvironmentVariables("TEST_LOG") = log
+            info.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
+            info.EnvironmentVariables.Remove("XDG_DATA_HOME")
+            Using p = Process.Start(info)
+                If Not p.WaitForExit(seconds * 1000) Then
+                    p.Kill()
+                    Assert.Fail("timed out: " & IO.File.ReadAllText(log))
+                End If
+            End Using
+            ' Under Mono, the start's look at the running processes (Form4) can meet one that has
+            ' just ended and fail: that start is made again, once.
+            If Not (IO.File.ReadAllText(log).StartsWith("program failed") AndAlso IO.File.ReadAllText(log).Contains("Process has exited")) Then Exit For
+            Kill()
+        Next
         Dim text = IO.File.ReadAllText(log)
         If text.Contains("FAIL:") Then Assert.Fail(text)
         Return text

@@ -302,7 +302,7 @@ Partial Public Class Form1
         ' The tray icon is hidden before End, since End stops the process at once without the
         ' usual form closing, and the icon would otherwise stay in the tray.
         NotifyIcon1.Visible = False
-        Process.Start(Application.StartupPath & "\rememarage")
+        Process.Start(Application.StartupPath & "\rememarage.exe")
         End
     End Sub
     Sub volume1()

@@ -40,6 +40,7 @@ Partial Class Form1
     Friend WithEvents AideToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents MisAJoursToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents BugEtModifycationToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents MessageAuDéveloppeurToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents AProposDuLecteurToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents AjoutéAuFavorisToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents AfficherLesFavorisToolStripMenuItem As ToolStripMenuItem

@@ -369,7 +369,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox4_Click(sender As Object, e As EventArgs) Handles PictureBox4.Click
+    Private Sub PictureBox4_Click(sender As Object, e As EventArgs) Handles PictureBox4.Click, PictureBox2.Click
         pause()
     End Sub
     Public Sub pause()
@@ -512,121 +512,121 @@ Partial Public Class Form1
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem15_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem15_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem15.Click
         AxWindowsMediaPlayer1.settings.volume = 14
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem16_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem16_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem16.Click
         AxWindowsMediaPlayer1.settings.volume = 15
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem17_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem17_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem17.Click
         AxWindowsMediaPlayer1.settings.volume = 16
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem18_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem18_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem18.Click
         AxWindowsMediaPlayer1.settings.volume = 17
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem19_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem19_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem19.Click
         AxWindowsMediaPlayer1.settings.volume = 18
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click
         AxWindowsMediaPlayer1.settings.volume = 19
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem21_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem21_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem21.Click
         AxWindowsMediaPlayer1.settings.volume = 20
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem22_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem22_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem22.Click
         AxWindowsMediaPlayer1.settings.volume = 21
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem23_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem23_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem23.Click
         AxWindowsMediaPlayer1.settings.volume = 22
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem24_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem24_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem24.Click
         AxWindowsMediaPlayer1.settings.volume = 23
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem25_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem25_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem25.Click
         AxWindowsMediaPlayer1.settings.volume = 24
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem26_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem26_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem26.Click
         AxWindowsMediaPlayer1.settings.volume = 25
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem27_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem27_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem27.Click
         AxWindowsMediaPlayer1.settings.volume = 26
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem28_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem28_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem28.Click
         AxWindowsMediaPlayer1.settings.volume = 27
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem29_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem29_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem29.Click
         AxWindowsMediaPlayer1.settings.volume = 28
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem30_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem30_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem30.Click
         AxWindowsMediaPlayer1.settings.volume = 29
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem31_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem31_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem31.Click
         AxWindowsMediaPlayer1.settings.volume = 30
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem32_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem32_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem32.Click
         AxWindowsMediaPlayer1.settings.volume = 31
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem33_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem33_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem33.Click
         AxWindowsMediaPlayer1.settings.volume = 32
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem34_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem34_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem34.Click
         AxWindowsMediaPlayer1.settings.volume = 33
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
@@ -641,55 +641,55 @@ Partial Public Class Form1
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem35_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem35_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem35.Click
         AxWindowsMediaPlayer1.settings.volume = 35
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem36_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem36_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem36.Click
         AxWindowsMediaPlayer1.settings.volume = 36
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem37_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem37_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem37.Click
         AxWindowsMediaPlayer1.settings.volume = 37
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem38_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem38_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem38.Click
         AxWindowsMediaPlayer1.settings.volume = 38
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem39_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem39_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem39.Click
         AxWindowsMediaPlayer1.settings.volume = 39
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem40_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem40_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem40.Click
         AxWindowsMediaPlayer1.settings.volume = 40
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem41_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem41_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem41.Click
         AxWindowsMediaPlayer1.settings.volume = 41
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem42_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem42_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem42.Click
         AxWindowsMediaPlayer1.settings.volume = 42
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem43_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem43_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem43.Click
         AxWindowsMediaPlayer1.settings.volume = 43
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()

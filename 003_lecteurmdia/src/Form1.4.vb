@@ -9,331 +9,331 @@ Partial Public Class Form1
     ''' The preset handlers from 44 to 100 all follow one pattern: set the level, show the value
     ''' read back from the player, and hide the mute picture because the level is above zero.
     ''' </summary>
-    Private Sub ToolStripMenuItem44_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem44_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem44.Click
         AxWindowsMediaPlayer1.settings.volume = 44
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem45_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem45_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem45.Click
         AxWindowsMediaPlayer1.settings.volume = 45
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem46_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem46_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem46.Click
         AxWindowsMediaPlayer1.settings.volume = 46
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem47_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem47_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem47.Click
         AxWindowsMediaPlayer1.settings.volume = 47
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem48_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem48_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem48.Click
         AxWindowsMediaPlayer1.settings.volume = 48
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem49_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem49_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem49.Click
         AxWindowsMediaPlayer1.settings.volume = 49
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem50_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem50_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem50.Click
         AxWindowsMediaPlayer1.settings.volume = 50
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem51_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem51_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem51.Click
         AxWindowsMediaPlayer1.settings.volume = 51
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem52_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem52_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem52.Click
         AxWindowsMediaPlayer1.settings.volume = 52
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem53_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem53_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem53.Click
         AxWindowsMediaPlayer1.settings.volume = 53
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem54_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem54_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem54.Click
         AxWindowsMediaPlayer1.settings.volume = 54
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem55_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem55_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem55.Click
         AxWindowsMediaPlayer1.settings.volume = 55
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem56_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem56_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem56.Click
         AxWindowsMediaPlayer1.settings.volume = 56
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem57_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem57_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem57.Click
         AxWindowsMediaPlayer1.settings.volume = 57
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem58_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem58_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem58.Click
         AxWindowsMediaPlayer1.settings.volume = 58
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem59_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem59_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem59.Click
         AxWindowsMediaPlayer1.settings.volume = 59
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem60_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem60_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem60.Click
         AxWindowsMediaPlayer1.settings.volume = 60
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem61_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem61_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem61.Click
         AxWindowsMediaPlayer1.settings.volume = 61
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem62_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem62_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem62.Click
         AxWindowsMediaPlayer1.settings.volume = 62
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem63_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem63_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem63.Click
         AxWindowsMediaPlayer1.settings.volume = 63
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem64_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem64_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem64.Click
         AxWindowsMediaPlayer1.settings.volume = 64
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem65_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem65_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem65.Click
         AxWindowsMediaPlayer1.settings.volume = 65
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem66_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem66_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem66.Click
         AxWindowsMediaPlayer1.settings.volume = 66
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem67_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem67_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem67.Click
         AxWindowsMediaPlayer1.settings.volume = 67
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem68_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem68_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem68.Click
         AxWindowsMediaPlayer1.settings.volume = 68
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem69_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem69_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem69.Click
         AxWindowsMediaPlayer1.settings.volume = 69
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem70_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem70_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem70.Click
         AxWindowsMediaPlayer1.settings.volume = 70
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem71_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem71_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem71.Click
         AxWindowsMediaPlayer1.settings.volume = 71
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem72_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem72_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem72.Click
         AxWindowsMediaPlayer1.settings.volume = 72
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem73_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem73_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem73.Click
         AxWindowsMediaPlayer1.settings.volume = 73
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem74_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem74_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem74.Click
         AxWindowsMediaPlayer1.settings.volume = 74
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem75_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem75_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem75.Click
         AxWindowsMediaPlayer1.settings.volume = 75
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem76_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem76_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem76.Click
         AxWindowsMediaPlayer1.settings.volume = 76
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem77_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem77_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem77.Click
         AxWindowsMediaPlayer1.settings.volume = 77
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem78_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem78_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem78.Click
         AxWindowsMediaPlayer1.settings.volume = 78
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem79_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem79_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem79.Click
         AxWindowsMediaPlayer1.settings.volume = 79
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem80_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem80_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem80.Click
         AxWindowsMediaPlayer1.settings.volume = 80
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem81_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem81_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem81.Click
         AxWindowsMediaPlayer1.settings.volume = 81
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem82_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem82_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem82.Click
         AxWindowsMediaPlayer1.settings.volume = 82
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem83_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem83_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem83.Click
         AxWindowsMediaPlayer1.settings.volume = 83
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem84_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem84_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem84.Click
         AxWindowsMediaPlayer1.settings.volume = 84
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem85_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem85_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem85.Click
         AxWindowsMediaPlayer1.settings.volume = 85
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem86_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem86_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem86.Click
         AxWindowsMediaPlayer1.settings.volume = 86
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem87_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem87_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem87.Click
         AxWindowsMediaPlayer1.settings.volume = 87
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem88_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem88_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem88.Click
         AxWindowsMediaPlayer1.settings.volume = 88
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem89_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem89_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem89.Click
         AxWindowsMediaPlayer1.settings.volume = 89
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuIt90_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuIt90_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem90.Click
         AxWindowsMediaPlayer1.settings.volume = 90
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem91_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem91_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem91.Click
         AxWindowsMediaPlayer1.settings.volume = 91
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem92_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem92_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem92.Click
         AxWindowsMediaPlayer1.settings.volume = 92
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem93_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem93_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem93.Click
         AxWindowsMediaPlayer1.settings.volume = 93
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem94_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem94_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem94.Click
         AxWindowsMediaPlayer1.settings.volume = 94
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem95_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem95_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem95.Click
         AxWindowsMediaPlayer1.settings.volume = 95
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem96_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem96_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem96.Click
         AxWindowsMediaPlayer1.settings.volume = 96
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem97_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem97_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem97.Click
         AxWindowsMediaPlayer1.settings.volume = 97
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuItem98_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem98_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem98.Click
         AxWindowsMediaPlayer1.settings.volume = 98
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
@@ -351,7 +351,7 @@ Partial Public Class Form1
         PictureBox8.Hide()
     End Sub
 
-    Private Sub VolumeMuteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VolumeMuteToolStripMenuItem.Click
+    Private Sub VolumeMuteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VolumeMuteToolStripMenuItem.Click, Label1.Click
         ' The level is saved before muting because aze6 forces the volume to 0 on every tick while
         ' mute is on in fullscreen. volumemute is then the only record of the level to restore.
         volumemute = AxWindowsMediaPlayer1.settings.volume

@@ -237,6 +237,9 @@ Partial Public Class Form1
             MsgBox("vous n'est pas connecter a internet", MsgBoxStyle.Information)
         End Try
     End Sub
+    Private Sub MessageAuDéveloppeurToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MessageAuDéveloppeurToolStripMenuItem.Click
+        Form14.ShowDialog()
+    End Sub
     Private Sub AProposDuLecteurToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AProposDuLecteurToolStripMenuItem1.Click
         Form6.ShowDialog()
     End Sub

@@ -424,4 +424,8 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub TchatEnLigneToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TchatEnLigneToolStripMenuItem.Click
+        tchat.Show()
+    End Sub
+
 End Class

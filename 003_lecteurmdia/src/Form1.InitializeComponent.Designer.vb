@@ -174,6 +174,7 @@ Partial Class Form1
         Me.AideToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MisAJoursToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BugEtModifycationToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MessageAuDéveloppeurToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AProposDuLecteurToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.AxWindowsMediaPlayer1 = New AxWMPLib.AxWindowsMediaPlayer()
         Me.AxWindowsMediaPlayer2 = New AxWMPLib.AxWindowsMediaPlayer()
@@ -1116,7 +1117,7 @@ Partial Class Form1
         '
         'AideToolStripMenuItem
         '
-        Me.AideToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MisAJoursToolStripMenuItem, Me.BugEtModifycationToolStripMenuItem1, Me.AProposDuLecteurToolStripMenuItem1})
+        Me.AideToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MisAJoursToolStripMenuItem, Me.BugEtModifycationToolStripMenuItem1, Me.MessageAuDéveloppeurToolStripMenuItem, Me.AProposDuLecteurToolStripMenuItem1})
         Me.AideToolStripMenuItem.Name = "AideToolStripMenuItem"
         Me.AideToolStripMenuItem.Text = "Aide"
         '
@@ -1129,6 +1130,11 @@ Partial Class Form1
         '
         Me.BugEtModifycationToolStripMenuItem1.Name = "BugEtModifycationToolStripMenuItem1"
         Me.BugEtModifycationToolStripMenuItem1.Text = "Bug et modifycation"
+        '
+        'MessageAuDéveloppeurToolStripMenuItem
+        '
+        Me.MessageAuDéveloppeurToolStripMenuItem.Name = "MessageAuDéveloppeurToolStripMenuItem"
+        Me.MessageAuDéveloppeurToolStripMenuItem.Text = "Message au développeur"
         '
         'AProposDuLecteurToolStripMenuItem1
         '
@@ -1305,6 +1311,7 @@ Partial Class Form1
         '
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox1.FormattingEnabled = True
+        Me.ComboBox1.Items.AddRange(New Object() {"RFM", "Virgin Radio", "RMC", "Chérie", "Nostalgie France", "NRJ France", "Rire & Chansons", "France Info", "Fun Radio France", "RTL", "Ouï FM"})
         Me.ComboBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.ComboBox1.Location = New System.Drawing.Point(378, 462)
         Me.ComboBox1.Name = "ComboBox1"

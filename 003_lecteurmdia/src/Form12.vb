@@ -210,10 +210,11 @@ Public Class Form12
         If ListBox1.SelectedItem = "" Then
             MsgBox("merci de selectionnez une musique", MsgBoxStyle.Exclamation)
         Else
-            ' Form184 copies from TextBox1 & "\" & the selected song, and TextBox1 is relative to
-            ' the application data folder, so that folder is the current one while it is open.
+            ' Form184 copies from TextBox1 & "\" & the selected song, and TextBox1 ("lecteur
+            ' média\playlist\...") is relative to the folder holding the data folder (beside the exe
+            ' when portable), so that folder is the current one while it is open.
             Dim dossier As String = Directory.GetCurrentDirectory()
-            Directory.SetCurrentDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData))
+            Directory.SetCurrentDirectory(Path.GetDirectoryName(repertoire.TrimEnd("\"c, "/"c)))
             Form184.ShowDialog()
             Directory.SetCurrentDirectory(dossier)
         End If

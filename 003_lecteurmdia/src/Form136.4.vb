@@ -8,7 +8,7 @@ Imports System.IO.Compression
 Partial Public Class Form136
     Inherits System.Windows.Forms.Form
 
-    Public min As Integer
+    Public min As Integer = 10800
     Private rdm As Integer
 
 
@@ -62,8 +62,7 @@ Partial Public Class Form136
     End Sub
 
     Private Sub Timer6_Tick(sender As Object, e As EventArgs) Handles Timer6.Tick
-        ' The countdown state is read back from Label2's text, and min carries the number. If min
-        ' is still 0 when the timer starts, the first tick goes straight to this branch.
+        ' The countdown state is read back from Label2's text, and min carries the number.
         If Label2.Text = "0" Then
             Timer6.Stop()
             ' 3 * 60 * 60 = 10800 ticks before the next reminder. The timer is stopped before the
@@ -336,7 +335,7 @@ Partial Public Class Form136
         ProgressBar2.Hide()
         ProgressBar3.Hide()
         PictureBox8.Hide()
-        Dim userFolder = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\lecteur média\"
+        Dim userFolder = repertoire
         Dim settings1 = userFolder & "settings1.txt"
 
         Dim mode As Integer = 0

@@ -13,7 +13,7 @@ Partial Public Class Form136
     Inherits System.Windows.Forms.Form
 
     Private volumep As Integer
-    Private tcon As Object
+    Private tcon As Object = File.ReadAllLines(compteco)(0)
     Private volumemute As Integer
 
     Public Sub startdb()

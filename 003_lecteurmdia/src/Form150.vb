@@ -503,6 +503,7 @@ Public Class Form150
         ListBox2.Items.Clear()
         If PictureBox1.Image IsNot Nothing Then
             PictureBox1.Image.Dispose()
+            PictureBox1.Image = Nothing
         End If
 
         Form21.TopMost = True

@@ -55,6 +55,7 @@ Public Class Form181
     Private Sub Form181_Closing(sender As Object, e As CancelEventArgs) Handles MyBase.Closing
         ComboBox1.Items.Clear()
         ComboBox2.Items.Clear()
+        ListBox1.Items.Clear()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

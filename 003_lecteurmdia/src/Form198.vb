@@ -23,6 +23,8 @@ Public Class Form198
                 ' built-in image is written.
                 Me.GunaCirclePictureBox1.Image.Save(dosprofils & "/" & TextBox1.Text & "/" & "photo.png")
                 Me.GunaCirclePictureBox1.Image.Dispose()
+                ' The box must not paint the disposed picture (the message below repaints it).
+                Me.GunaCirclePictureBox1.Image = Nothing
 
                 MsgBox("le profil: " & TextBox1.Text & " a bien êtê créer", vbInformation)
                 Me.Close()

@@ -1,7 +1,7 @@
 Partial Public Class Form28
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form28_Load(sender As Object, e As EventArgs)
+    Private Sub Form28_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The first line of the theme file picks the colour scheme. Only a value equal to 2
         ' switches this window to the dark colours below; otherwise the designer colours stay as
         ' they are.
@@ -388,7 +388,7 @@ Partial Public Class Form28
             TextBox1.Text = IO.File.ReadAllText(OpenFileDialog1.FileName)
         End If
     End Sub
-    Private Sub Form28_Closed(sender As Object, e As EventArgs)
+    Private Sub Form28_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         Me.Hide()
     End Sub
     ''' <summary>

@@ -84,7 +84,7 @@ Public Class Form4
             portable = repertoire & "\portable\"
             'compte
             compte = repertoire & "\compte\"
-            ipserver = ""
+            ipserver = If(System.Configuration.ConfigurationManager.AppSettings("ipserver"), "")
             ipsite = "http://server.example:81/"
 
             compteco = compte & "compte.txt"
@@ -92,13 +92,13 @@ Public Class Form4
             localhost = compte & "localhost.txt"
             ' The paths below mix "/" and "\" and sometimes double them, e.g. "…/lecteur média
             ' backup/\configuration\"; Windows file APIs accept both.
-            settingcompte = cozip & "/setting.txt"
             date1 = compte & "date.txt"
             php = compte & "index.php"
             'discté
             dictéenligne = discté & "\en Dicté en ligne\"
             dictétemp = repertoire & "dicté temp.txt"
             cozip = compte & "\co\"
+            settingcompte = cozip & "/setting.txt"
             imgmusique = repertoire & "img.txt"
             ettt = repertoire & "éditeur de texte.txt"
             marqueurtemp = repertoire & "marqueur temps.txt"

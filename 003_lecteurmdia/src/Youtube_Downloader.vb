@@ -183,9 +183,10 @@ Public Class YouTube_Downloader
     End Sub
 
     ''' <summary>
-    ''' Resets the label, box and title set during a download.
+    ''' Resets the label, box, title and drive choice set during a download.
     ''' </summary>
     Private Sub YouTube_Downloader_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+        drive = 0
         Me.TextBox1.Clear()
         Me.Label1.Text = ""
         Me.Text = "YouTube Downloader"

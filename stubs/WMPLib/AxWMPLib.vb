@@ -65,6 +65,19 @@ Namespace AxWMPLib
             Return New IWMPMedia(bstrURL)
         End Function
 
+        ' next/previous: the item of the playlist after or before the current one, if any.
+        Friend Sub MoveInPlaylist(delta As Integer)
+            Dim i As Integer = -1
+            For n = 0 To currentPlaylist.count - 1
+                If currentPlaylist(n) Is _currentMedia Then i = n
+            Next
+            If i + delta < 0 OrElse i + delta >= currentPlaylist.count Then Return
+            _currentMedia = currentPlaylist(i + delta)
+            Ctlcontrols.currentPosition = 0
+            SetState(WMPPlayState.wmppsTransitioning)
+            SetState(WMPPlayState.wmppsPlaying)
+        End Sub
+
         Friend Sub SetState(state As WMPPlayState)
             If state = _playState Then Return
             _playState = state

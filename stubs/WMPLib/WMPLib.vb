@@ -82,6 +82,12 @@ Namespace WMPLib
             currentPosition = 0
             player.SetState(WMPPlayState.wmppsStopped)
         End Sub
+        Public Sub [next]()
+            player.MoveInPlaylist(1)
+        End Sub
+        Public Sub previous()
+            player.MoveInPlaylist(-1)
+        End Sub
         Public Sub fastForward()
             If player.playState = WMPPlayState.wmppsPlaying Then player.SetState(WMPPlayState.wmppsScanForward)
         End Sub

@@ -1,0 +1,389 @@
+Imports System.Text.RegularExpressions
+
+' 003, the online account against the stand-in server (account testeur / motdepasse1): log in
+' through the options (Form3, Form141's mailed code), the PC's registration, updates, messages.
+Public Class AccountTests
+    Const Srv As String = "/tmp/stubserver/"
+
+    ' The options window opened from the main window's menu, on its account tab.
+    Public Shared Function AccountTab(main As Form) As Form
+        Click(main, "OuvrirLesOptionToolStripMenuItem")
+        Dim f = WaitForm("Form3")
+        OnUi(f, Sub() CType(Ctl(f, "ChromeTabcontrol1"), TabControl).SelectedTab = CType(Ctl(f, "TabPage2"), TabPage))
+        Return f
+    End Function
+
+    ' The code of the newest mail to that address sent after since (the stand-in keeps each mail).
+    Public Shared Function MailCode(since As Date, address As String) As String
+        Dim code As String = Nothing
+        WaitFor(Function()
+                    For Each m In New DirectoryInfo(Srv & "mails").GetFiles().Where(Function(x) x.LastWriteTime >= since).OrderByDescending(Function(x) x.LastWriteTime)
+                        Dim text = File.ReadAllText(m.FullName)
+                        Dim found = Regex.Match(text, "LM-\d+")
+                        If text.Contains(address) AndAlso found.Success Then code = found.Value : Return True
+                    Next
+                    Return False
+                End Function, "no mail to " & address)
+        Return code
+    End Function
+
+    ' Logs in as a user does: options, account tab, name and password, then the mailed code.
+    Public Shared Sub Login(main As Form)
+        Dim since = Date.Now.AddSeconds(-1)
+        Dim f = AccountTab(main)
+        OnUi(f, Sub()
+                    Ctl(f, "TextBox7").Text = "testeur"
+                    Ctl(f, "TextBox8").Text = "motdepasse1"
+                End Sub)
+        Click(f, "Button6")
+        Answer()
+        Dim code = WaitForm("Form141")
+        Dim typed = MailCode(since, "testeur@mail.example")
+        OnUi(code, Sub() Ctl(code, "TextBox1").Text = typed)
+        Click(code, "Button1")
+        Answer()
+        Log("label21: " & OnUi(Of String)(f, Function() Ctl(f, "Label21").Text))
+        OnUi(f, Sub() f.Close())
+    End Sub
+
+    ' A file of the stand-in's seed (what the tests that change the server put back).
+    Private Shared Sub PutBack(relative As String)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "server", "data", relative), Srv & "data/" & relative, True)
+    End Sub
+
+    Private Shared Function PcFolder() As String
+        Return Srv & "data/Utilisateur/testeur/pc/" & Environment.MachineName
+    End Function
+
+    <Fact>
+    Public Sub Logging_in_mails_a_code_then_registers_this_pc_on_the_server()
+        If Directory.Exists(PcFolder()) Then Directory.Delete(PcFolder(), True)
+        Using m = NewPlayer()
+            Dim log = m.Run("lecteur média.exe", "AccountTests.LoggingIn")
+            Assert.Contains("msgbox: le code de vérification a été envoyé a l'addresse mail", log)
+            Assert.Contains("msgbox: vous êtes connecter au compte: testeur", log)
+            Assert.Contains("label21: testeur", log)
+            Assert.Contains("menus: True True", log)
+            Dim compte = Path.Combine(m.PlayerData, "compte")
+            Assert.Equal("testeur", File.ReadAllText(Path.Combine(compte, "compte.txt")).Trim())
+            Assert.Equal("1", File.ReadAllText(Path.Combine(compte, "connecter.txt")).Trim())
+            Assert.Equal("nom du pc: " & Environment.MachineName, File.ReadAllLines(PcFolder() & "/info.txt")(0))
+            Assert.True(File.Exists(PcFolder() & "/index.php"))
+        End Using
+    End Sub
+
+    Public Shared Sub LoggingIn()
+        Dim main = Player.MainWindow()
+        Login(main)
+        Threading.Thread.Sleep(3000)
+        Log("menus: " & OnUi(Of String)(main, Function() Ctl(main, "DriveToolStripMenuItem").Available & " " & Ctl(main, "TchatEnLigneToolStripMenuItem").Available))
+    End Sub
+
+    ' The files a login leaves (compte.txt, connecter.txt, passtemps.txt = the server's pass.txt).
+    Private Shared Function LoggedIn() As Machine
+        Dim m = NewPlayer()
+        m.Put("programme/lecteur média/compte/compte.txt", "testeur")
+        m.Put("programme/lecteur média/compte/connecter.txt", "1")
+        m.Put("programme/lecteur média/compte/passtemps.txt", File.ReadAllText(Srv & "data/Utilisateur/testeur/pass.txt"))
+        Return m
+    End Function
+
+    <Fact>
+    Public Sub Wrong_passwords_are_counted_and_the_third_locks_the_login()
+        Using m = NewPlayer()
+            Dim log = m.Run("lecteur média.exe", "AccountTests.WrongPasswords")
+            Assert.Contains("msgbox: le compte: personne-inconnu est introuvable ou vous n'êtes pas connecter a internet", log)
+            Assert.Contains("msgbox: mots de passe incorect" & vbLf & "msgbox: mots de passe incorect" & vbLf & "msgbox: 3 mots de passe incorect, vous pourez vous reconnecter dans 5 minutes" & vbLf & "msgbox: trop de mots de passe incorect, merci de réesayer plus tard", log)
+            Assert.Contains("passeincor: 3", log)
+            Assert.Equal("5", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "temp.txt")).Trim())
+        End Using
+    End Sub
+
+    Public Shared Sub WrongPasswords()
+        Dim f = AccountTab(Player.MainWindow())
+        OnUi(f, Sub()
+                    Ctl(f, "TextBox7").Text = "personne-inconnu"
+                    Ctl(f, "TextBox8").Text = "x"
+                End Sub)
+        Click(f, "Button6")
+        Answer()
+        OnUi(f, Sub() Ctl(f, "TextBox7").Text = "testeur")
+        For i = 1 To 4
+            OnUi(f, Sub() Ctl(f, "TextBox8").Text = "mauvais")
+            Click(f, "Button6")
+            Answer()
+        Next
+        Log("passeincor: " & OnUi(Of Integer)(f, Function() CInt(Ctl(f, "passeincor"))))
+    End Sub
+
+    <Fact>
+    Public Sub Changing_the_password_uploads_it_and_keeps_the_local_copy()
+        Dim server = Srv & "data/Utilisateur/testeur/pass.txt"
+        Dim before = File.GetLastWriteTime(server)
+        Try
+            Using m = LoggedIn()
+                ' the same password again: the account stays as the other tests know it
+                Dim log = m.Run("lecteur média.exe", "AccountTests.ChangePassword")
+                Assert.Contains("msgbox: vôtre mots de passe a bien êtê changer", log)
+                Assert.True(File.GetLastWriteTime(server) > before)
+                Assert.Equal(File.ReadAllText(server).Trim(), File.ReadAllText(Path.Combine(m.PlayerData, "compte", "passtemps.txt")).Trim())
+            End Using
+        Finally
+            PutBack("Utilisateur/testeur/pass.txt")
+        End Try
+    End Sub
+
+    Public Shared Sub ChangePassword()
+        Dim f = AccountTab(Player.MainWindow())
+        Click(f, "Button8")
+        Dim p = WaitForm("passe")
+        OnUi(p, Sub() Ctl(p, "TextBox2").Text = "motdepasse1")
+        Click(p, "Button1")
+        Answer()
+    End Sub
+
+    <Fact>
+    Public Sub The_account_pcs_are_listed_shown_and_another_one_logged_out()
+        Dim other = Srv & "data/Utilisateur/testeur/pc/autre-pc-account"
+        Directory.CreateDirectory(other)
+        File.WriteAllText(other & "/info.txt", "nom du pc: autre-pc-account" & vbCrLf & "OS: essai")
+        Try
+            Using m = LoggedIn()
+                Dim log = m.Run("lecteur média.exe", "AccountTests.Pcs")
+                Assert.Contains("pcs: autre-pc-account|" & Environment.MachineName & " (cet ordinateur)", log)
+                Assert.Contains("msgbox: nom du pc: autre-pc-account", log)
+                Assert.Contains("msgbox: imposible de deconnecter le pc actuel", log)
+                Assert.Contains("msgbox: le compte se le pc: autre-pc-account sera supprimer", log)
+                Assert.Equal("0", File.ReadAllText(other & "/co.txt").Trim())
+            End Using
+        Finally
+            Directory.Delete(other, True)
+        End Try
+    End Sub
+
+    Public Shared Sub Pcs()
+        Dim f = AccountTab(Player.MainWindow())
+        Click(f, "Button9")
+        Dim p = WaitForm("pcinfo")
+        Dim list = CType(Ctl(p, "ListBox1"), ListBox)
+        WaitFor(Function() OnUi(Of Integer)(p, Function() list.Items.Count) >= 2, "no pcs")
+        Log("pcs: " & OnUi(Of String)(p, Function() String.Join("|", list.Items.Cast(Of Object))))
+        OnUi(p, Sub() list.SelectedItem = "autre-pc-account")
+        Click(p, "InformationDuPcToolStripMenuItem")
+        Answer()
+        OnUi(p, Sub() list.SelectedItem = Environment.MachineName & " (cet ordinateur)")
+        Click(p, "DéconecterLePcToolStripMenuItem")
+        Answer()
+        OnUi(p, Sub() list.SelectedItem = "autre-pc-account")
+        Click(p, "DéconecterLePcToolStripMenuItem")
+        Answer()
+    End Sub
+
+    <Fact>
+    Public Sub A_recovery_code_lets_the_user_set_a_new_password_and_mail()
+        Dim account = Srv & "data/Utilisateur/testeur/"
+        Dim seed = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", "server", "data", "Utilisateur", "testeur") & "/"
+        Try
+            Using m = NewPlayer()
+                Dim log = m.Run("lecteur média.exe", "AccountTests.Recovery")
+                Dim codes = log.Split(CChar(vbLf)).First(Function(l) l.StartsWith("codes: ")).Substring(7).Split("|"c)
+                Assert.Contains("code de récupération 1", codes)
+                Assert.DoesNotContain("pass.txt", codes)
+                Assert.Contains("msgbox: le modification on êtê enregisterer, vous pouvez maintant vous connecter", log)
+                Assert.Equal(File.ReadAllText(seed & "pass.txt").Trim(), File.ReadAllText(account & "pass.txt").Trim())
+                Assert.NotEqual(File.ReadAllText(seed & "mail.txt").Trim(), File.ReadAllText(account & "mail.txt").Trim())
+                Assert.False(File.Exists(account & "code de récupération 1"))
+            End Using
+        Finally
+            For Each name In {"mail.txt", "pass.txt", "code de récupération 1"}
+                PutBack("Utilisateur/testeur/" & name)
+            Next
+        End Try
+    End Sub
+
+    Public Shared Sub Recovery()
+        Dim f = AccountTab(Player.MainWindow())
+        OnUi(f, Sub() Ctl(f, "TextBox7").Text = "testeur")
+        Click(f, "Button7")
+        Dim r = WaitForm("Form185")
+        Dim codes = CType(Ctl(r, "ComboBox1"), ComboBox)
+        Log("codes: " & OnUi(Of String)(r, Function() String.Join("|", codes.Items.Cast(Of Object))))
+        OnUi(r, Sub() codes.SelectedItem = "code de récupération 1")
+        WaitFor(Function() OnUi(Of Boolean)(r, Function() CType(Ctl(r, "Button1"), Button).Visible), "no code box")
+        OnUi(r, Sub() Ctl(r, "TextBox1").Text = "482913")
+        Click(r, "Button1")
+        Dim n = WaitForm("Form186")
+        OnUi(n, Sub()
+                    Ctl(n, "TextBox1").Text = "motdepasse1"
+                    Ctl(n, "TextBox2").Text = "motdepasse1"
+                    Ctl(n, "TextBox3").Text = "testeur"
+                    Ctl(n, "TextBox4").Text = "testeur"
+                End Sub)
+        Click(n, "Button1")
+        Answer(DialogResult.Yes)
+        Answer()
+    End Sub
+
+    <Fact>
+    Public Sub The_update_check_says_up_to_date_then_downloads_and_starts_the_updater()
+        Dim updater = Srv & "data/app/update.exe"
+        Try
+            Using m = NewPlayer()
+                ' the seed's update.exe is text, which Mono refuses to start: serve the real updater
+                File.Copy(Path.Combine(m.Bin, "lecteur média update.exe"), updater, True)
+                Dim log = m.Run("lecteur média.exe", "AccountTests.Update")
+                Assert.Contains("msgbox: Le lecteur est a jour version: 1.9.3", log)
+                Dim updates = Path.Combine(m.PlayerData, "mis a jours")
+                Assert.Equal(m.Programs, File.ReadAllLines(Path.Combine(updates, "appli.txt"))(0))
+                Assert.True(File.Exists(Path.Combine(updates, "mis a jours.zip")))
+                Assert.Contains("lecteur média update.exe", m.Started())
+            End Using
+        Finally
+            PutBack("player/ver.txt")
+            PutBack("app/update.exe")
+        End Try
+    End Sub
+
+    Public Shared Sub Update()
+        Dim main = Player.MainWindow()
+        For Each version In {"1.9.3", "1.9.4"}
+            File.WriteAllText(Srv & "data/player/ver.txt", version)
+            Click(main, "MisAJoursToolStripMenuItem")
+            Dim f = WaitForm("Form2")
+            Click(f, "Button1")
+            If version = "1.9.3" Then
+                ' a second box comes where the OS version holds a 7 ("windows 7")
+                Do
+                    Answer()
+                Loop While OnUi(Of Boolean)(main, Function() f.Visible)
+            End If
+        Next
+        Dim u = WaitForm("Form72")
+        Click(u, "Button1")
+        Threading.Thread.Sleep(60000) ' Form72 ends the player once the updater is started
+    End Sub
+
+    <Fact>
+    Public Sub A_message_to_the_developer_is_mailed_from_the_help_menu()
+        Dim since = Date.Now.AddSeconds(-1)
+        Using m = NewPlayer()
+            Dim log = m.Run("lecteur média.exe", "AccountTests.MessageToDeveloper")
+            Assert.Contains("msgbox: vous devait d'entrer vôtre message", log)
+            Assert.Contains("msgbox: le message a été envoyé", log)
+            Dim mail = New DirectoryInfo(Srv & "mails").GetFiles().Where(Function(x) x.LastWriteTime >= since).Select(Function(x) File.ReadAllText(x.FullName)).Single(Function(t) t.Contains("bonjour account-test"))
+            Assert.Contains("Subject: message pour le dev", mail)
+            Assert.Contains("version: officiel 1.9.3", mail)
+        End Using
+    End Sub
+
+    Public Shared Sub MessageToDeveloper()
+        Dim main = Player.MainWindow()
+        Click(main, "MessageAuDéveloppeurToolStripMenuItem")
+        Dim f = WaitForm("Form14")
+        Click(f, "Button1")
+        Answer()
+        OnUi(f, Sub() Ctl(f, "TextBox1").Text = "bonjour account-test")
+        Click(f, "Button1")
+        Answer()
+    End Sub
+
+    <Fact>
+    Public Sub A_bug_report_is_mailed_with_the_account_name_and_mail()
+        Dim since = Date.Now.AddSeconds(-1)
+        Using m = LoggedIn()
+            Dim log = m.Run("lecteur média.exe", "AccountTests.BugReport")
+            Assert.Contains("form: testeur testeur@mail.example", log)
+            Assert.Contains("msgbox: le message a été envoyé", log)
+            Dim mail = New DirectoryInfo(Srv & "mails").GetFiles().Where(Function(x) x.LastWriteTime >= since).Select(Function(x) File.ReadAllText(x.FullName)).Single(Function(t) t.Contains("panne account-test"))
+            Assert.Contains("compte lecteur média de: testeur", mail)
+            Assert.Contains("mail: testeur@mail.example", mail)
+        End Using
+    End Sub
+
+    Public Shared Sub BugReport()
+        Dim main = Player.MainWindow()
+        Click(main, "BugEtModifycationToolStripMenuItem1")
+        Dim f = WaitForm("Form18")
+        WaitFor(Function() OnUi(Of String)(f, Function() Ctl(f, "tbmail").Text) <> "", "no mail")
+        Log("form: " & OnUi(Of String)(f, Function() Ctl(f, "tbnom").Text & " " & Ctl(f, "tbmail").Text))
+        OnUi(f, Sub() Ctl(f, "tbexplication").Text = "panne account-test")
+        Click(f, "Button1")
+        Answer()
+    End Sub
+
+    <Fact>
+    Public Sub A_password_changed_elsewhere_logs_this_pc_out_and_restarts_the_player()
+        ' a file of this test in this PC's folder tells that the log-out removed the folder
+        Dim mark = PcFolder() & "/account-test.txt"
+        Directory.CreateDirectory(PcFolder())
+        File.WriteAllText(mark, "")
+        Using m = LoggedIn()
+            m.Put("programme/lecteur média/compte/passtemps.txt", "ancien mots de passe")
+            Dim log = m.Run("lecteur média.exe", "AccountTests.LoggedOut", seconds:=120)
+            Assert.Contains("menu enabled: False", log)
+            Dim compte = Path.Combine(m.PlayerData, "compte")
+            Assert.Equal("0", File.ReadAllText(Path.Combine(compte, "compte.txt")).Trim())
+            Assert.Equal("0", File.ReadAllText(Path.Combine(compte, "connecter.txt")).Trim())
+            Assert.False(File.Exists(Path.Combine(compte, "passtemps.txt")), "passtemps.txt")
+            Assert.False(File.Exists(mark), "pc folder")
+            Assert.Contains("rememarage.exe", m.Started())
+        End Using
+    End Sub
+
+    Public Shared Sub LoggedOut()
+        Dim main = Player.MainWindow()
+        Dim connecter = Path.Combine(Application.StartupPath, "lecteur média", "compte", "connecter.txt")
+        WaitFor(Function() File.ReadAllText(connecter).Trim() = "0", "still logged in", 60)
+        Threading.Thread.Sleep(500)
+        Log("menu enabled: " & OnUi(Of Boolean)(main, Function() CType(Ctl(main, "MenuStrip1"), Control).Enabled))
+        Threading.Thread.Sleep(60000) ' Timer13 restarts the player after 30 s
+    End Sub
+
+    <Fact>
+    Public Sub At_start_a_new_version_shows_the_update_balloon_whose_click_opens_the_download()
+        Dim ver = Srv & "data/app/ver.txt"
+        File.WriteAllText(ver, "1.9.4")
+        Try
+            Using m = NewPlayer()
+                Dim log = m.Run("lecteur média.exe", "AccountTests.UpdateBalloon")
+                Assert.Contains("balloon: mis a jour / une mis a jour du lecteur est disponible", log)
+                Assert.Contains("opened: Form72", log)
+            End Using
+        Finally
+            PutBack("app/ver.txt")
+        End Try
+    End Sub
+
+    Public Shared Sub UpdateBalloon()
+        Dim main = Player.MainWindow()
+        Dim icon = CType(Ctl(main, "NotifyIcon2"), NotifyIcon)
+        WaitFor(Function() OnUi(Of Boolean)(main, Function() icon.Visible), "no balloon")
+        Log("balloon: " & icon.BalloonTipTitle & " / " & icon.BalloonTipText)
+        Dim clicked = GetType(NotifyIcon).GetMethod("OnBalloonTipClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        main.BeginInvoke(New Action(Sub() clicked.Invoke(icon, {EventArgs.Empty})))
+        Log("opened: " & WaitForm("Form72").Name)
+    End Sub
+
+    <Fact>
+    Public Sub A_logged_in_start_takes_the_account_history_when_its_setting_says_so()
+        Dim setting = Srv & "data/Utilisateur/testeur/setting.txt"
+        File.WriteAllText(setting, "1" & vbCrLf & "1")
+        Try
+            Using m = LoggedIn()
+                m.Put("programme/lecteur média/historique.txt", "film local")
+                Dim log = m.Run("lecteur média.exe", "AccountTests.History")
+                Assert.Contains("history: Le voyage d'essai", log)
+                Assert.Equal("Le voyage d'essai", File.ReadAllText(Path.Combine(m.PlayerData, "historique.txt")).Trim())
+            End Using
+        Finally
+            PutBack("Utilisateur/testeur/setting.txt")
+        End Try
+    End Sub
+
+    Public Shared Sub History()
+        Dim main = Player.MainWindow()
+        Dim list = CType(Ctl(main, "ListBox1"), ListBox)
+        WaitFor(Function() OnUi(Of Boolean)(main, Function() list.Items.Contains("Le voyage d'essai")), "history not taken", 40)
+        Log("history: " & OnUi(Of String)(main, Function() String.Join("|", list.Items.Cast(Of Object))))
+    End Sub
+End Class
