@@ -82,8 +82,9 @@ Public Class Machine
                 End If
             End Using
             ' Under Mono, the start's look at the running processes (Form4) can meet one that has
-            ' just ended and fail: that start is made again, once.
-            If Not (IO.File.ReadAllText(log).StartsWith("program failed") AndAlso IO.File.ReadAllText(log).Contains("Process has exited")) Then Exit For
+            ' just ended and fail, ending the program before the scenario saw anything: that start is
+            ' made again, once.
+            If Not IO.File.ReadAllText(log).StartsWith("program ") Then Exit For
             Kill()
         Next
         Dim text = IO.File.ReadAllText(log)
