@@ -365,6 +365,31 @@ Public Class AccountTests
     End Sub
 
     <Fact>
+    Public Sub Automatic_updates_on_the_dev_channel_download_the_dev_update_at_start_through_Form162()
+        File.WriteAllText(Srv & "data/app/verdev.txt", "1")
+        Try
+            Using m = NewPlayer()
+                Dim settings = Path.Combine(m.PlayerData, "paramètres")
+                Directory.CreateDirectory(settings)
+                File.WriteAllText(Path.Combine(settings, "mis a jour automatique.txt"), "1")
+                File.WriteAllText(Path.Combine(settings, "canal.txt"), "1")
+                Dim log = m.Run("lecteur média.exe", "AccountTests.DevUpdate")
+                Assert.Contains("balloon: la mis a jour est télécharger, cliquez sur l'icône pour l'installer", log)
+                Assert.Equal(File.ReadAllBytes(Srv & "data/app/mis a jours dev.zip"), File.ReadAllBytes(Path.Combine(m.PlayerData, "mis a jours", "mis a jours.zip")))
+            End Using
+        Finally
+            PutBack("app/verdev.txt")
+        End Try
+    End Sub
+
+    Public Shared Sub DevUpdate()
+        Dim main = Player.MainWindow()
+        Dim icon = CType(Ctl(main, "NotifyIcon3"), NotifyIcon)
+        WaitFor(Function() OnUi(Of Boolean)(main, Function() icon.BalloonTipText.StartsWith("la mis")), "no balloon", 60)
+        Log("balloon: " & icon.BalloonTipText)
+    End Sub
+
+    <Fact>
     Public Sub A_logged_in_start_takes_the_account_history_when_its_setting_says_so()
         Dim setting = Srv & "data/Utilisateur/testeur/setting.txt"
         File.WriteAllText(setting, "1" & vbCrLf & "1")

@@ -274,6 +274,7 @@ Public Class OptionsTests
             log = m.Run("lecteur média.exe", "OptionsTests.PickLockedProfile")
             Assert.Contains("msgbox: mots de passe incorect", log)
             Assert.Contains("asked again: True", log)
+            Assert.Contains("opened: Form1", log)
         End Using
     End Sub
 
@@ -328,6 +329,9 @@ Public Class OptionsTests
         Click(g, "Button1")
         Answer()
         Log("asked again: " & OnUi(Of Boolean)(g, Function() g.Visible))
+        OnUi(g, Sub() Ctl(g, "TextBox1").Text = "secret")
+        Click(g, "Button1")
+        Log("opened: " & WaitForm("Form1", 30).Name)
     End Sub
 
     <Fact>

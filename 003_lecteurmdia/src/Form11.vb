@@ -572,6 +572,9 @@ Public Class Form11
     ''' created with "1".
     ''' </summary>
     Sub passe()
+        ' The update choices saved by Form3, which misajour reads.
+        canalmis = System.IO.File.ReadAllLines(fichiermisajourdev)(0)
+        testdev2 = System.IO.File.ReadAllLines(fichiermisauto)(0)
         Dim pilines() As String = System.IO.File.ReadAllLines(interface1)
         If pilines(0) = 0 Then
             Form136.Show()

@@ -218,6 +218,9 @@ Public Class Form197
         ' Stopped first so the close runs only once.
         Timer1.Stop()
         closea = 0
+        ' Mono leaves this window disabled when Form200 shows it during its ShowDialog, and a
+        ' disabled window does not close there.
+        Enabled = True
         Me.Close()
 
     End Sub

@@ -101,9 +101,6 @@ Public Class Form3
         écrire(fichiermisauto, If(CheckBox6.Checked, 1, 0))
         écrire(fichiermisajourdev, ComboBox4.SelectedIndex)
         écrire(couleur, ComboBox5.SelectedIndex)
-        ' aucun code ne relit ces deux fichiers au démarrage : la session en cours les prend ici.
-        canalmis = ComboBox4.SelectedIndex
-        testdev2 = If(CheckBox6.Checked, 1, 0)
         MsgBox("les paramètres ont êtê enregistrer, ils seront appliquer au prochain démarrage du lecteur", vbInformation)
     End Sub
 
