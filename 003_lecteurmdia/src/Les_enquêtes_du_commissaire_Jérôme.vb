@@ -1,27 +1,10 @@
-Imports System.IO
-Imports System.Net
-
 ''' <summary>
-''' E-book window (e_books): shows the book's text, read over HTTP from the player's server
-''' (ipsite followed by "livres/les_enquetes_du_commissaire_jerome.txt").
+''' E-book window of e_books (see livre).
 ''' </summary>
 Public Class Les_enquêtes_du_commissaire_Jérôme
-    Private Sub Les_enquêtes_du_commissaire_Jérôme_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim lignes As String() = File.ReadAllLines(théme)
-        If lignes(0) = 2 Then
-            Me.BackColor = Color.FromArgb(64, 64, 64)
-            TextBox1.BackColor = Color.FromArgb(64, 64, 64)
-            TextBox1.ForeColor = Color.White
-        End If
-        Try
-            Dim wc As New WebClient
-            wc.Encoding = System.Text.Encoding.UTF8
-            Dim livre As String = wc.DownloadString(ipsite & "livres/les_enquetes_du_commissaire_jerome.txt")
-            TextBox1.Text = livre.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
-            TextBox1.SelectionStart = 0
-        Catch ex As Exception
-            MsgBox("vous n'est pas connecter a internet", vbInformation)
-            Me.Close()
-        End Try
+    Inherits livre
+
+    Public Sub New()
+        MyBase.New("Les enquêtes du commissaire Jérôme")
     End Sub
 End Class
