@@ -16,11 +16,10 @@ Public Class OptionsTests
         Return WaitForm("Form3")
     End Function
 
-    ' In a scenario: the window under a modal one that closed it (Form182 closes Form177, Form22
-    ' closes Form23) stays open under Mono, which lets no disabled form close: the user closes it.
-    Private Shared Sub CloseLeftOpen(g As Form)
-        Threading.Thread.Sleep(1000)
-        If OnUi(Of Boolean)(g, Function() g.Visible) Then OnUi(g, Sub() g.Close())
+    ' In a scenario: the window under a modal one that closes it (Form182 closes Form177, Form22
+    ' closes Form23) is seen to close.
+    Private Shared Sub Closed(g As Form)
+        WaitFor(Function() g.IsDisposed OrElse Not g.Visible, g.Name & " left open")
     End Sub
 
     ' In a scenario: shows the tab of Form3 that holds the buttons to click.
@@ -169,7 +168,7 @@ Public Class OptionsTests
         Dim g = WaitForm("Form177")
         Click(g, "Button1")
         Answer()
-        CloseLeftOpen(g)
+        Closed(g)
         Log("after: " & state())
         OnUi(f, Sub() Ctl(f, "ListBox5").SelectedItem = "vieille.zip")
         Click(f, "Button31")
@@ -210,7 +209,7 @@ Public Class OptionsTests
         Log($"scheduled {at.Hour}h{at.Minute}")
         Click(g, "Button1")
         Answer()
-        CloseLeftOpen(g)
+        Closed(g)
         OnUi(f, Sub() f.Close())
         Dim folder = Path.Combine(Application.StartupPath, "lecteur média backup", "mes backup")
         WaitFor(Function() Directory.GetFiles(folder).Length = 2, "no scheduled backup", 150)
@@ -367,7 +366,7 @@ Public Class OptionsTests
         OnUi(h, Sub() h.Close())
         Threading.Thread.Sleep(500)
         Log(OnUi(Of String)(main, Function() $"history tab: {Ctl(f, "ChromeTabcontrol1").TabPages.Contains(Ctl(f, "TabPage18"))} films: {Ctl(main, "FilmStreamingToolStripMenuItem").Available} series: {Ctl(main, "SériesStreamingToolStripMenuItem").Available}"))
-        CloseLeftOpen(g)
+        Closed(g)
         OnUi(f, Sub() f.Close())
         Click(main, "HistoriqueToolStripMenuItem")
         g = WaitForm("Form24")

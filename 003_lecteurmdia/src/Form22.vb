@@ -194,6 +194,8 @@ Public Class Form22
             Form1.MusiqueStreamingToolStripMenuItem1.Visible = True
         End If
 
+        ' Under Mono a window disabled by this modal one does not close.
+        Form23.Enabled = True
         Form23.Close()
     End Sub
 
