@@ -79,6 +79,7 @@ Public Class FilmsSeriesTests
             Assert.Contains("film: Le voyage d'essai 1h32 testeur 14/07/2021", log)
             Assert.Contains("playing: http://server.example:81/Film/pages/page1/film1//Le voyage d'essai.mkv at 0 text=Le voyage d'essai film", log)
             Assert.Contains("Le voyage d'essai : ", File.ReadAllText(Path.Combine(m.PlayerData, "historique.txt")))
+            Assert.Contains("Form16 closed: True", log)
             m.Put("programme/lecteur média/Marqueur/Le voyage d'essai.txt", "00:12:30", "750")
             log = m.Run("lecteur média.exe", "FilmsSeriesTests.PlayFilm")
             Assert.Contains("marker: reprendre Le voyage d'essai à 00:12:30 ?", log)
@@ -97,10 +98,8 @@ Public Class FilmsSeriesTests
         End If
         WaitFor(Function() Not f.Visible, "Filmform stays")
         Log("playing: " & Playing())
-        ' Filmform's Form16.Close() is ignored under Mono while Filmform is modal over it (Mono
-        ' does not close a disabled form): the user closes it.
         Dim films = Application.OpenForms("Form16")
-        If films IsNot Nothing Then OnUi(films, Sub() films.Close())
+        Log("Form16 closed: " & (films Is Nothing OrElse films.IsDisposed OrElse Not films.Visible))
     End Sub
 
     ' Downloads the open film with "setting 2.txt" set to ending (and the shutdown box ticked while

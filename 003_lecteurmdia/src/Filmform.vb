@@ -451,6 +451,8 @@ Public Class Filmform
         Next
         swhistorique.Close()
         PictureBox1.Image.Dispose()
+        ' Under Mono a window disabled by this modal one does not close.
+        Form16.Enabled = True
         Form16.Close()
         Close()
     End Sub
@@ -482,6 +484,8 @@ Public Class Filmform
         Next
         swhistorique.Close()
         PictureBox1.Image.Dispose()
+        ' Under Mono a window disabled by this modal one does not close.
+        Form16.Enabled = True
         Form16.Close()
         Close()
     End Sub
