@@ -261,7 +261,7 @@ Partial Public Class Form136
         ' End stops the process without closing forms, so the tray icon is hidden first or it
         ' lingers in the notification area.
         NotifyIcon1.Visible = False
-        Process.Start("rememarage")
+        Process.Start("rememarage.exe")
         End
 
     End Sub
