@@ -200,6 +200,62 @@ Public Class DictationChatDriveTests
         Answer()
     End Sub
 
+    <Fact>
+    Public Sub Dictation_from_Form136_store_refreshes_deletes_mine_from_the_server_and_reopens()
+        Using m = LoggedIn()
+            m.Put("programme/lecteur média/paramètres/interface.txt", "0")
+            Dictees(m, "locale.mp3")
+            Dim u = Id(m.Home)
+            Dim mine = Path.Combine(Server, "Dicté", "suppr " & u & ".mp3")
+            Dim entry = Path.Combine(Server, "Utilisateur", "testeur", "Dictée", "suppr " & u & ".mp3.txt")
+            File.WriteAllText(mine, "ma voix")
+            File.WriteAllText(entry, "ftp://ftpuser@127.0.0.1:21//Dicté/suppr " & u & ".mp3" & vbCrLf)
+            Dim log As String
+            Try
+                log = m.Run("lecteur média.exe", "DictationChatDriveTests.StoreFromForm136", seconds:=150)
+                Assert.False(File.Exists(entry))
+            Finally
+                For Each f In {mine, entry, Path.Combine(Server, "Dicté", "neuve " & u & ".mp3")}
+                    File.Delete(f)
+                Next
+            End Try
+            Assert.Contains("Form21: locale.mp3 main hidden: True", log)
+            Assert.Contains("before refresh: False", log)
+            Assert.Contains("after refresh: True", log)
+            Assert.Contains("msgbox: la Dicté: suppr " & u & ".mp3.txt a bien êtê supprimer", log)
+            Assert.Contains("after delete: False Ma dictée.txt", log)
+            Assert.Contains("reopened: Dicté store - testeur", log)
+            Assert.Contains("back: Form136 True", log)
+        End Using
+    End Sub
+
+    Public Shared Sub StoreFromForm136()
+        Dim fresh = Path.Combine(Server, "Dicté", "neuve " & Id() & ".mp3")
+        Dim main = Player.MainWindow()
+        OnUi(main, Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ctl(main, "GunaPictureBox9"), {EventArgs.Empty}))
+        Dim f = WaitForm("Form21")
+        Log("Form21: " & Items(f, "ComboBox1") & " main hidden: " & OnUi(Of Boolean)(main, Function() Not main.Visible))
+        Click(f, "DictéToolStripMenuItem")
+        Dim s = WaitForm("Form150")
+        File.WriteAllText(fresh, "nouvelle")
+        Log("before refresh: " & Items(s, "ListBox1").Contains(Path.GetFileName(fresh)))
+        OnUi(s, Sub() Ctl(s, "AcctualiserToolStripMenuItem").PerformClick())
+        Log("after refresh: " & Items(s, "ListBox1").Contains(Path.GetFileName(fresh)))
+        Pick(s, "ListBox3", "suppr " & Id() & ".mp3.txt")
+        Click(s, "SupprimerLaDictéDuStoreToolStripMenuItem")
+        Answer()
+        Log("after delete: " & File.Exists(Path.Combine(Server, "Dicté", "suppr " & Id() & ".mp3")) & " " & Items(s, "ListBox3"))
+        OnUi(s, Sub() s.Close())
+        ' Under Mono the closed dialog's loop ends at its next message: a click before would meet it still modal.
+        WaitFor(Function() Not OnUi(Of Boolean)(f, Function() s.Modal), "Form150 still modal")
+        Click(f, "DictéToolStripMenuItem")
+        Dim again = WaitForm("Form150")
+        Log("reopened: " & OnUi(Of String)(again, Function() again.Text))
+        OnUi(again, Sub() again.Close())
+        OnUi(f, Sub() Ctl(f, "QuitterLaDictéeToolStripMenuItem").PerformClick())
+        Log(OnUi(Of String)(main, Function() "back: " & main.Name & " " & main.Visible))
+    End Sub
+
     ' ---- Drive ----
 
     ' Calls a handler the designer joins to a user's gesture (a double-click) on the form's thread.
@@ -348,5 +404,139 @@ Public Class DictationChatDriveTests
         Answer()
         Log("friends after: " & Items(t, "ListBox1"))
         OnUi(t, Sub() t.Close())
+    End Sub
+
+    <Fact>
+    Public Sub Chat_adds_a_friend_resets_a_conversation_and_removes_a_friend()
+        Using m = LoggedIn()
+            Dim u = Id(m.Home)
+            Dim users = Path.Combine(Server, "Utilisateur")
+            Dim amis = Path.Combine(users, "testeur", "amis")
+            Dim cible = Path.Combine(users, "cible" & u)
+            Dim vieux = Path.Combine(users, "vieux" & u)
+            Dim conv = Path.Combine(Server, "message", "conv" & u)
+            Directory.CreateDirectory(cible)
+            File.WriteAllText(Path.Combine(cible, "mail.txt"), "x")
+            For Each f In {Path.Combine(amis, "mes amis", "vieux" & u), Path.Combine(vieux, "amis", "mes amis", "testeur"), Path.Combine(conv, "vieux" & u)}
+                Directory.CreateDirectory(f)
+                File.WriteAllText(Path.Combine(f, "code.txt"), "conv" & u)
+            Next
+            File.WriteAllText(Path.Combine(conv, "message.txt"), "vieux" & u & ": coucou")
+            Dim since = Date.Now
+            Dim log As String
+            Try
+                log = m.Run("lecteur média.exe", "DictationChatDriveTests.ChatFriends", seconds:=150)
+                For Each d In {"demandes d'amis\testeur", "mes amis", "demandes d'amis en attentes"}
+                    Assert.True(Directory.Exists(Path.Combine(cible, "amis", d.Replace("\", "/"))), d)
+                Next
+                Assert.True(Directory.Exists(Path.Combine(amis, "demandes d'amis en attentes", "cible" & u)))
+                Assert.Equal("", File.ReadAllText(Path.Combine(conv, "message.txt")).Trim())
+                Assert.False(Directory.Exists(Path.Combine(amis, "mes amis", "vieux" & u)))
+                Assert.False(Directory.Exists(Path.Combine(vieux, "amis", "mes amis", "testeur")))
+                Assert.True(Directory.Exists(conv))
+            Finally
+                For Each d In {cible, vieux, conv, Path.Combine(amis, "mes amis", "vieux" & u), Path.Combine(amis, "demandes d'amis en attentes", "cible" & u)}
+                    If Directory.Exists(d) Then Directory.Delete(d, True)
+                Next
+            End Try
+            Assert.Contains("msgbox: une demmande d'amis a bien êtê envoyer a: cible" & u, log)
+            Assert.Contains("waiting: cible" & u, log)
+            Assert.Contains("conversation: vieux" & u & ": coucou", log)
+            Assert.Contains("msgbox: voulez vous vraiment reset les messages avec: vieux" & u, log)
+            Assert.Contains("msgbox: les messages avec: vieux" & u & " a bien êtê supprimer", log)
+            Assert.Contains("after reset: ''", log)
+            Assert.Contains("msgbox: voulez vous vraiment supprimer vieux" & u & " de vos amis", log)
+            Assert.Contains("msgbox: l'utitlisateur: vieux" & u & " ne plus votre amis", log)
+            Assert.Contains("friends after: copain" & vbLf, log)
+            Assert.Contains("then: 73519", log)
+            Dim sent = Mails(since)
+            Assert.Contains("contact@player.example", sent)
+            Assert.Contains("nouvelle conversaton a supprimer: conv" & u, sent)
+        End Using
+    End Sub
+
+    Public Shared Sub ChatFriends()
+        Dim u = Id()
+        Dim main = Player.MainWindow()
+        OnUi(main, Sub() Ctl(main, "TchatEnLigneToolStripMenuItem").PerformClick())
+        Dim t = WaitForm("tchat")
+        WaitFor(Function() Items(t, "ListBox1").Contains("vieux" & u), "no friends")
+        Click(t, "ToolStripMenuItem2")
+        Dim a = WaitForm("Form195")
+        Pick(a, "ComboBox1", "cible" & u)
+        Click(a, "Button1")
+        Answer()
+        Log("waiting: " & Items(t, "ListBox4"))
+        Dim talk = Function() OnUi(Of String)(t, Function() Ctl(t, "TextBox1").Text)
+        Pick(t, "ListBox1", "vieux" & u)
+        WaitFor(Function() talk().Contains("coucou"), "no conversation")
+        Log("conversation: " & talk())
+        Click(t, "ToolStripMenuItem5")
+        Answer(DialogResult.Yes)
+        Answer()
+        WaitFor(Function() Not talk().Contains("coucou"), "not reset")
+        Log("after reset: '" & talk().Trim() & "'")
+        Pick(t, "ListBox2", "vieux" & u)
+        Click(t, "ToolStripMenuItem1")
+        Answer(DialogResult.Yes)
+        Answer()
+        Answer()
+        Log("friends after: " & Items(t, "ListBox1"))
+        WaitFor(Function() talk().Contains("salut testeur"), "the conversation stays on the removed friend")
+        Log("then: " & OnUi(Of String)(t, Function() Ctl(t, "Label5").Text))
+        OnUi(t, Sub() t.Close())
+    End Sub
+
+    <Fact>
+    Public Sub Drive_uploads_from_the_list_menu_and_shares_a_file_by_mail()
+        Using m = LoggedIn()
+            Dim u = Id(m.Home)
+            Dim drive = Path.Combine(Server, "Utilisateur", "testeur", "Dirve")
+            Dim dest = Path.Combine(Server, "Utilisateur", "dest" & u)
+            Directory.CreateDirectory(Path.Combine(dest, "Dirve"))
+            ' The receiver's login archive, holding copain's address (the mail Drive5 writes to).
+            Using z = IO.Compression.ZipFile.Open(Path.Combine(dest, "co.zip"), IO.Compression.ZipArchiveMode.Create)
+                IO.Compression.ZipFileExtensions.CreateEntryFromFile(z, Path.Combine(Server, "Utilisateur", "copain", "mail.txt"), "mail.txt")
+            End Using
+            File.WriteAllText(Path.Combine(m.Home, "menu" & u & ".txt"), "partagé " & u)
+            Dim since = Date.Now
+            Dim log As String
+            Try
+                log = m.Run("lecteur média.exe", "DictationChatDriveTests.DriveShare", seconds:=150)
+                Assert.Equal("partagé " & u, File.ReadAllText(Path.Combine(drive, "menu" & u & ".txt")))
+                Assert.Equal("partagé " & u, File.ReadAllText(Path.Combine(dest, "Dirve", "(testeur) menu" & u & ".txt")))
+            Finally
+                File.Delete(Path.Combine(drive, "menu" & u & ".txt"))
+                Directory.Delete(dest, True)
+            End Try
+            Assert.Contains("msgbox: le ficher: menu" & u & ".txt a bien êtê envoyer", log)
+            Assert.Matches("listed: .*menu" & u & "\.txt", log)
+            Assert.Matches("targets: .*dest" & u, log)
+            Assert.DoesNotMatch("targets: .*testeur", log)
+            Assert.Contains("msgbox: le fichier menu" & u & ".txt a bien êtê transférer a: dest" & u, log)
+            Dim sent = Mails(since)
+            Assert.Contains("copain@mail.example", sent)
+            Assert.Contains("l'utilisateur: testeur vous a partager le fichier: menu" & u & ".txt", sent)
+        End Using
+    End Sub
+
+    Public Shared Sub DriveShare()
+        Dim u = Id()
+        Dim main = Player.MainWindow()
+        Click(main, "DriveToolStripMenuItem")
+        Dim d = WaitForm("Drive")
+        Click(d, "ImporterUnFichierToolStripMenuItem")
+        Choose(CType(Ctl(d, "OpenFileDialog1"), CommonDialog), Path.Combine(Environment.GetEnvironmentVariable("HOME"), "menu" & u & ".txt"))
+        Answer()
+        Log("listed: " & Items(d, "ListBox1"))
+        Pick(d, "ListBox1", "menu" & u & ".txt")
+        Click(d, "PartagerToolStripMenuItem")
+        Dim s = WaitForm("Drive2")
+        Log("targets: " & Items(s, "ComboBox1"))
+        Pick(s, "ComboBox1", "dest" & u)
+        Click(s, "Button1")
+        Answer()
+        WaitFor(Function() s.IsDisposed OrElse Not s.Visible, "Drive2 left open")
+        OnUi(d, Sub() d.Close())
     End Sub
 End Class

@@ -127,6 +127,8 @@ Public Class Drive5
         MsgBox("le fichier " & Drive.ListBox1.SelectedItem & " a bien êtê transférer a: " & Drive2.ComboBox1.SelectedItem, MsgBoxStyle.Information)
         Drive2.ComboBox1.Items.Clear()
         Drive2.Button1.Text = "tranférer a: "
+        ' Under Mono a window disabled by this modal one does not close.
+        Drive2.Enabled = True
         Drive2.Close()
         Me.Close()
 

@@ -187,6 +187,7 @@ Partial Public Class tchat
                 My.Computer.Network.DownloadFile(ipsite & "utilisateur/" & utilisateurnom & "/amis/mes amis/" & ListBox2.SelectedItem & "/code.txt", cozip + "/code.txt")
                 Dim ligne As String() = File.ReadAllLines(cozip + "code.txt")
                 delcoderecup = ligne(0).ToString
+                File.Delete(cozip & "code.txt")
                 delamis()
             Catch ex As Exception
                 Timer31.Start()
@@ -200,6 +201,7 @@ Partial Public Class tchat
             My.Computer.Network.DownloadFile(ipsite & "utilisateur/" & utilisateurnom & "/amis/mes amis/" & ListBox2.SelectedItem & "/code.txt", cozip + "/code.txt")
             Dim ligne As String() = File.ReadAllLines(cozip + "code.txt")
             delcoderecup = ligne(0).ToString
+            File.Delete(cozip & "code.txt")
             delamis()
         Catch ex As Exception
             Timer31.Start()
