@@ -61,6 +61,8 @@ Public Class Form178
         Form3.Button25.Text = "modifier la backup"
         Form3.Button26.Show()
         Form3.Button31.Show()
+        ' Under Mono a window disabled by this modal one does not close.
+        Form177.Enabled = True
         Form177.Close()
         Me.Close()
 
