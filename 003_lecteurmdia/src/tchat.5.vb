@@ -65,7 +65,7 @@ Partial Public Class tchat
 
     Sub addmessage2()
         Try
-            creerdossier(ipserver & "/message/" & Label5.Text)
+            dossierftp(ipserver & "/message/" & Label5.Text, WebRequestMethods.Ftp.MakeDirectory)
             addmessage3()
         Catch ex As Exception
             Timer13.Start()
@@ -74,7 +74,7 @@ Partial Public Class tchat
 
     Sub addmessage3()
         Try
-            creerdossier(ipserver & "/message/" & Label5.Text & "/" & utilisateurnom)
+            dossierftp(ipserver & "/message/" & Label5.Text & "/" & utilisateurnom, WebRequestMethods.Ftp.MakeDirectory)
             addmessage4()
         Catch ex As Exception
             Timer14.Start()
@@ -83,7 +83,7 @@ Partial Public Class tchat
 
     Sub addmessage4()
         Try
-            creerdossier(ipserver & "/message/" & Label5.Text & "/" & ListBox3.SelectedItem)
+            dossierftp(ipserver & "/message/" & Label5.Text & "/" & ListBox3.SelectedItem, WebRequestMethods.Ftp.MakeDirectory)
             addmessage5()
         Catch ex As Exception
             Timer15.Start()
@@ -101,10 +101,11 @@ Partial Public Class tchat
         End Try
     End Sub
 
-    Sub creerdossier(chemin As String)
+    ' Crée (MakeDirectory) ou supprime (RemoveDirectory) un dossier sur le serveur.
+    Sub dossierftp(chemin As String, methode As String)
         Dim request As FtpWebRequest = WebRequest.Create(chemin)
         request.Credentials = New NetworkCredential("ftpuser", passftp)
-        request.Method = WebRequestMethods.Ftp.MakeDirectory
+        request.Method = methode
         Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
         response.Close()
     End Sub
@@ -142,7 +143,7 @@ Partial Public Class tchat
     ' La demande reçue (chez l'utilisateur) puis la demande en attente (chez l'envoyeur).
     Sub refuser1()
         Try
-            supprimerdossier(ipserver & "/Utilisateur/" & utilisateurnom & "/amis/demandes d'amis/" & ListBox3.SelectedItem & "/")
+            dossierftp(ipserver & "/Utilisateur/" & utilisateurnom & "/amis/demandes d'amis/" & ListBox3.SelectedItem & "/", WebRequestMethods.Ftp.RemoveDirectory)
             refuser2()
         Catch ex As Exception
             Timer9.Start()
@@ -151,21 +152,13 @@ Partial Public Class tchat
 
     Sub refuser2()
         Try
-            supprimerdossier(ipserver & "/Utilisateur/" & ListBox3.SelectedItem & "/amis/demandes d'amis en attentes/" & utilisateurnom & "/")
+            dossierftp(ipserver & "/Utilisateur/" & ListBox3.SelectedItem & "/amis/demandes d'amis en attentes/" & utilisateurnom & "/", WebRequestMethods.Ftp.RemoveDirectory)
             MsgBox("la demande d'amis de: " & ListBox3.SelectedItem & " a bien êtê refuser", MsgBoxStyle.Information)
             ftp()
             amislist = ListBox3.Items.Count
         Catch ex As Exception
             Timer10.Start()
         End Try
-    End Sub
-
-    Sub supprimerdossier(chemin As String)
-        Dim request As FtpWebRequest = WebRequest.Create(chemin)
-        request.Method = WebRequestMethods.Ftp.RemoveDirectory
-        request.Credentials = New NetworkCredential("ftpuser", passftp)
-        Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
-        response.Close()
     End Sub
 
     Private Sub Timer9_Tick(sender As Object, e As EventArgs) Handles Timer9.Tick
