@@ -79,15 +79,6 @@ Public Class AccountTests
         Log("menus: " & OnUi(Of String)(main, Function() Ctl(main, "DriveToolStripMenuItem").Available & " " & Ctl(main, "TchatEnLigneToolStripMenuItem").Available))
     End Sub
 
-    ' The files a login leaves (compte.txt, connecter.txt, passtemps.txt = the server's pass.txt).
-    Private Shared Function LoggedIn() As Machine
-        Dim m = NewPlayer()
-        m.Put("programme/lecteur média/compte/compte.txt", "testeur")
-        m.Put("programme/lecteur média/compte/connecter.txt", "1")
-        m.Put("programme/lecteur média/compte/passtemps.txt", File.ReadAllText(Srv & "data/Utilisateur/testeur/pass.txt"))
-        Return m
-    End Function
-
     <Fact>
     Public Sub Wrong_passwords_are_counted_and_the_third_locks_the_login()
         Using m = NewPlayer()
@@ -270,7 +261,7 @@ Public Class AccountTests
             Dim log = m.Run("lecteur média.exe", "AccountTests.MessageToDeveloper")
             Assert.Contains("msgbox: vous devait d'entrer vôtre message", log)
             Assert.Contains("msgbox: le message a été envoyé", log)
-            Dim mail = New DirectoryInfo(Srv & "mails").GetFiles().Where(Function(x) x.LastWriteTime >= since).Select(Function(x) File.ReadAllText(x.FullName)).Single(Function(t) t.Contains("bonjour account-test"))
+            Dim mail = Mails(since).Single(Function(t) t.Contains("bonjour account-test"))
             Assert.Contains("Subject: message pour le dev", mail)
             Assert.Contains("version: officiel 1.9.3", mail)
         End Using
@@ -294,7 +285,7 @@ Public Class AccountTests
             Dim log = m.Run("lecteur média.exe", "AccountTests.BugReport")
             Assert.Contains("form: testeur testeur@mail.example", log)
             Assert.Contains("msgbox: le message a été envoyé", log)
-            Dim mail = New DirectoryInfo(Srv & "mails").GetFiles().Where(Function(x) x.LastWriteTime >= since).Select(Function(x) File.ReadAllText(x.FullName)).Single(Function(t) t.Contains("panne account-test"))
+            Dim mail = Mails(since).Single(Function(t) t.Contains("panne account-test"))
             Assert.Contains("compte lecteur média de: testeur", mail)
             Assert.Contains("mail: testeur@mail.example", mail)
         End Using

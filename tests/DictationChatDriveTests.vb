@@ -9,21 +9,6 @@ Public Class DictationChatDriveTests
         Return home.Substring(home.Length - 6)
     End Function
 
-    Private Shared Function NewUser() As Machine
-        Return NewPlayer()
-    End Function
-
-    ' The player with the files a login leaves (Form3.co7): the account name, connected, its pass.
-    Private Shared Function LoggedIn() As Machine
-        Dim m = NewUser()
-        Dim compte = Path.Combine(m.PlayerData, "compte")
-        Directory.CreateDirectory(compte)
-        File.WriteAllText(Path.Combine(compte, "compte.txt"), "testeur" & vbCrLf)
-        File.WriteAllText(Path.Combine(compte, "connecter.txt"), "1" & vbCrLf)
-        File.Copy(Path.Combine(Server, "Utilisateur", "testeur", "pass.txt"), Path.Combine(compte, "passtemps.txt"))
-        Return m
-    End Function
-
     Private Shared Function Dictees(m As Machine, ParamArray names As String()) As String
         Dim folder = Path.Combine(m.PlayerData, "dictée")
         Directory.CreateDirectory(folder)
@@ -41,17 +26,11 @@ Public Class DictationChatDriveTests
         OnUi(f, Sub() CType(Ctl(f, name), Object).SelectedItem = item)
     End Sub
 
-    ' The mails the stand-in kept since the test began, as text.
-    Private Shared Function Mails(since As Date) As String
-        If Not Directory.Exists("/tmp/stubserver/mails") Then Return ""
-        Return String.Join(vbLf, New DirectoryInfo("/tmp/stubserver/mails").GetFiles().Where(Function(f) f.LastWriteTime >= since).Select(Function(f) File.ReadAllText(f.FullName)))
-    End Function
-
     ' ---- dictation ----
 
     <Fact>
     Public Sub Dictation_window_lists_plays_and_deletes_the_local_dictations()
-        Using m = NewUser()
+        Using m = NewPlayer()
             Dim folder = Dictees(m, "une.mp3", "deux.mp3")
             Dim log = m.Run("lecteur média.exe", "DictationChatDriveTests.LocalDictation")
             Assert.Contains("list: deux.mp3,une.mp3", log.Replace("une.mp3,deux.mp3", "deux.mp3,une.mp3"))
@@ -87,7 +66,7 @@ Public Class DictationChatDriveTests
 
     <Fact>
     Public Sub Dictation_store_offline_downloads_plays_and_deletes_a_dictation()
-        Using m = NewUser()
+        Using m = NewPlayer()
             Dim folder = Dictees(m, "locale.mp3")
             Dim log = m.Run("lecteur média.exe", "DictationChatDriveTests.StoreOffline")
             Assert.Matches("store: .*La dictée du chat.txt", log)
@@ -175,7 +154,7 @@ Public Class DictationChatDriveTests
             Assert.Contains("msgbox: merci d'expliquez le signalement", log)
             Assert.Contains("title: signalez: La dictée du chat.txt", log)
             Assert.Contains("msgbox: Le signalement a êtê transmis au staff", log)
-            Dim sent = Mails(since)
+            Dim sent = String.Join(vbLf, Mails(since))
             Assert.Contains("contact@player.example", sent)
             Assert.Contains("faute " & Id(m.Home), sent)
             Assert.Contains("signaler par: testeur", sent)
@@ -449,7 +428,7 @@ Public Class DictationChatDriveTests
             Assert.Contains("msgbox: l'utitlisateur: vieux" & u & " ne plus votre amis", log)
             Assert.Contains("friends after: copain" & vbLf, log)
             Assert.Contains("then: 73519", log)
-            Dim sent = Mails(since)
+            Dim sent = String.Join(vbLf, Mails(since))
             Assert.Contains("contact@player.example", sent)
             Assert.Contains("nouvelle conversaton a supprimer: conv" & u, sent)
         End Using
@@ -514,7 +493,7 @@ Public Class DictationChatDriveTests
             Assert.Matches("targets: .*dest" & u, log)
             Assert.DoesNotMatch("targets: .*testeur", log)
             Assert.Contains("msgbox: le fichier menu" & u & ".txt a bien êtê transférer a: dest" & u, log)
-            Dim sent = Mails(since)
+            Dim sent = String.Join(vbLf, Mails(since))
             Assert.Contains("copain@mail.example", sent)
             Assert.Contains("l'utilisateur: testeur vous a partager le fichier: menu" & u & ".txt", sent)
         End Using

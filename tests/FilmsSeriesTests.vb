@@ -328,7 +328,7 @@ Public Class FilmsSeriesTests
             Environment.SetEnvironmentVariable("SERIE_DEMANDEE", name)
             Dim log = m.Run("lecteur média.exe", "FilmsSeriesTests.AskSerie")
             Assert.Contains("msgbox: le message a été envoyé", log)
-            Dim mail = Directory.GetFiles("/tmp/stubserver/mails").Select(Function(x) File.ReadAllText(x)).Single(Function(x) x.Contains(name))
+            Dim mail = Mails().Single(Function(x) x.Contains(name))
             Assert.Contains("Série à ajouter", mail)
             Assert.Contains("contact@videohub.example", mail)
             Assert.Contains("prénom: Alice", mail)

@@ -236,11 +236,9 @@ Public Class MiniPlayerMusicTests
 
     <Fact>
     Public Sub Music_streaming_publishes_a_song_of_the_account_then_deletes_it_from_its_uploads()
-        Using m = NewPlayer()
+        Using m = LoggedIn()
             Dim name = "Essai " & Guid.NewGuid().ToString("N").Substring(0, 8)
             m.Put(name & ".mp3", "chanson publiée")
-            m.Put("programme/lecteur média/compte/connecter.txt", "1")
-            m.Put("programme/lecteur média/compte/compte.txt", "testeur")
             m.Put("name.txt", name)
             Dim log = m.Run("lecteur média.exe", "MiniPlayerMusicTests.MusicPublish")
             Dim song = "/tmp/stubserver/data/Musique/Autre/" & name & "/"
@@ -379,10 +377,8 @@ Public Class MiniPlayerMusicTests
 
     <Fact>
     Public Sub Music_uploads_refuse_a_taken_name_and_a_delete_without_choice_and_the_playlist_window_needs_a_playlist()
-        Using m = NewPlayer()
+        Using m = LoggedIn()
             m.Put("Chanson d'essai.mp3", "autre chanson")
-            m.Put("programme/lecteur média/compte/connecter.txt", "1")
-            m.Put("programme/lecteur média/compte/compte.txt", "testeur")
             Dim seed = "/tmp/stubserver/data/Musique/Autre/Chanson d'essai/Chanson d'essai.mp3"
             Dim before = File.ReadAllBytes(seed)
             Dim log = m.Run("lecteur média.exe", "MiniPlayerMusicTests.MusicRules")

@@ -73,11 +73,9 @@ Public Class MiscTests
     ' told to save to a folder, must not send the next one to the Drive too.
     <Fact>
     Public Sub Youtube_logged_in_uploads_to_the_Drive_then_refuses_a_file_already_in_the_folder()
-        Using m = NewPlayer()
+        Using m = LoggedIn()
             Dim drive = "/tmp/stubserver/data/Utilisateur/testeur/Dirve/clip youtube.mp4"
             File.Delete(drive)
-            m.Put("programme/lecteur média/compte/connecter.txt", "1")
-            m.Put("programme/lecteur média/compte/compte.txt", "testeur")
             Dim there = m.Put("vidéos/clip youtube.mp4", "déjà là")
             Try
                 Dim log = m.Run("lecteur média.exe", "MiscTests.YoutubeDrive")

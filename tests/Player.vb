@@ -14,6 +14,22 @@ Public Module Player
         Return m
     End Function
 
+    ' The player with the files a login to the stand-in's account testeur leaves (Form3.co7):
+    ' compte.txt, connecter.txt = 1, passtemps.txt = the server's pass.txt.
+    Public Function LoggedIn() As Machine
+        Dim m = NewPlayer()
+        m.Put("programme/lecteur média/compte/compte.txt", "testeur")
+        m.Put("programme/lecteur média/compte/connecter.txt", "1")
+        m.Put("programme/lecteur média/compte/passtemps.txt", File.ReadAllText("/tmp/stubserver/data/Utilisateur/testeur/pass.txt"))
+        Return m
+    End Function
+
+    ' The mails the stand-in server kept since that time, as text.
+    Public Function Mails(Optional since As Date = Nothing) As IEnumerable(Of String)
+        If Not Directory.Exists("/tmp/stubserver/mails") Then Return {}
+        Return New DirectoryInfo("/tmp/stubserver/mails").GetFiles().Where(Function(f) f.LastWriteTime >= since).Select(Function(f) File.ReadAllText(f.FullName)).ToArray()
+    End Function
+
     ' In a scenario: the main window (Form1, or Form136 as interface.txt says) once it is open.
     Public Function MainWindow() As Form
         Dim main As Form = Nothing

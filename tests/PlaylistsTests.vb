@@ -8,16 +8,11 @@ Public Class PlaylistsTests
     ' to the account testeur when asked (the files a login leaves, as Form3.co7 writes them;
     ' passtemps.txt is the server's pass.txt, which Form1 compares).
     Private Shared Function WithPlaylist(Optional account As Boolean = False) As Machine
-        Dim m = NewPlayer()
+        Dim m = If(account, LoggedIn(), NewPlayer())
         Directory.CreateDirectory(Path.Combine(m.PlayerData, "playlist", "Autre"))
         For Each song In {"un.mp3", "deux.mp3"}
             m.Put(Path.Combine("programme", "lecteur média", "playlist", "Ma liste", song), "son")
         Next
-        If account Then
-            m.Put("programme/lecteur média/compte/compte.txt", "testeur")
-            m.Put("programme/lecteur média/compte/connecter.txt", "1")
-            m.Put("programme/lecteur média/compte/passtemps.txt", File.ReadAllText(Server & "Utilisateur/testeur/pass.txt"))
-        End If
         Return m
     End Function
 
@@ -389,7 +384,7 @@ Public Class PlaylistsTests
             Dim log = m.Run("lecteur média.exe", "PlaylistsTests.Report")
             Assert.Contains("msgbox: merci d'expliquez le signalement", log)
             Assert.Contains("msgbox: Le signalement a êtê transmis au staff", log)
-            Dim mail = Directory.GetFiles("/tmp/stubserver/mails").Select(Function(x) File.ReadAllText(x)).Single(Function(x) x.Contains(Unique(m.Home)))
+            Dim mail = Mails().Single(Function(x) x.Contains(Unique(m.Home)))
             Assert.Contains("contact@player.example", mail)
             Assert.Contains("La playlist: Sélection youtube", mail)
             Assert.Contains("catégorie: youtube", mail)
