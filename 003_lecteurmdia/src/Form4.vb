@@ -200,7 +200,7 @@ Public Class Form4
         ' "lecteur".
         Dim monappexécutable = System.AppDomain.CurrentDomain.FriendlyName.Replace(".exe", "")
 
-        Dim doublon = From com In Process.GetProcesses Where com.ProcessName = monappexécutable Select com
+        Dim doublon = Process.GetProcessesByName(monappexécutable)
         ' This process is itself in the list, so more than one match means another copy is
         ' running.
         If doublon.Count > 1 Then
