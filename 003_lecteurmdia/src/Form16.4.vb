@@ -80,6 +80,10 @@ Partial Public Class Form16
             PictureBox7.Image.Dispose()
             PictureBox8.Image.Dispose()
         End If
+        ' Disposed thumbnails are cleared, or the boxes paint them when the window opens again.
+        For Each box In {PictureBox1, PictureBox2, PictureBox3, PictureBox4, PictureBox5, PictureBox6, PictureBox7, PictureBox8}
+            box.Image = Nothing
+        Next
         ' Runs after the images are disposed; a still-locked thumbnail file would make File.Delete
         ' throw.
         For Each fichier As String In Directory.GetFiles(dostempfilm)
@@ -90,6 +94,8 @@ Partial Public Class Form16
             File.Delete(strPath)
         Next fichier
         ListBox2.Items.Clear()
+        ' Load fills the local list again when the window opens next.
+        ListBox1.Items.Clear()
         pages = 1
         pagesacctuel = 1
         ' The button shows the current page number, so it is reset together with the counters.

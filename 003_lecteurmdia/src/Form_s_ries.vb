@@ -415,6 +415,10 @@ Public Class séries
             PictureBox7.Image.Dispose()
             PictureBox8.Image.Dispose()
         End If
+        ' Disposed thumbnails are cleared, or the boxes paint them when the window opens again.
+        For Each box In {PictureBox1, PictureBox2, PictureBox3, PictureBox4, PictureBox5, PictureBox6, PictureBox7, PictureBox8}
+            box.Image = Nothing
+        Next
 
         ' Every file in the temp folder is deleted, whatever its name. This only succeeds once the
         ' images loaded from those files have been disposed above.
