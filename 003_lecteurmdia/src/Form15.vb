@@ -17,8 +17,9 @@ Public Class Form15
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' currentPosition is in seconds, as the 10 min .. 1 h items of Form1 set it.
-        Form1.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = NumericUpDown1.Value * 3600 + NumericUpDown2.Value * 60 + NumericUpDown3.Value
+        ' currentPosition is in seconds, as the 10 min .. 1 h items of Form1 set it. The boxes' Text
+        ' is read: under Mono their Value does not take what was typed until it is validated.
+        Form1.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = Val(NumericUpDown1.Text) * 3600 + Val(NumericUpDown2.Text) * 60 + Val(NumericUpDown3.Text)
         Me.Close()
     End Sub
 

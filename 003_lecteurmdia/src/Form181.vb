@@ -59,7 +59,7 @@ Public Class Form181
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        For Each Files As String In Directory.GetFiles(dossérie & "/" & ComboBox1.SelectedItem & "/" & ComboBox2.SelectedItem & "/")
+        For Each Files As String In Directory.GetFiles(dossérie & "/" & ComboBox1.SelectedItem & "/" & ComboBox2.SelectedItem & "/").OrderBy(Function(f) f, StringComparer.OrdinalIgnoreCase)
 
             Dim map1 As New IO.FileInfo(Files)
             ListBox1.Items.Add(map1.Name)

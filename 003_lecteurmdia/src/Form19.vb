@@ -16,10 +16,11 @@ Public Class Form19
     End Sub
 
     ''' <summary>
-    ''' currentPosition est en secondes: 1 h 2 min 3 s donne 3723.
+    ''' currentPosition est en secondes: 1 h 2 min 3 s donne 3723. Le texte des cases est lu: sous
+    ''' Mono leur Value ne prend ce qui est tapé qu'une fois validé.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Form8.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = NumericUpDown1.Value * 3600 + NumericUpDown2.Value * 60 + NumericUpDown3.Value
+        Form8.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = Val(NumericUpDown1.Text) * 3600 + Val(NumericUpDown2.Text) * 60 + Val(NumericUpDown3.Text)
         Close()
     End Sub
 End Class

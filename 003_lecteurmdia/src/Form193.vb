@@ -506,8 +506,11 @@ Public Class Form193
 
         MsgBox("la playlist: " & playlistnom & " a bien êtê mis en ligne", MsgBoxStyle.Information)
 
+        ' Under Mono a window disabled by this modal one does not close.
+        Form191.Enabled = True
         Form191.Close()
 
+        Form192.Enabled = True
         Form192.Close()
 
         ' This is cleared only after the archive path and the message have used it.

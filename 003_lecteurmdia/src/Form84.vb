@@ -4,6 +4,9 @@
 ''' </summary>
 Public Class Form84
     Private Sub Form84_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Form4 (TopMost) opens this window in its Load and is shown only after it, above this one:
+        ' it is hidden as soon as it is shown, so that this window can be clicked.
+        AddHandler Form4.Shown, Sub() Form4.Hide()
         Try
             Dim theme() As String = IO.File.ReadAllLines(théme)
             If theme(0) = 2 Then

@@ -111,7 +111,7 @@ Public Class Form186
         algo.Key = Key
         algo.IV = Key
         Dim chiffreur1 As System.Security.Cryptography.ICryptoTransform = algo.CreateEncryptor()
-        Dim mail2 As Byte() = chiffreur.TransformFinalBlock(mail1, 0, mail1.Length)
+        Dim mail2 As Byte() = chiffreur1.TransformFinalBlock(mail1, 0, mail1.Length)
         Dim mailchif1 As String = Convert.ToBase64String(mail2)
         ' svg et envoyer sur le serveur
         Dim cheminf As String = cozip & "pass.txt"

@@ -47,7 +47,7 @@ Public Class ouvrirplaylist
         End If
     End Sub
     Sub ouvrirfr()
-        Dim encon As New StreamWriter(Variable.historique)
+        Dim encon As StreamWriter
         Form12.ListBox1.Items.Clear()
 
         Form12.TextBox1.Text = "lecteur média\playlist\" & ComboBox1.SelectedItem
@@ -70,7 +70,10 @@ Public Class ouvrirplaylist
             Form1.ListBox1.Items.Add(fichier.Name & " : " & Today & " : " & TimeOfDay)
 
 
+            ' The history file mirrors Form1's list, rewritten after each song is added.
+            encon = New StreamWriter(Variable.historique)
             For Each chose In Form1.ListBox1.Items
+                encon.WriteLine(chose)
             Next
             encon.Close()
 
@@ -102,7 +105,7 @@ Public Class ouvrirplaylist
 
     End Sub
     Sub ouvrirnfr()
-        Dim encon As New StreamWriter(Variable.historique)
+        Dim encon As StreamWriter
         Form12.ListBox1.Items.Clear()
 
 
@@ -123,7 +126,10 @@ Public Class ouvrirplaylist
             Form12.Text = "playlist: " & Form12.AxWindowsMediaPlayer1.currentMedia.name
 
             Form1.ListBox1.Items.Add(fichier.Name & " : " & Today & " : " & TimeOfDay)
+            ' The history file mirrors Form1's list, rewritten after each song is added.
+            encon = New StreamWriter(Variable.historique)
             For Each chose In Form1.ListBox1.Items
+                encon.WriteLine(chose)
             Next
             encon.Close()
 
