@@ -170,6 +170,13 @@ Public Class AccountTests
         Answer()
     End Sub
 
+    ' A mail.txt as the player writes it: DES (key and IV "CHANGEME"), in Base64.
+    Private Shared Function Decrypted(file As String) As String
+        Dim des As New Security.Cryptography.DESCryptoServiceProvider() With {.Key = Text.Encoding.UTF8.GetBytes("CHANGEME"), .IV = Text.Encoding.UTF8.GetBytes("CHANGEME")}
+        Dim data = Convert.FromBase64String(IO.File.ReadAllText(file).Trim())
+        Return Text.Encoding.UTF8.GetString(des.CreateDecryptor().TransformFinalBlock(data, 0, data.Length))
+    End Function
+
     <Fact>
     Public Sub A_recovery_code_lets_the_user_set_a_new_password_and_mail()
         Dim account = Srv & "data/Utilisateur/testeur/"
@@ -182,7 +189,7 @@ Public Class AccountTests
                 Assert.DoesNotContain("pass.txt", codes)
                 Assert.Contains("msgbox: le modification on êtê enregisterer, vous pouvez maintant vous connecter", log)
                 Assert.Equal(File.ReadAllText(seed & "pass.txt").Trim(), File.ReadAllText(account & "pass.txt").Trim())
-                Assert.NotEqual(File.ReadAllText(seed & "mail.txt").Trim(), File.ReadAllText(account & "mail.txt").Trim())
+                Assert.Equal("testeur@gmail.com", Decrypted(account & "mail.txt"))
                 Assert.False(File.Exists(account & "code de récupération 1"))
             End Using
         Finally
@@ -209,6 +216,8 @@ Public Class AccountTests
                     Ctl(n, "TextBox2").Text = "motdepasse1"
                     Ctl(n, "TextBox3").Text = "testeur"
                     Ctl(n, "TextBox4").Text = "testeur"
+                    Ctl(n, "ComboBox1").SelectedItem = "@gmail.com"
+                    Ctl(n, "ComboBox2").SelectedItem = "@gmail.com"
                 End Sub)
         Click(n, "Button1")
         Answer(DialogResult.Yes)
@@ -317,8 +326,55 @@ Public Class AccountTests
             Assert.Equal("0", File.ReadAllText(Path.Combine(compte, "connecter.txt")).Trim())
             Assert.False(File.Exists(Path.Combine(compte, "passtemps.txt")), "passtemps.txt")
             Assert.False(File.Exists(mark), "pc folder")
-            Assert.Contains("rememarage.exe", m.Started())
+            m.WaitForWindow("lecteur média")
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Logging_out_from_the_options_restarts_the_player()
+        Using m = LoggedIn()
+            Dim log = m.Run("lecteur média.exe", "AccountTests.LogOut", seconds:=120)
+            Assert.Contains("msgbox: voulez vous vous déconnecter du compte: testeur ?", log)
+            Assert.Equal("0", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "connecter.txt")).Trim())
+            Assert.False(Directory.Exists(PcFolder()), "pc folder")
+            m.WaitForWindow("lecteur média")
+        End Using
+    End Sub
+
+    ' Form136 (interface.txt 0) finds in the account's archive (co.zip) that this PC was signed
+    ' out (its <pc>.txt holds 1): it logs out and restarts through its Timer13.
+    <Fact>
+    Public Sub Form136_signed_out_from_another_pc_logs_out_and_restarts_the_player()
+        Using archive = IO.Compression.ZipFile.Open(Srv & "data/Utilisateur/testeur/co.zip", IO.Compression.ZipArchiveMode.Update)
+            Using w As New StreamWriter(archive.CreateEntry(Environment.MachineName & ".txt").Open())
+                w.WriteLine("1")
+            End Using
+        End Using
+        Try
+            Using m = LoggedIn()
+                m.Put("programme/lecteur média/paramètres/interface.txt", "0")
+                m.Run("lecteur média.exe", "AccountTests.SignedOut", seconds:=120)
+                Assert.Equal("0", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "connecter.txt")).Trim())
+                m.WaitForWindow("lecteur média")
+            End Using
+        Finally
+            PutBack("Utilisateur/testeur/co.zip")
+        End Try
+    End Sub
+
+    Public Shared Sub LogOut()
+        Dim main = Player.MainWindow()
+        WaitFor(Function() Directory.Exists(PcFolder()), "this pc is not registered", 60)
+        Dim f = AccountTab(main)
+        Click(f, "Button10")
+        Answer(DialogResult.Yes)
+        Threading.Thread.Sleep(60000) ' Timer13 restarts the player after 30 s
+    End Sub
+
+    Public Shared Sub SignedOut()
+        Player.MainWindow()
+        WaitFor(Function() File.ReadAllText(Path.Combine(Application.StartupPath, "lecteur média", "compte", "connecter.txt")).Trim() = "0", "still logged in", 60)
+        Threading.Thread.Sleep(30000) ' Timer13 restarts the player after 10 s
     End Sub
 
     Public Shared Sub LoggedOut()

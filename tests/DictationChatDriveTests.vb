@@ -419,6 +419,7 @@ Public Class DictationChatDriveTests
                 Next
             End Try
             Assert.Contains("msgbox: une demmande d'amis a bien êtê envoyer a: cible" & u, log)
+            Assert.Contains("menu fits: True", log)
             Assert.Contains("waiting: cible" & u, log)
             Assert.Contains("conversation: vieux" & u & ": coucou", log)
             Assert.Contains("msgbox: voulez vous vraiment reset les messages avec: vieux" & u, log)
@@ -440,6 +441,7 @@ Public Class DictationChatDriveTests
         OnUi(main, Sub() Ctl(main, "TchatEnLigneToolStripMenuItem").PerformClick())
         Dim t = WaitForm("tchat")
         WaitFor(Function() Items(t, "ListBox1").Contains("vieux" & u), "no friends")
+        Log("menu fits: " & OnUi(Of Boolean)(t, Function() CType(Ctl(t, "MenuStrip1"), MenuStrip).Items.Cast(Of ToolStripItem).All(Function(i) i.Visible AndAlso i.Bounds.Right <= t.ClientSize.Width)))
         Click(t, "ToolStripMenuItem2")
         Dim a = WaitForm("Form195")
         Pick(a, "ComboBox1", "cible" & u)

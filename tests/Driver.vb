@@ -117,6 +117,11 @@ Module Driver
         Log("chose: " & file)
     End Sub
 
+    ' Types into a NumericUpDown as a user does: into its text box, not through its Value.
+    Public Sub Type(box As Control, text As String)
+        box.Controls.OfType(Of TextBox)().First().Text = text
+    End Sub
+
     Public Sub WaitFor(condition As Func(Of Boolean), what As String, Optional seconds As Integer = 30)
         Dim until = Date.Now.AddSeconds(seconds)
         Do Until condition()

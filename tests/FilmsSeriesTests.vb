@@ -21,6 +21,16 @@ Public Class FilmsSeriesTests
         Return WaitForm("Form16")
     End Function
 
+    ' Opens the window, closes it and opens it again in the same session.
+    Private Shared Function Reopened(open As Func(Of Form)) As Form
+        Dim f = open()
+        OnUi(f, Sub() f.Close())
+        WaitFor(Function() Not OnUi(Of Boolean)(Application.OpenForms("Form1"), Function() f.Modal), f.Name & " still modal")
+        f = open()
+        Log("reopened: " & f.Name)
+        Return f
+    End Function
+
     Private Shared Sub LogPage(f As Form, Optional what As String = "")
         Log(what & OnUi(Of String)(f, Function() f.Text & " next=" & Ctl(f, "Button4").Enabled & " previous=" & Ctl(f, "Button5").Enabled & " button=" & Ctl(f, "Button3").Text & " poster=" & Ctl(f, "PictureBox1").Visible))
     End Sub
@@ -59,7 +69,7 @@ Public Class FilmsSeriesTests
     End Sub
     ' The film of page 1 opened from its poster: Filmform, shown modally by Form16.
     Private Shared Function OpenFilm() As Form
-        Dim f = OpenFilms()
+        Dim f = Reopened(AddressOf OpenFilms)
         Tap(f, "PictureBox1")
         Return WaitForm("Film")
     End Function
@@ -69,13 +79,11 @@ Public Class FilmsSeriesTests
         Return OnUi(Of String)(main, Function() CObj(Ctl(main, "AxWindowsMediaPlayer1")).URL & " at " & CObj(Ctl(main, "AxWindowsMediaPlayer1")).Ctlcontrols.currentPosition & " text=" & Ctl(main, "TextBox1").Text)
     End Function
 
-    ' Form16 and séries dispose their posters when they close; Mono's PictureBox then fails to
-    ' show them again in the same session (it reads the old image before Load replaces it), so
-    ' each opening of these windows below is a new start of the player.
     <Fact>
     Public Sub A_film_plays_in_the_main_window_then_resumes_from_its_bookmark()
         Using m = NewPlayer()
             Dim log = m.Run("lecteur média.exe", "FilmsSeriesTests.PlayFilm")
+            Assert.Contains("reopened: Form16", log)
             Assert.Contains("film: Le voyage d'essai 1h32 testeur 14/07/2021", log)
             Assert.Contains("playing: http://server.example:81/Film/pages/page1/film1//Le voyage d'essai.mkv at 0 text=Le voyage d'essai film", log)
             Assert.Contains("Le voyage d'essai : ", File.ReadAllText(Path.Combine(m.PlayerData, "historique.txt")))
@@ -213,7 +221,7 @@ Public Class FilmsSeriesTests
     End Function
 
     Private Shared Function OpenSerie() As Form
-        Tap(OpenSeries(), "PictureBox1")
+        Tap(Reopened(AddressOf OpenSeries), "PictureBox1")
         Dim f = WaitForm("formséries")
         Log("serie: " & OnUi(Of String)(f, Function() Ctl(f, "Label2").Text & " seasons=" & Items(f, "ComboBox1") & " episodes=" & Items(f, "ComboBox2")))
         Return f
@@ -237,6 +245,7 @@ Public Class FilmsSeriesTests
             Environment.SetEnvironmentVariable("EPISODE", "Épisode 2")
             Dim log = m.Run("lecteur média.exe", "FilmsSeriesTests.PlaySerie")
             Environment.SetEnvironmentVariable("EPISODE", Nothing)
+            Assert.Contains("reopened: séries", log)
             Assert.Contains("one: http://server.example:81//Série/pages/page1/Série1//saison/Saison 1/Épisode 2/La série d'essai Saison 1 Épisode 2.m4v at 0 text=La série d'essai série", log)
             log = m.Run("lecteur média.exe", "FilmsSeriesTests.PlaySerie")
             Assert.Contains("series: Séries streaming 1/1 poster=True", log)
@@ -290,13 +299,16 @@ Public Class FilmsSeriesTests
     <Fact>
     Public Sub Offline_series_play_from_the_series_window_and_from_the_menu_without_internet()
         Using m = NewPlayer()
-            m.Put("programme/lecteur média/Séries/La série d'essai/Saison 1/La série d'essai Saison 1 Épisode 1.m4v", "vidéo")
-            m.Put("programme/lecteur média/Séries/La série d'essai/Saison 1/La série d'essai Saison 1 Épisode 2.m4v", "vidéo")
+            ' Five episodes: the file system lists them in an order of its own, not by name.
+            Dim episodes = Enumerable.Range(1, 5).Select(Function(i) "La série d'essai Saison 1 Épisode " & i).ToArray()
+            For Each episode In episodes
+                m.Put("programme/lecteur média/Séries/La série d'essai/Saison 1/" & episode & ".m4v", "vidéo")
+            Next
             Dim log = m.Run("lecteur média.exe", "FilmsSeriesTests.OfflineSeries")
             Assert.Contains("offline 1: La série d'essai seasons=Saison 1 button=Lire: La série d'essai Saison 1", log)
-            Assert.Contains("queue 1: La série d'essai Saison 1 Épisode 1|La série d'essai Saison 1 Épisode 2 buttons=TrueTrue", log)
+            Assert.Contains("queue 1: " & String.Join("|", episodes) & " buttons=TrueTrue", log)
             Assert.Contains("msgbox: vous n'est pas connecter a internet !!!" & vbLf & "msgbox: voulez-vous ouvrir les séries hors connection ?" & vbLf & "offline 2: La série d'essai", log)
-            Assert.Contains("queue 2: La série d'essai Saison 1 Épisode 1|La série d'essai Saison 1 Épisode 2 buttons=TrueTrue", log)
+            Assert.Contains("queue 2: " & String.Join("|", episodes) & " buttons=TrueTrue", log)
         End Using
     End Sub
 

@@ -63,9 +63,9 @@ Public Class MiniPlayerMusicTests
         Click(f, "AllerÀToolStripMenuItem")
         Dim dlg = WaitForm("Form19")
         OnUi(dlg, Sub()
-                       Ctl(dlg, "NumericUpDown1").Value = 1
-                       Ctl(dlg, "NumericUpDown2").Value = 2
-                       Ctl(dlg, "NumericUpDown3").Value = 3
+                       Type(Ctl(dlg, "NumericUpDown1"), "1")
+                       Type(Ctl(dlg, "NumericUpDown2"), "2")
+                       Type(Ctl(dlg, "NumericUpDown3"), "3")
                        Ctl(dlg, "Button1").PerformClick()
                    End Sub)
         Log("went to: " & OnUi(Of Double)(f, Function() wmp.Ctlcontrols.currentPosition))
@@ -140,6 +140,7 @@ Public Class MiniPlayerMusicTests
         Dim f = OpenFromMain("LançerLeMiniLecteurToolStripMenuItem", "Form8")
         Click(f, "OuvrirUneMusiqueToolStripMenuItem")
         Choose(CType(Ctl(f, "OpenFileDialog1"), CommonDialog), Home("essai.mp3"))
+        WaitFor(Function() OnUi(Of Integer)(f, Function() CInt(Ctl(f, "AxWindowsMediaPlayer1").playState)) = 3, "not playing")
         Click(f, "AjoutterAuFavorisToolStripMenuItem")
         Dim add = WaitForm("Form90")
         Click(add, "Button1")

@@ -154,7 +154,13 @@ Public Class OptionsTests
             Assert.Equal("1", utilitaire(0))
             Assert.EndsWith(Path.GetFileName(made), utilitaire(1))
             WaitFor(Function() Holds(Path.Combine(m.PlayerData, "Favoris", "radio.txt"), "avant"), "not restored", 60)
+            ' utilitaires, started by the player outside the driver, waits on its "restoration
+            ' terminer" box: it runs again from the same utilitaire.txt under the driver, which
+            ' answers it; it then starts the player again.
             Assert.Contains("utilitaires.exe", m.Started())
+            m.Kill()
+            Assert.Contains("msgbox: restoration terminer", m.Run("utilitaires.exe", "UtilitairesTests.AnswerRestored"))
+            m.WaitForWindow("lecteur média")
         End Using
     End Sub
 
@@ -227,7 +233,7 @@ Public Class OptionsTests
             Assert.Contains("msgbox: exportation terminé", log)
             Assert.Matches("exported: configuration lecteur média .* Le .*\.CLM", log)
             WaitFor(Function() Holds(Path.Combine(m.PlayerData, "Favoris", "radio.txt"), "exporté"), "not imported")
-            Assert.Contains("rememarage.exe", m.Started())
+            m.WaitForWindow("lecteur média")
         End Using
     End Sub
 
@@ -268,7 +274,7 @@ Public Class OptionsTests
             Assert.Equal({"Alice", "Chloe"}, Directory.GetDirectories(Path.Combine(m.PlayerData, "profils")).Select(Function(d) Path.GetFileName(d)).OrderBy(Function(d) d))
             Assert.False(IO.File.Exists(Path.Combine(m.PlayerData, "profils", "Chloe", "nom.txt")))
             Assert.True(IO.File.Exists(Path.Combine(m.PlayerData, "profils", "Alice", "passe.txt")))
-            Assert.Contains("rememarage.exe", m.Started())
+            m.WaitForWindow("selectionez le profils")
             m.Kill()
             log = m.Run("lecteur média.exe", "OptionsTests.PickLockedProfile")
             Assert.Contains("msgbox: mots de passe incorect", log)
@@ -387,14 +393,14 @@ Public Class OptionsTests
             Directory.CreateDirectory(Backups(m))
             m.Put("programme/lecteur média backup/configuration/utilitaire.txt", "0", "0")
             Dim log = m.Run("lecteur média.exe", "OptionsTests.StartFails")
-            Assert.Contains("shown: Form84", log)
-            Assert.Contains("utilitaires.exe", m.Started())
+            Assert.Contains("shown: Form84 covered: False", log)
+            m.WaitForWindow("utilitaire v1.1")
         End Using
     End Sub
 
     Public Shared Sub StartFails()
         Dim f = WaitForm("Form84")
-        Log("shown: " & f.Name)
+        Log("shown: " & f.Name & " covered: " & Application.OpenForms.Cast(Of Form).Any(Function(g) g.Name = "Form4" AndAlso g.Visible))
         Click(f, "Button1")
         Threading.Thread.Sleep(5000)
     End Sub

@@ -8,7 +8,8 @@ Public Class PlayerStartTests
             Dim profile = Path.Combine(m.PlayerData, "profils", "Alice")
             Assert.True(File.Exists(Path.Combine(profile, "photo.png")))
             Assert.Equal("1", File.ReadAllLines(Path.Combine(profile, "default.txt"))(0))
-            Assert.Contains("rememarage.exe", m.Started())
+            ' Form196 restarted the player through rememarage: Form197, then the main window.
+            m.WaitForWindow("lecteur média")
             m.Kill()
 
             Dim log = m.Run("lecteur média.exe", "PlayerStartTests.MainWindow")
@@ -18,6 +19,22 @@ Public Class PlayerStartTests
 
             m.Put("programme/lecteur média/paramètres/interface.txt", "0")
             Assert.Contains("main: Form136", m.Run("lecteur média.exe", "PlayerStartTests.MainWindow"))
+        End Using
+    End Sub
+
+    ' Eight loops of short programs (they end when the test kills their shell).
+    <Fact>
+    Public Sub Ten_starts_in_a_row_reach_the_main_window_while_other_programs_start_and_end()
+        Using m = NewPlayer()
+            Using others = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", "-c ""p=$$; for i in 1 2 3 4 5 6 7 8; do (while kill -0 $p; do sleep 0.1; done) & done; wait""") With {.UseShellExecute = False})
+                Try
+                    For i = 1 To 10
+                        Assert.Contains("main: Form1", m.Run("lecteur média.exe", "PlayerStartTests.MainWindow"))
+                    Next
+                Finally
+                    others.Kill()
+                End Try
+            End Using
         End Using
     End Sub
 

@@ -65,28 +65,23 @@ Public Class Machine
     Public Function Run(program As String, scenario As String, Optional args As String = "", Optional seconds As Integer = 90) As String
         program = Path.Combine(Programs, program)
         Dim log = Path.Combine(Home, "test.log")
-        For attempt = 1 To 2
-            IO.File.WriteAllText(log, "")
-            Dim info As New ProcessStartInfo("mono", $"""{Path.Combine(Path.GetDirectoryName(program), "tests.exe")}"" {scenario} ""{program}"" {args}")
-            info.UseShellExecute = False
-            info.EnvironmentVariables("HOME") = Home
-            info.EnvironmentVariables("MONO_IOMAP") = "all"
-            info.EnvironmentVariables("LD_PRELOAD") = Path.Combine(Bin, "iomap.so")
-            info.EnvironmentVariables("TEST_LOG") = log
-            info.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
-            info.EnvironmentVariables.Remove("XDG_DATA_HOME")
-            Using p = Process.Start(info)
-                If Not p.WaitForExit(seconds * 1000) Then
-                    p.Kill()
-                    Assert.Fail("timed out: " & IO.File.ReadAllText(log))
-                End If
-            End Using
-            ' Under Mono, the start's look at the running processes (Form4) can meet one that has
-            ' just ended and fail, ending the program before the scenario saw anything: that start is
-            ' made again, once.
-            If Not IO.File.ReadAllText(log).StartsWith("program ") Then Exit For
-            Kill()
-        Next
+        IO.File.WriteAllText(log, "")
+        Dim info As New ProcessStartInfo("mono", $"""{Path.Combine(Path.GetDirectoryName(program), "tests.exe")}"" {scenario} ""{program}"" {args}")
+        info.UseShellExecute = False
+        info.EnvironmentVariables("HOME") = Home
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        info.EnvironmentVariables("LD_PRELOAD") = Path.Combine(Bin, "iomap.so")
+        info.EnvironmentVariables("TEST_LOG") = log
+        info.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
+        info.EnvironmentVariables.Remove("XDG_DATA_HOME")
+        ' A user starts a program from its folder (./run does so too).
+        info.WorkingDirectory = Path.GetDirectoryName(program)
+        Using p = Process.Start(info)
+            If Not p.WaitForExit(seconds * 1000) Then
+                p.Kill()
+                Assert.Fail("timed out: " & IO.File.ReadAllText(log))
+            End If
+        End Using
         Dim text = IO.File.ReadAllText(log)
         If text.Contains("FAIL:") Then Assert.Fail(text)
         Return text
@@ -115,6 +110,36 @@ Public Class Machine
             End Try
         Next
         Return String.Join(vbLf, found)
+    End Function
+
+    ' Waits until a program that the one under test started outside the driver (the player
+    ' restarted through rememarage, the utilities) shows a window of that title on the display:
+    ' "lecteur média" is the player's main window (Form1 or Form136), "profil" its first start.
+    Public Sub WaitForWindow(title As String, Optional seconds As Integer = 90)
+        Dim until = Date.Now.AddSeconds(seconds)
+        Do Until Shown().Contains(title)
+            If Date.Now > until Then Assert.Fail($"no window ""{title}""; running: {Started()}")
+            Threading.Thread.Sleep(500)
+        Loop
+    End Sub
+
+    ' The titles of the windows shown on the display (xwininfo, from x11-utils).
+    Private Shared Function Shown() As List(Of String)
+        Dim titles As New List(Of String)
+        For Each line In Xwininfo("-root -children").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim parts = line.Trim().Split(""""c)
+            If parts.Length > 2 AndAlso Xwininfo("-id " & parts(0).Trim()).Contains("IsViewable") Then titles.Add(parts(1))
+        Next
+        Return titles
+    End Function
+
+    Private Shared Function Xwininfo(args As String) As String
+        Dim info As New ProcessStartInfo("xwininfo", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Using p = Process.Start(info)
+            Dim text = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text
+        End Using
     End Function
 
     ' Ends the processes still running on this machine.

@@ -1,18 +1,20 @@
-Imports Microsoft.Win32
-
 ' 004, "désinstallateur lecteur média.exe": each choice removes what it names, then the copy it
 ' leaves on the Desktop removes the install folder.
 Public Class UninstallerTests
 
+    ' The install that ./run makes (the README's: programs, shortcuts, registry keys), with the
+    ' user's data and backups.
     Private Shared Function Installed(m As Machine) As String
-        Dim install = m.Install("programme", "désinstallateur lecteur média.exe", "Guna.UI.dll")
-        File.WriteAllText(Path.Combine(install, "lecteur média.exe"), "lecteur")
-        Directory.CreateDirectory(Path.Combine(install, "fr"))
-        m.Put(".local/share/applications/lecteur média/lecteur média.lnk", "menu")
-        m.Put("Desktop/lecteur média.lnk", "raccourci")
+        Dim run As New Diagnostics.ProcessStartInfo("bash", """" & Path.Combine(m.Bin, "..", "run") & """") With {.UseShellExecute = False}
+        run.EnvironmentVariables("HOME") = m.Home
+        run.EnvironmentVariables.Remove("XDG_DATA_HOME")
+        Using p = Diagnostics.Process.Start(run)
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+        End Using
         m.Put(".config/lecteur média/théme.txt", "2")
         m.Put(".config/lecteur média backup/mes backup/backup.zip", "backup")
-        Return install
+        Return Path.Combine(m.Home, "lecteurmedia")
     End Function
 
     ' Runs the choice, then waits for the Desktop copy to remove the install folder.
@@ -58,13 +60,6 @@ Public Class UninstallerTests
         End Using
     End Sub
 
-    ' What the installer leaves in the registry.
-    Private Shared Function Form2WithKeys() As Object
-        Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\uninstall\lecteur média").SetValue("DisplayName", "lecteur média")
-        Registry.ClassesRoot.CreateSubKey("*\shell\Lire avec Lecteur média\command").SetValue("", "lecteur média.exe %1")
-        Return WaitForm("Form2")
-    End Function
-
     Private Shared Sub Confirm(f As Object, index As Integer)
         OnUi(f, Sub() Ctl(f, "ComboBox1").SelectedIndex = index)
         Log("button: " & OnUi(Of String)(f, Function() Ctl(f, "GunaAdvenceButton1").Text))
@@ -74,14 +69,14 @@ Public Class UninstallerTests
     End Sub
 
     Public Shared Sub ChooseProgram()
-        Confirm(Form2WithKeys(), 0)
+        Confirm(WaitForm("Form2"), 0)
     End Sub
 
     Public Shared Sub ChooseData()
-        Confirm(Form2WithKeys(), 1)
+        Confirm(WaitForm("Form2"), 1)
     End Sub
 
     Public Shared Sub ChooseBackups()
-        Confirm(Form2WithKeys(), 2)
+        Confirm(WaitForm("Form2"), 2)
     End Sub
 End Class

@@ -3,25 +3,48 @@ Imports System.IO.Compression
 ' 002, utilitaires.exe: the restore, reset and backup jobs, each run from the program's start.
 Public Class UtilitairesTests
 
-    ' The player's data as the player leaves it, a backup in "mes backup" and utilitaire.txt.
+    ' The player (portable, profile Alice) with its data as it leaves it beside it, a backup of
+    ' it in "mes backup" and utilitaire.txt: the utilities run from its folder.
     Private Shared Function NewUser(utilitaire As String, Optional theme As String = "1") As Machine
-        Dim m As New Machine()
-        m.Put(".config/lecteur média/théme.txt", theme)
-        m.Put(".config/lecteur média/historique.txt", "ancien")
-        Directory.CreateDirectory(Path.Combine(m.Data, "paramètres", "widgets"))
+        Dim m = NewPlayer()
+        m.Put("programme/lecteur média/théme.txt", theme)
+        m.Put("programme/lecteur média/historique.txt", "ancien")
+        Directory.CreateDirectory(Path.Combine(m.PlayerData, "paramètres", "widgets"))
         Dim source = Path.Combine(m.Home, "source")
+        CopyFolder(Path.Combine(m.PlayerData, "profils"), Path.Combine(source, "profils"))
+        File.Copy(Path.Combine(m.PlayerData, "start page.txt"), Path.Combine(source, "start page.txt"))
         Directory.CreateDirectory(Path.Combine(source, "Favoris"))
         File.WriteAllText(Path.Combine(source, "théme.txt"), "2")
         File.WriteAllText(Path.Combine(source, "Favoris", "radio.txt"), "sauvegardé")
-        Directory.CreateDirectory(Path.Combine(m.Config, "lecteur média backup", "mes backup"))
-        ZipFile.CreateFromDirectory(source, Path.Combine(m.Config, "lecteur média backup", "mes backup", "backup 1.zip"))
-        m.Put(".config/lecteur média backup/configuration/utilitaire.txt", utilitaire.Split("|"c))
+        Directory.CreateDirectory(MesBackup(m))
+        ZipFile.CreateFromDirectory(source, Path.Combine(MesBackup(m), "backup 1.zip"))
+        m.Put("programme/lecteur média backup/configuration/utilitaire.txt", utilitaire.Split("|"c))
         Return m
     End Function
 
-    Private Shared Sub AssertRestored(m As Machine, log As String)
-        Assert.Equal("sauvegardé", File.ReadAllText(Path.Combine(m.Data, "Favoris", "radio.txt")))
-        Assert.False(File.Exists(Path.Combine(m.Data, "historique.txt")))
+    Private Shared Function MesBackup(m As Machine) As String
+        Return Path.Combine(m.Programs, "lecteur média backup", "mes backup")
+    End Function
+
+    Private Shared Function Utilitaire(m As Machine) As String
+        Return Path.Combine(m.Programs, "lecteur média backup", "configuration", "utilitaire.txt")
+    End Function
+
+    Private Shared Sub CopyFolder(from As String, target As String)
+        Directory.CreateDirectory(target)
+        For Each file In Directory.GetFiles(from)
+            IO.File.Copy(file, Path.Combine(target, Path.GetFileName(file)))
+        Next
+        For Each folder In Directory.GetDirectories(from)
+            CopyFolder(folder, Path.Combine(target, Path.GetFileName(folder)))
+        Next
+    End Sub
+
+    ' The backup is in the data folder, and the player came back to its main window.
+    Private Shared Sub AssertRestored(m As Machine)
+        Assert.Equal("sauvegardé", File.ReadAllText(Path.Combine(m.PlayerData, "Favoris", "radio.txt")))
+        Assert.False(File.Exists(Path.Combine(m.PlayerData, "historique.txt")))
+        m.WaitForWindow("lecteur média")
     End Sub
 
     <Fact>
@@ -42,12 +65,11 @@ Public Class UtilitairesTests
     <Fact>
     Public Sub Utilitaire_txt_1_restores_the_backup_it_names_and_restarts_the_player()
         Using m = NewUser("1|")
-            m.Put(".config/lecteur média backup/configuration/utilitaire.txt", "1", Path.Combine(m.Config, "lecteur média backup", "mes backup", "backup 1.zip"))
+            File.WriteAllLines(Utilitaire(m), {"1", Path.Combine(MesBackup(m), "backup 1.zip")})
             Dim log = m.Run("utilitaires.exe", "UtilitairesTests.AnswerRestored")
-            AssertRestored(m, log)
             Assert.Contains("msgbox: restoration terminer", log)
-            Assert.Equal({"0", "0"}, File.ReadAllLines(Path.Combine(m.Config, "lecteur média backup", "configuration", "utilitaire.txt")))
-            Assert.Contains("rememarage.exe", m.Started())
+            Assert.Equal({"0", "0"}, File.ReadAllLines(Utilitaire(m)))
+            AssertRestored(m)
         End Using
     End Sub
 
@@ -57,52 +79,62 @@ Public Class UtilitairesTests
     End Sub
 
     <Fact>
-    Public Sub Utilitaire_txt_2_puts_back_the_previous_version()
+    Public Sub Utilitaire_txt_2_puts_back_the_previous_version_and_restarts_it()
         Using m = NewUser("2|0")
+            ' The player installed in its folder (appli.txt) with its own data: the programs and a
+            ' version.txt that the previous version (the zip) holds too, with another text.
             Dim install = Path.Combine(m.Home, "install")
+            CopyFolder(m.Programs, install)
+            File.WriteAllText(Path.Combine(install, "version.txt"), "nouvelle")
             Directory.CreateDirectory(Path.Combine(install, "plugins"))
-            File.WriteAllText(Path.Combine(install, "lecteur média.exe"), "nouvelle")
             File.WriteAllText(Path.Combine(install, "plugins", "garde.txt"), "garde")
-            m.Put(".config/lecteur média/mis a jours/appli.txt", install)
+            m.Put("programme/lecteur média/mis a jours/appli.txt", install)
             Dim old = Path.Combine(m.Home, "old")
             Directory.CreateDirectory(old)
-            File.WriteAllText(Path.Combine(old, "lecteur média.exe"), "ancienne")
-            Directory.CreateDirectory(Path.Combine(m.Data, "mis a jours", "version présédante"))
-            ZipFile.CreateFromDirectory(old, Path.Combine(m.Data, "mis a jours", "version présédante", "version présédante.zip"))
+            For Each file In Directory.GetFiles(m.Programs)
+                IO.File.Copy(file, Path.Combine(old, Path.GetFileName(file)))
+            Next
+            File.WriteAllText(Path.Combine(old, "version.txt"), "ancienne")
+            Dim zip = Path.Combine(m.PlayerData, "mis a jours", "version présédante", "version présédante.zip")
+            Directory.CreateDirectory(Path.GetDirectoryName(zip))
+            ZipFile.CreateFromDirectory(old, zip)
             Dim log = m.Run("utilitaires.exe", "UtilitairesTests.AnswerRestored")
-                Assert.Contains("msgbox: restoration terminer", log)
-            Assert.Equal("ancienne", File.ReadAllText(Path.Combine(install, "lecteur média.exe")))
+            Assert.Contains("msgbox: restoration terminer", log)
+            Assert.Equal("ancienne", File.ReadAllText(Path.Combine(install, "version.txt")))
             Assert.True(File.Exists(Path.Combine(install, "plugins", "garde.txt")))
-            Assert.False(File.Exists(Path.Combine(m.Data, "mis a jours", "version présédante", "version présédante.zip")))
+            Assert.False(File.Exists(zip))
+            m.WaitForWindow("lecteur média")
         End Using
     End Sub
 
     <Fact>
-    Public Sub Button1_imports_a_configuration_zip()
+    Public Sub Button1_imports_a_configuration_zip_then_starts_the_player()
         Using m = NewUser("0|0")
             Dim log = m.Run("utilitaires.exe", "UtilitairesTests.ImportConfiguration")
-            AssertRestored(m, log)
             Assert.Contains("msgbox: importation ternminez", log)
+            AssertRestored(m)
         End Using
     End Sub
 
     Public Shared Sub ImportConfiguration()
         Dim f As Object = WaitForm("Form1")
-        OnUi(f, Sub() Ctl(f, "OpenFileDialog1").FileName = Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".config", "lecteur média backup", "mes backup", "backup 1.zip"))
+        OnUi(f, Sub() Ctl(f, "OpenFileDialog1").FileName = Path.Combine(Application.StartupPath, "lecteur média backup", "mes backup", "backup 1.zip"))
         Click(f, "Button1")
         Answer()
         Answer(DialogResult.Yes)
         Choose(Ctl(f, "OpenFileDialog1"), Ctl(f, "OpenFileDialog1").FileName)
         Answer()
-        Answer(DialogResult.No)
+        Answer(DialogResult.Yes)
     End Sub
 
     <Fact>
-    Public Sub Button2_resets_all_data_after_two_confirmations()
+    Public Sub Button2_resets_all_data_after_two_confirmations_then_the_player_starts_anew()
         Using m = NewUser("0|0")
             Dim log = m.Run("utilitaires.exe", "UtilitairesTests.Reset")
             Assert.Contains("msgbox: réinisialisation terminé", log)
-            Assert.Empty(Directory.GetFileSystemEntries(m.Data))
+            Assert.False(Directory.Exists(Path.Combine(m.PlayerData, "profils")))
+            ' With no profile left, the player starts as on its first start (Form196).
+            m.WaitForWindow("profil")
         End Using
     End Sub
 
@@ -112,16 +144,16 @@ Public Class UtilitairesTests
         Answer()
         Answer(DialogResult.Yes)
         Answer()
-        Answer(DialogResult.No)
+        Answer(DialogResult.Yes)
     End Sub
 
     <Fact>
     Public Sub Form5_restores_the_backup_picked_and_refuses_with_none()
         Using m = NewUser("0|0")
             Dim log = m.Run("utilitaires.exe", "UtilitairesTests.RestorePicked")
-            AssertRestored(m, log)
             Assert.Contains("msgbox: merci de selectionner une backup", log)
             Assert.Contains("msgbox: restoration terminer", log)
+            AssertRestored(m)
         End Using
     End Sub
 
@@ -136,16 +168,15 @@ Public Class UtilitairesTests
         Answer()
         Answer(DialogResult.Yes)
         Answer()
-        Answer(DialogResult.No)
-        OnUi(f5, Sub() f5.Close())
+        Answer(DialogResult.Yes)
     End Sub
 
     <Fact>
     Public Sub Button3_and_Button5_start_the_player_through_rememarage()
         For Each button In {"Button3", "Button5"}
             Using m = NewUser("0|0")
-                Dim log = m.Run("utilitaires.exe", "UtilitairesTests.Click" & button)
-                        Assert.Contains("rememarage.exe", m.Started())
+                m.Run("utilitaires.exe", "UtilitairesTests.Click" & button)
+                m.WaitForWindow("lecteur média")
             End Using
         Next
     End Sub
