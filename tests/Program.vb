@@ -117,20 +117,19 @@ Public Class Machine
     ' "lecteur média" is the player's main window (Form1 or Form136), "profil" its first start.
     Public Sub WaitForWindow(title As String, Optional seconds As Integer = 90)
         Dim until = Date.Now.AddSeconds(seconds)
-        Do Until Shown().Contains(title)
+        Do Until Shown(title)
             If Date.Now > until Then Assert.Fail($"no window ""{title}""; running: {Started()}")
             Threading.Thread.Sleep(500)
         Loop
     End Sub
 
-    ' The titles of the windows shown on the display (xwininfo, from x11-utils).
-    Private Shared Function Shown() As List(Of String)
-        Dim titles As New List(Of String)
+    ' Whether a window of that title is shown on the display (xwininfo, from x11-utils).
+    Private Shared Function Shown(title As String) As Boolean
         For Each line In Xwininfo("-root -children").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Dim parts = line.Trim().Split(""""c)
-            If parts.Length > 2 AndAlso Xwininfo("-id " & parts(0).Trim()).Contains("IsViewable") Then titles.Add(parts(1))
+            If parts.Length > 2 AndAlso parts(1) = title AndAlso Xwininfo("-id " & parts(0).Trim()).Contains("IsViewable") Then Return True
         Next
-        Return titles
+        Return False
     End Function
 
     Private Shared Function Xwininfo(args As String) As String

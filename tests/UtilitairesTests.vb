@@ -11,7 +11,7 @@ Public Class UtilitairesTests
         m.Put("programme/lecteur média/historique.txt", "ancien")
         Directory.CreateDirectory(Path.Combine(m.PlayerData, "paramètres", "widgets"))
         Dim source = Path.Combine(m.Home, "source")
-        CopyFolder(Path.Combine(m.PlayerData, "profils"), Path.Combine(source, "profils"))
+        FileIO.FileSystem.CopyDirectory(Path.Combine(m.PlayerData, "profils"), Path.Combine(source, "profils"))
         File.Copy(Path.Combine(m.PlayerData, "start page.txt"), Path.Combine(source, "start page.txt"))
         Directory.CreateDirectory(Path.Combine(source, "Favoris"))
         File.WriteAllText(Path.Combine(source, "théme.txt"), "2")
@@ -29,16 +29,6 @@ Public Class UtilitairesTests
     Private Shared Function Utilitaire(m As Machine) As String
         Return Path.Combine(m.Programs, "lecteur média backup", "configuration", "utilitaire.txt")
     End Function
-
-    Private Shared Sub CopyFolder(from As String, target As String)
-        Directory.CreateDirectory(target)
-        For Each file In Directory.GetFiles(from)
-            IO.File.Copy(file, Path.Combine(target, Path.GetFileName(file)))
-        Next
-        For Each folder In Directory.GetDirectories(from)
-            CopyFolder(folder, Path.Combine(target, Path.GetFileName(folder)))
-        Next
-    End Sub
 
     ' The backup is in the data folder, and the player came back to its main window.
     Private Shared Sub AssertRestored(m As Machine)
@@ -84,7 +74,7 @@ Public Class UtilitairesTests
             ' The player installed in its folder (appli.txt) with its own data: the programs and a
             ' version.txt that the previous version (the zip) holds too, with another text.
             Dim install = Path.Combine(m.Home, "install")
-            CopyFolder(m.Programs, install)
+            FileIO.FileSystem.CopyDirectory(m.Programs, install)
             File.WriteAllText(Path.Combine(install, "version.txt"), "nouvelle")
             Directory.CreateDirectory(Path.Combine(install, "plugins"))
             File.WriteAllText(Path.Combine(install, "plugins", "garde.txt"), "garde")
@@ -132,7 +122,7 @@ Public Class UtilitairesTests
         Using m = NewUser("0|0")
             Dim log = m.Run("utilitaires.exe", "UtilitairesTests.Reset")
             Assert.Contains("msgbox: réinisialisation terminé", log)
-            Assert.False(Directory.Exists(Path.Combine(m.PlayerData, "profils")))
+            Assert.Contains("entries after the reset: 0", log)
             ' With no profile left, the player starts as on its first start (Form196).
             m.WaitForWindow("profil")
         End Using
@@ -144,6 +134,7 @@ Public Class UtilitairesTests
         Answer()
         Answer(DialogResult.Yes)
         Answer()
+        Log("entries after the reset: " & Directory.GetFileSystemEntries(Path.Combine(Application.StartupPath, "lecteur média")).Length)
         Answer(DialogResult.Yes)
     End Sub
 
