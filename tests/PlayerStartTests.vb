@@ -22,6 +22,23 @@ Public Class PlayerStartTests
         End Using
     End Sub
 
+    ' Both started as ./run starts them: the second shows its message box, and ends once it is
+    ' answered, while the first stays.
+    <Fact>
+    Public Sub A_second_start_while_the_player_runs_is_refused_and_the_first_stays()
+        Using m = NewPlayer()
+            Using first = m.Start("lecteur média.exe")
+                Dim main = m.WaitForWindow("lecteur média")
+                Using second = m.Start("lecteur média.exe")
+                    Machine.Press(m.WaitForWindow("lecteur média", 30, {main}), "Return")
+                    Assert.True(second.WaitForExit(20000), "the second copy did not end")
+                End Using
+                Assert.False(first.HasExited)
+                Assert.Equal({main}, Machine.Shown("lecteur média"))
+            End Using
+        End Using
+    End Sub
+
     ' Eight loops of short programs (they end when the test kills their shell).
     <Fact>
     Public Sub Ten_starts_in_a_row_reach_the_main_window_while_other_programs_start_and_end()

@@ -60,22 +60,18 @@ Public Class Machine
     End Property
 
     ' Runs program (a path, or a name in Programs) with the scenario "Class.Method" through the
-    ' tests.exe beside it; returns its log, failing when the scenario failed or the program did
+    ' driver beside it; returns its log, failing when the scenario failed or the program did
     ' not end.
     Public Function Run(program As String, scenario As String, Optional args As String = "", Optional seconds As Integer = 90) As String
         program = Path.Combine(Programs, program)
         Dim log = Path.Combine(Home, "test.log")
         IO.File.WriteAllText(log, "")
-        Dim info As New ProcessStartInfo("mono", $"""{Path.Combine(Path.GetDirectoryName(program), "tests.exe")}"" {scenario} ""{program}"" {args}")
-        info.UseShellExecute = False
-        info.EnvironmentVariables("HOME") = Home
-        info.EnvironmentVariables("MONO_IOMAP") = "all"
-        info.EnvironmentVariables("LD_PRELOAD") = Path.Combine(Bin, "iomap.so")
+        ' The driver beside the program, under a name of its own: the player refuses to start
+        ' beside a process that runs a program of its name, and xunit runs tests.exe.
+        Dim driver = Path.Combine(Path.GetDirectoryName(program), "driver.exe")
+        IO.File.Copy(Path.Combine(Bin, "tests.exe"), driver, True)
+        Dim info = Mono($"""{driver}"" {scenario} ""{program}"" {args}", Path.GetDirectoryName(program))
         info.EnvironmentVariables("TEST_LOG") = log
-        info.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
-        info.EnvironmentVariables.Remove("XDG_DATA_HOME")
-        ' A user starts a program from its folder (./run does so too).
-        info.WorkingDirectory = Path.GetDirectoryName(program)
         Using p = Process.Start(info)
             If Not p.WaitForExit(seconds * 1000) Then
                 p.Kill()
@@ -87,12 +83,28 @@ Public Class Machine
         Return text
     End Function
 
-    ' Copies programs of bin, and the driver tests.exe beside them, into a folder of this machine,
-    ' so that they start from there.
+    ' Starts a program of Programs outside the driver, as ./run does.
+    Public Function Start(program As String) As Process
+        Return Process.Start(Mono($"""{Path.Combine(Programs, program)}""", Programs))
+    End Function
+
+    ' mono with these arguments, run on this machine from that folder (a user starts a program
+    ' from its folder, ./run does so too).
+    Private Function Mono(args As String, folder As String) As ProcessStartInfo
+        Dim info As New ProcessStartInfo("mono", args) With {.UseShellExecute = False, .WorkingDirectory = folder}
+        info.EnvironmentVariables("HOME") = Home
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        info.EnvironmentVariables("LD_PRELOAD") = Path.Combine(Bin, "iomap.so")
+        info.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
+        info.EnvironmentVariables.Remove("XDG_DATA_HOME")
+        Return info
+    End Function
+
+    ' Copies programs of bin into a folder of this machine, so that they start from there.
     Public Function Install(folder As String, ParamArray files As String()) As String
         Dim target = Path.Combine(Home, folder)
         Directory.CreateDirectory(target)
-        For Each name In files.Concat({"tests.exe"})
+        For Each name In files
             IO.File.Copy(Path.Combine(Bin, name), Path.Combine(target, name), True)
         Next
         Return target
@@ -115,22 +127,27 @@ Public Class Machine
     ' Waits until a program that the one under test started outside the driver (the player
     ' restarted through rememarage, the utilities) shows a window of that title on the display:
     ' "lecteur média" is the player's main window (Form1 or Form136), "profil" its first start.
-    Public Sub WaitForWindow(title As String, Optional seconds As Integer = 90)
+    ' Returns the first such window that is not among those given.
+    Public Function WaitForWindow(title As String, Optional seconds As Integer = 90, Optional besides As String() = Nothing) As String
         Dim until = Date.Now.AddSeconds(seconds)
-        Do Until Shown(title)
+        Do
+            Dim found = Shown(title).Except(If(besides, {})).FirstOrDefault()
+            If found IsNot Nothing Then Return found
             If Date.Now > until Then Assert.Fail($"no window ""{title}""; running: {Started()}")
             Threading.Thread.Sleep(500)
         Loop
-    End Sub
-
-    ' Whether a window of that title is shown on the display (xwininfo, from x11-utils).
-    Private Shared Function Shown(title As String) As Boolean
-        For Each line In Xwininfo("-root -children").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-            Dim parts = line.Trim().Split(""""c)
-            If parts.Length > 2 AndAlso parts(1) = title AndAlso Xwininfo("-id " & parts(0).Trim()).Contains("IsViewable") Then Return True
-        Next
-        Return False
     End Function
+
+    ' The windows of that title shown on the display (xwininfo, from x11-utils).
+    Public Shared Function Shown(title As String) As String()
+        Return Xwininfo("-root -children").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(line) line.Trim().Split(""""c)).
+            Where(Function(parts) parts.Length > 2 AndAlso parts(1) = title AndAlso Xwininfo("-id " & parts(0).Trim()).Contains("IsViewable")).Select(Function(parts) parts(0).Trim()).ToArray()
+    End Function
+
+    ' Presses a key in that window (xdotool), as a user does.
+    Public Shared Sub Press(window As String, key As String)
+        Process.Start(New ProcessStartInfo("xdotool", $"key --window {window} {key}") With {.UseShellExecute = False}).WaitForExit()
+    End Sub
 
     Private Shared Function Xwininfo(args As String) As String
         Dim info As New ProcessStartInfo("xwininfo", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}

@@ -200,7 +200,7 @@ Public Class Form4
         ' "lecteur".
         Dim monappexécutable = System.AppDomain.CurrentDomain.FriendlyName.Replace(".exe", "")
 
-        Dim doublon = Process.GetProcessesByName(monappexécutable)
+        Dim doublon = From com In Process.GetProcesses Where exécute(com, monappexécutable) Select com
         ' This process is itself in the list, so more than one match means another copy is
         ' running.
         If doublon.Count > 1 Then
@@ -224,6 +224,16 @@ Public Class Form4
         fr()
 
     End Sub
+    ' Whether the process runs this program. Under Mono another copy is named after the runtime
+    ' (mono-sgen), and the program is found among its modules; a process that has ended or can't
+    ' be read is not one.
+    Private Function exécute(com As Process, nom As String) As Boolean
+        Try
+            Return com.ProcessName = nom OrElse com.Modules.Cast(Of ProcessModule).Any(Function(m) m.ModuleName = nom & ".exe")
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
     Public Sub fr()
         ' End terminates the process at once, without closing forms or running further Load code.
         MsgBox("l'application est déja en cours d'éxecution", MsgBoxStyle.Critical)
