@@ -362,6 +362,45 @@ Public Class AccountTests
         End Try
     End Sub
 
+    ' Form136 (interface.txt 0): "se déconnecter" in the options, once its Timer15 has checked the
+    ' account's archive as it does in a user's session (the seed's holds no file for this PC, so
+    ' each check fails and leaves the archive behind). "No" first, then "Yes".
+    <Fact>
+    Public Sub Logging_out_from_the_options_of_Form136_signs_out_and_restarts_the_player()
+        Try
+            Using m = LoggedIn()
+                m.Put("programme/lecteur média/paramètres/interface.txt", "0")
+                Dim log = m.Run("lecteur média.exe", "AccountTests.LogOutOfForm136", seconds:=120)
+                Assert.Contains("No: 1", log)
+                Assert.Contains("Yes: 0", log)
+                Assert.Contains("balloon: deconnection le le lecteur vas redémarer dans 10seconde", log)
+                Assert.Equal("0", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "compte.txt")).Trim())
+                Using archive = IO.Compression.ZipFile.OpenRead(Srv & "data/Utilisateur/testeur/co.zip")
+                    Assert.Equal("0", New StreamReader(archive.GetEntry("infoco.txt").Open()).ReadToEnd().Trim())
+                End Using
+                m.WaitForWindow("lecteur média")
+            End Using
+        Finally
+            PutBack("Utilisateur/testeur/co.zip")
+        End Try
+    End Sub
+
+    Public Shared Sub LogOutOfForm136()
+        Dim main = Player.MainWindow()
+        Dim compte = Path.Combine(Application.StartupPath, "lecteur média", "compte")
+        WaitFor(Function() File.Exists(Path.Combine(compte, "co.zip")), "Timer15 did not check the archive", 60)
+        Dim f As Form = OptionsTests.Options(main, "GunaPictureBox2")
+        OnUi(f, Sub() CType(Ctl(f, "ChromeTabcontrol1"), TabControl).SelectedTab = CType(Ctl(f, "TabPage2"), TabPage))
+        For Each choice In {DialogResult.No, DialogResult.Yes}
+            Click(f, "Button10")
+            Answer(choice)
+            Log(choice.ToString() & ": " & File.ReadAllText(Path.Combine(compte, "connecter.txt")).Trim())
+        Next
+        Dim icon = CType(Ctl(main, "NotifyIcon1"), NotifyIcon)
+        Log("balloon: " & OnUi(Of String)(main, Function() icon.BalloonTipTitle & " " & icon.BalloonTipText))
+        Threading.Thread.Sleep(30000) ' Timer13 restarts the player after 10 s
+    End Sub
+
     Public Shared Sub LogOut()
         Dim main = Player.MainWindow()
         WaitFor(Function() Directory.Exists(PcFolder()), "this pc is not registered", 60)

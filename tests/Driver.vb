@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Threading
 
-' tests.exe <scenario> <program.exe> [arguments]: runs the program from its own start in this
+' driver.exe (a copy of tests.exe) <scenario> <program.exe> [arguments]: runs the program from its own start in this
 ' process while the scenario (a Shared Sub of a test class, named "Class.Method") works its forms
 ' from another thread, with the program's own config file. What the scenario sees goes into the
 ' file named by TEST_LOG.
@@ -81,7 +81,8 @@ Module Driver
         f.Invoke(action)
     End Sub
 
-    ' Answers the next message box with the button of that result and returns its text.
+    ' Answers the next message box with the button of that result and returns its text, once the
+    ' program's code after the box has run.
     Public Function Answer(Optional result As DialogResult = DialogResult.OK) As String
         Dim box = WaitForm("MessageBox")
         Dim host = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot box)
@@ -90,14 +91,14 @@ Module Driver
         Dim click = box.GetType().GetMethods(flags).First(Function(m) String.Equals(m.Name, result.ToString() & "Click", StringComparison.OrdinalIgnoreCase))
         OnUi(box, Sub() click.Invoke(box, {box, EventArgs.Empty}))
         Log("msgbox: " & text)
-        Thread.Sleep(200)
+        AfterModal(box)
         ' Left to the finalizer, an answered message box makes Mono fail later (GDI+).
         If host IsNot Nothing AndAlso Not host.IsDisposed Then OnUi(host, Sub() box.Dispose())
         Return text
     End Function
 
     ' Accepts the open file or folder dialog with that path (a folder dialog's SelectedPath is set
-    ' before it opens).
+    ' before it opens), and returns once the program's code after the dialog has run.
     Public Sub Choose(dialog As CommonDialog, Optional file As String = Nothing)
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim form As Form = Nothing
@@ -114,7 +115,22 @@ Module Driver
         Else
             OnUi(form, Sub() CType(GetType(FolderBrowserDialog).GetField("okButton", flags).GetValue(dialog), Button).PerformClick())
         End If
+        AfterModal(form)
         Log("chose: " & file)
+    End Sub
+
+    ' Under Mono a closed modal window's loop ends only at one of its next messages, and the code
+    ' after its ShowDialog runs then: calls are sent to the program's thread until one runs once
+    ' ShowDialog has returned (the window's handle is gone by then, so they go to an open form).
+    Private Sub AfterModal(window As Form)
+        WaitFor(Function()
+                    Try
+                        Dim target = Application.OpenForms.Cast(Of Form).First(Function(f) f.IsHandleCreated)
+                        Return Not OnUi(Of Boolean)(target, Function() window.Modal)
+                    Catch ex As InvalidOperationException
+                        Return False
+                    End Try
+                End Function, "the code after the window did not run")
     End Sub
 
     ' Types into a NumericUpDown as a user does: into its text box, not through its Value.

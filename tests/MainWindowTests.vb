@@ -414,7 +414,6 @@ Public Class MainWindowTests
         Log("idle: " & OnUi(Of Integer)(f, Function() CInt(f.GetType().GetField("min").GetValue(f))))
         Raise(CType(Ctl(f, "GunaPictureBox1"), Control), "OnClick", EventArgs.Empty, wait:=False)
         Choose(CType(Ctl(f, "OpenFileDialog2"), CommonDialog), Home("clip.mp4"))
-        WaitFor(Function() OnUi(Of String)(f, Function() f.Text).EndsWith("clip"), "clip not playing")
         Dim line = "open: " & OnUi(Of String)(f, Function() f.Text) & " " & state()
         Raise(CType(Ctl(f, "PictureBox4"), Control), "OnClick", EventArgs.Empty)
         line &= " pause: " & state()

@@ -229,7 +229,6 @@ Public Class MiscTests
         Dim f = WaitForm("test")
         Click(f, "Button1")
         Choose(Ctl(f, "OpenFileDialog1"), Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "lecteur média", "test.LM"))
-        WaitFor(Function() File.Exists(Path.Combine(Home(), "Desktop", "mon film.txt")), "nothing unpacked")
     End Sub
 
     <Fact>

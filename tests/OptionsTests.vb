@@ -6,7 +6,7 @@ Imports System.Reflection
 Public Class OptionsTests
 
     ' In a scenario: Form3 opened from the main window's options item.
-    Private Shared Function Options(main As Form, Optional item As String = "OuvrirLesOptionToolStripMenuItem") As Object
+    Public Shared Function Options(main As Form, Optional item As String = "OuvrirLesOptionToolStripMenuItem") As Object
         If TypeOf Ctl(main, item) Is PictureBox Then
             Dim picture As Object = Ctl(main, item)
             main.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(picture, {EventArgs.Empty})))

@@ -279,7 +279,16 @@ Public Class Form3
         If MsgBox("voulez vous vous déconnecter du compte: " & Label21.Text & " ?", vbYesNo) = MsgBoxResult.Yes Then
             Dim p As Form = principal()
             If TypeOf p Is Form1 Then Form1.deco()
-            If TypeOf p Is Form136 Then Form136.deco()
+            If TypeOf p Is Form136 Then
+                ' Form136.deco works on the account's archive, fetched anew as its Timer15 fetches
+                ' it: what an earlier check left behind is dropped first.
+                Array.ForEach(Directory.GetFiles(cozip), AddressOf File.Delete)
+                File.Delete(compte & "co.zip")
+                My.Computer.Network.DownloadFile(ipserver & "/utilisateur/" & File.ReadAllLines(compteco)(0) & "/co.zip", compte & "co.zip")
+                IO.Compression.ZipFile.ExtractToDirectory(compte & "co.zip", cozip)
+                File.Delete(compte & "co.zip")
+                Form136.deco()
+            End If
             Me.Close()
         End If
     End Sub
