@@ -363,10 +363,11 @@ Public Class AccountTests
     End Sub
 
     ' Form136 (interface.txt 0): "se déconnecter" in the options, once its Timer15 has checked the
-    ' account's archive as it does in a user's session (the seed's holds no file for this PC, so
-    ' each check fails and leaves the archive behind). "No" first, then "Yes".
+    ' account's archive as it does in a user's session (the seed's, put back first, holds no file
+    ' for this PC, so each check fails and leaves the archive behind). "No" first, then "Yes".
     <Fact>
     Public Sub Logging_out_from_the_options_of_Form136_signs_out_and_restarts_the_player()
+        PutBack("Utilisateur/testeur/co.zip")
         Try
             Using m = LoggedIn()
                 m.Put("programme/lecteur média/paramètres/interface.txt", "0")
