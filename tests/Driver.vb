@@ -1,10 +1,10 @@
 Imports System.Reflection
 Imports System.Threading
 
-' driver.exe (a copy of tests.exe) <scenario> <program.exe> [arguments]: runs the program from its own start in this
-' process while the scenario (a Shared Sub of a test class, named "Class.Method") works its forms
-' from another thread, with the program's own config file. What the scenario sees goes into the
-' file named by TEST_LOG.
+' driver.exe (a copy of tests.exe) <scenario> <program.exe> [arguments]: runs the program from its
+' own start in this process while the scenario (a Shared Sub of a test class, named
+' "Class.Method") works its forms from another thread, with the program's own config file. What
+' the scenario sees goes into the file named by TEST_LOG.
 Module Driver
     <STAThread>
     Sub Main(args As String())
