@@ -350,11 +350,17 @@ Public Class AccountTests
                 w.WriteLine("1")
             End Using
         End Using
+        Form136Session("AccountTests.SignedOut", Sub(m, log) Assert.Equal("0", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "connecter.txt")).Trim()))
+    End Sub
+
+    ' A logged-in player in the new interface (interface.txt 0, Form136) runs the scenario, check
+    ' reads what it left, then the player comes back; the account's archive on the server is put
+    ' back afterwards.
+    Private Shared Sub Form136Session(scenario As String, check As Action(Of Machine, String))
         Try
             Using m = LoggedIn()
                 m.Put("programme/lecteur média/paramètres/interface.txt", "0")
-                m.Run("lecteur média.exe", "AccountTests.SignedOut", seconds:=120)
-                Assert.Equal("0", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "connecter.txt")).Trim())
+                check(m, m.Run("lecteur média.exe", scenario, seconds:=120))
                 m.WaitForWindow("lecteur média")
             End Using
         Finally
@@ -368,22 +374,16 @@ Public Class AccountTests
     <Fact>
     Public Sub Logging_out_from_the_options_of_Form136_signs_out_and_restarts_the_player()
         PutBack("Utilisateur/testeur/co.zip")
-        Try
-            Using m = LoggedIn()
-                m.Put("programme/lecteur média/paramètres/interface.txt", "0")
-                Dim log = m.Run("lecteur média.exe", "AccountTests.LogOutOfForm136", seconds:=120)
-                Assert.Contains("No: 1", log)
-                Assert.Contains("Yes: 0", log)
-                Assert.Contains("balloon: deconnection le le lecteur vas redémarer dans 10seconde", log)
-                Assert.Equal("0", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "compte.txt")).Trim())
-                Using archive = IO.Compression.ZipFile.OpenRead(Srv & "data/Utilisateur/testeur/co.zip")
-                    Assert.Equal("0", New StreamReader(archive.GetEntry("infoco.txt").Open()).ReadToEnd().Trim())
-                End Using
-                m.WaitForWindow("lecteur média")
-            End Using
-        Finally
-            PutBack("Utilisateur/testeur/co.zip")
-        End Try
+        Form136Session("AccountTests.LogOutOfForm136",
+                       Sub(m, log)
+                           Assert.Contains("No: 1", log)
+                           Assert.Contains("Yes: 0", log)
+                           Assert.Contains("balloon: deconnection le le lecteur vas redémarer dans 10seconde", log)
+                           Assert.Equal("0", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "compte.txt")).Trim())
+                           Using archive = IO.Compression.ZipFile.OpenRead(Srv & "data/Utilisateur/testeur/co.zip")
+                               Assert.Equal("0", New StreamReader(archive.GetEntry("infoco.txt").Open()).ReadToEnd().Trim())
+                           End Using
+                       End Sub)
     End Sub
 
     Public Shared Sub LogOutOfForm136()
