@@ -338,6 +338,8 @@ Public Class MiniPlayerMusicTests
             OnUi(add, Sub() Ctl(add, "TextBox1").Text = name)
             Click(add, "Button1")
             Answer()
+            ' A favourite that is added closes Form90, whose loop must end before it opens again.
+            WaitFor(Function() OnUi(Of Boolean)(f, Function() add.Visible = add.Modal), "Form90 still modal")
         Next
         Dim taken = WaitForm("Form90")
         OnUi(taken, Sub() taken.Close())

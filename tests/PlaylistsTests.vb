@@ -174,6 +174,7 @@ Public Class PlaylistsTests
             Click(a, "Button1")
             Answer()
             If a.Visible Then OnUi(a, Sub() a.Close())
+            WaitFor(Function() Not OnUi(Of Boolean)(f, Function() a.Modal), "addplaylist still modal")
         Next
     End Sub
 
