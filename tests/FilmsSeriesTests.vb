@@ -317,7 +317,7 @@ Public Class FilmsSeriesTests
         OnUi(f, Sub() Ctl(f, "ComboBox2").SelectedItem = "Saison 1")
         Log("offline " & n & ": " & Items(f, "ComboBox1") & " seasons=" & Items(f, "ComboBox2") & " button=" & OnUi(Of String)(f, Function() Ctl(f, "Button1").Text))
         Click(f, "Button1")
-        WaitFor(Function() Not f.Visible, "Form181 stays")
+        WaitFor(Function() Not f.Modal, "Form181 stays")
         Log("queue " & n & ": " & Queue())
     End Sub
 
