@@ -256,7 +256,7 @@ Public Class AccountTests
                 Do
                     Answer()
                 Loop While OnUi(Of Boolean)(main, Function() f.Visible)
-                WaitFor(Function() Not OnUi(Of Boolean)(main, Function() f.Modal), "Form2 still modal")
+                AfterModal(f)
             End If
         Next
         Dim u = WaitForm("Form72")

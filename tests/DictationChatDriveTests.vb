@@ -226,7 +226,7 @@ Public Class DictationChatDriveTests
         Log("after delete: " & File.Exists(Path.Combine(Server, "Dicté", "suppr " & Id() & ".mp3")) & " " & Items(s, "ListBox3"))
         OnUi(s, Sub() s.Close())
         ' Under Mono the closed dialog's loop ends at its next message: a click before would meet it still modal.
-        WaitFor(Function() Not OnUi(Of Boolean)(f, Function() s.Modal), "Form150 still modal")
+        AfterModal(s)
         Click(f, "DictéToolStripMenuItem")
         Dim again = WaitForm("Form150")
         Log("reopened: " & OnUi(Of String)(again, Function() again.Text))

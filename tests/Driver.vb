@@ -122,7 +122,8 @@ Module Driver
     ' Under Mono a closed modal window's loop ends only at one of its next messages, and the code
     ' after its ShowDialog runs then: calls are sent to the program's thread until one runs once
     ' ShowDialog has returned (the window's handle is gone by then, so they go to an open form).
-    Private Sub AfterModal(window As Form)
+    ' A scenario calls it too before it opens a window of the program again.
+    Public Sub AfterModal(window As Form)
         WaitFor(Function()
                     Try
                         Dim target = Application.OpenForms.Cast(Of Form).First(Function(f) f.IsHandleCreated)

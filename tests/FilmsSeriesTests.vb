@@ -25,7 +25,7 @@ Public Class FilmsSeriesTests
     Private Shared Function Reopened(open As Func(Of Form)) As Form
         Dim f = open()
         OnUi(f, Sub() f.Close())
-        WaitFor(Function() Not OnUi(Of Boolean)(Application.OpenForms("Form1"), Function() f.Modal), f.Name & " still modal")
+        AfterModal(f)
         f = open()
         Log("reopened: " & f.Name)
         Return f
@@ -317,7 +317,7 @@ Public Class FilmsSeriesTests
         OnUi(f, Sub() Ctl(f, "ComboBox2").SelectedItem = "Saison 1")
         Log("offline " & n & ": " & Items(f, "ComboBox1") & " seasons=" & Items(f, "ComboBox2") & " button=" & OnUi(Of String)(f, Function() Ctl(f, "Button1").Text))
         Click(f, "Button1")
-        WaitFor(Function() Not f.Modal, "Form181 stays")
+        AfterModal(f)
         Log("queue " & n & ": " & Queue())
     End Sub
 

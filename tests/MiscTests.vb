@@ -101,7 +101,7 @@ Public Class MiscTests
         Click(yt, "Button1")
         Answer()
         Answer(DialogResult.No)
-        WaitFor(Function() Not OnUi(Of Boolean)(main, Function() yt.Modal), "downloader still open")
+        AfterModal(yt)
         Click(main, "YoutubeToolStripMenuItem")
         Answer(DialogResult.No)
         ChooseFolder(Created("YouTube_Downloader"), Path.Combine(Home(), "vidéos"))

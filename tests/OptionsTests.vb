@@ -308,7 +308,7 @@ Public Class OptionsTests
         Click(f, "Button13")
         Choose(Ctl(export, "FolderBrowserDialog1"))
         Answer()
-        WaitFor(Function() Not OnUi(Of Boolean)(main, Function() export.Modal), "Form202 still modal")
+        AfterModal(export)
         Click(f, "Button14")
         Choose(Ctl(export, "OpenFileDialog1"), Path.Combine(home, "exportation du profil de Chloe.zip"))
         Answer()

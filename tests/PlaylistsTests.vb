@@ -142,7 +142,7 @@ Public Class PlaylistsTests
         SetItem(o, "ComboBox1", "Autre")
         Answer()
         OnUi(o, Sub() o.Close())
-        WaitFor(Function() Not OnUi(Of Boolean)(f, Function() o.Modal), "ouvrirplaylist still modal")
+        AfterModal(o)
         OpenPlaylist(f, "Ma liste")
         Dim ended = Sub() OnUi(f, Sub() Ctl(f, "AxWindowsMediaPlayer1").Ctlcontrols.stop())
         ended()
@@ -174,7 +174,7 @@ Public Class PlaylistsTests
             Click(a, "Button1")
             Answer()
             If a.Visible Then OnUi(a, Sub() a.Close())
-            WaitFor(Function() Not OnUi(Of Boolean)(f, Function() a.Modal), "addplaylist still modal")
+            AfterModal(a)
         Next
     End Sub
 
