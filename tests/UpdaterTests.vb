@@ -12,10 +12,14 @@ Public Class UpdaterTests
             Dim big(24 * 1024 * 1024) As Byte
             Call New Random(1).NextBytes(big)
             File.WriteAllBytes(Path.Combine(install, "ancien.dll"), big)
+            Directory.CreateDirectory(Path.Combine(install, "plugins"))
+            File.WriteAllText(Path.Combine(install, "plugins", "module.dll"), "ancienne")
             m.Put(".config/lecteur média/théme.txt", "1")
             Dim update = Path.Combine(m.Home, "update")
             Directory.CreateDirectory(update)
             File.WriteAllText(Path.Combine(update, "lecteur m‚dia.exe"), "nouvelle")
+            Directory.CreateDirectory(Path.Combine(update, "plugins"))
+            File.WriteAllText(Path.Combine(update, "plugins", "module.dll"), "nouvelle")
             Directory.CreateDirectory(Path.Combine(m.Data, "mis a jours", "version présédante"))
             ZipFile.CreateFromDirectory(update, Path.Combine(m.Data, "mis a jours", "mis a jours.zip"))
             Dim folder = m.Install(".config/lecteur média/mis a jours", "lecteur média update.exe")
@@ -27,8 +31,9 @@ Public Class UpdaterTests
             Assert.Contains("title: mis a jours terminer", log)
             Assert.Equal("nouvelle", File.ReadAllText(Path.Combine(install, "lecteur média.exe")))
             Assert.False(File.Exists(Path.Combine(install, "ancien.dll")))
+            Assert.Equal("nouvelle", File.ReadAllText(Path.Combine(install, "plugins", "module.dll")))
             Using saved = ZipFile.OpenRead(Path.Combine(m.Data, "mis a jours", "version présédante", "version présédante.zip"))
-                Assert.Equal({"ancien.dll", "lecteur média.exe"}, saved.Entries.Select(Function(e) e.FullName).OrderBy(Function(n) n, StringComparer.Ordinal))
+                Assert.Equal({"ancien.dll", "lecteur média.exe", "plugins/module.dll"}, saved.Entries.Select(Function(e) e.FullName).OrderBy(Function(n) n, StringComparer.Ordinal))
             End Using
         End Using
     End Sub

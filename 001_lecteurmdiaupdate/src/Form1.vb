@@ -78,11 +78,22 @@ Public Class Form1
         Dim misonamavar As String() = File.ReadAllLines(appli)
 
         ' ExtractToDirectory throws when a target file already exists, which is why misa deletes
-        ' the old files before this runs. GetFiles there lists top-level files only.
+        ' the old files before this runs. GetFiles there lists top-level files only, so the
+        ' archive's files in subfolders are deleted here.
+        Using zip As System.IO.Compression.ZipArchive = System.IO.Compression.ZipFile.OpenRead(dllecteur)
+            For Each entrée As System.IO.Compression.ZipArchiveEntry In zip.Entries
+                If File.Exists(Path.Combine(misonamavar(0), entrée.FullName)) Then File.Delete(Path.Combine(misonamavar(0), entrée.FullName))
+            Next
+        End Using
         System.IO.Compression.ZipFile.ExtractToDirectory(dllecteur, misonamavar(0))
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical)
+            dl = 0
+            Return
+        End If
         ProgressBar1.Style = ProgressBarStyle.Continuous
         ProgressBar1.Value = 100
 
