@@ -106,6 +106,26 @@ Public Class UtilitairesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Button1_refuses_a_file_that_is_not_a_zip_and_keeps_the_data()
+        Using m = NewUser("0|0")
+            Dim log = m.Run("utilitaires.exe", "UtilitairesTests.ImportNotAZip")
+            Assert.Contains("msgbox: le fichier sélectionné n'est pas une configuration valide", log)
+            Assert.DoesNotContain("importation ternminez", log)
+            Assert.Equal("ancien", File.ReadAllLines(Path.Combine(m.PlayerData, "historique.txt"))(0))
+        End Using
+    End Sub
+
+    Public Shared Sub ImportNotAZip()
+        Dim f As Object = WaitForm("Form1")
+        OnUi(f, Sub() Ctl(f, "OpenFileDialog1").FileName = Path.Combine(Application.StartupPath, "lecteur média backup", "configuration", "utilitaire.txt"))
+        Click(f, "Button1")
+        Answer()
+        Answer(DialogResult.Yes)
+        Choose(Ctl(f, "OpenFileDialog1"), Ctl(f, "OpenFileDialog1").FileName)
+        Answer()
+    End Sub
+
     Public Shared Sub ImportConfiguration()
         Dim f As Object = WaitForm("Form1")
         OnUi(f, Sub() Ctl(f, "OpenFileDialog1").FileName = Path.Combine(Application.StartupPath, "lecteur média backup", "mes backup", "backup 1.zip"))

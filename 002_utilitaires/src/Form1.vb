@@ -62,6 +62,12 @@ Public Class Form1
         Dim Result As MsgBoxResult = MsgBox("voulez vous vraiment remettre la configuaration ?", MsgBoxStyle.YesNo)
         If Result = vbYes Then
             If OpenFileDialog1.ShowDialog = DialogResult.OK Then
+                Try
+                    ZipFile.OpenRead(OpenFileDialog1.FileName).Dispose()
+                Catch ex As Exception
+                    MsgBox("le fichier sélectionné n'est pas une configuration valide", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End Try
                 Form2.Show()
 
                 Dim répertoire() As String = System.IO.Directory.GetFiles(repertoire)
@@ -94,6 +100,10 @@ Public Class Form1
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Form2.Close()
+        If e.Error IsNot Nothing Then
+            MsgBox("échec de l'importation : " & e.Error.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         MsgBox("importation ternminez", MsgBoxStyle.Information)
 
         Dim Result As MsgBoxResult = MsgBox("voulez vous démarer lecteur média ?", MsgBoxStyle.YesNo)
@@ -130,9 +140,10 @@ Public Class Form1
             If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Form3.Show()
 
-                Dim localx64 As New WebClient
-
-                Dim fbx64 As String = localx64.DownloadString("http://downloads.example/lecteur/utilitaire%20v1.0.txt")
+                Dim fbx64 As String
+                Using localx64 As New WebClient
+                    fbx64 = localx64.DownloadString("http://downloads.example/lecteur/utilitaire%20v1.0.txt")
+                End Using
                 téléchargerfr = New WebClient
                 téléchargerfr.DownloadFileTaskAsync(New Uri(fbx64), FolderBrowserDialog1.SelectedPath & "\installateur lecteur média.exe")
             Else
@@ -151,6 +162,11 @@ Public Class Form1
 
     Private Sub téléchargerfr_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
         Form3.Close()
+        téléchargerfr.Dispose()
+        If e.Cancelled OrElse e.Error IsNot Nothing Then
+            MsgBox("échec du téléchargement du setup", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         MsgBox("téléchargement du setup terminer", MsgBoxStyle.Information)
         Dim Result As MsgBoxResult = MsgBox("voulez vous lançer le setup ?", MsgBoxStyle.YesNo)
         If Result = vbYes Then
