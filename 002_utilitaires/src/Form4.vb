@@ -20,6 +20,13 @@ Public Class Form4
         End If
 
         'supression de l'ancienne restauration
+        Try
+            ZipFile.OpenRead(selectecback).Dispose()
+        Catch ex As Exception
+            dl = 0
+            MsgBox("restoration impossible : " & ex.Message, MsgBoxStyle.Critical)
+            Return
+        End Try
 
         For Each repernomes As String In Directory.GetFiles(repertoire)
             Dim fi As FileInfo = New FileInfo(repernomes)
@@ -46,6 +53,11 @@ Public Class Form4
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         dl = 0
+
+        If e.Error IsNot Nothing Then
+            MsgBox("restoration impossible : " & e.Error.Message, MsgBoxStyle.Critical)
+            Return
+        End If
 
         MsgBox("restoration terminer", MsgBoxStyle.Information)
 
