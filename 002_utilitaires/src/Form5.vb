@@ -49,6 +49,12 @@ Public Class Form5
         i = MsgBox("voulez vous vraiment remettre la configuaration ?", MsgBoxStyle.YesNo)
 
         If i = vbYes Then
+            Try
+                ZipFile.OpenRead(mesbackup & ComboBox1.SelectedItem).Dispose()
+            Catch ex As Exception
+                MsgBox("échec de la restoration : " & ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
 
             ' The progress bar sits in the same area as these controls, so they are hidden before
             ' it shows.
@@ -71,7 +77,7 @@ Public Class Form5
 
             dl = 1
 
-            BackgroundWorker1.RunWorkerAsync()
+            BackgroundWorker1.RunWorkerAsync(ComboBox1.SelectedItem)
         Else
 
         End If
@@ -81,11 +87,16 @@ Public Class Form5
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' The list holds only file names, so mesbackup must end with a path separator.
-        ZipFile.ExtractToDirectory(mesbackup & ComboBox1.SelectedItem, repertoire)
+        ZipFile.ExtractToDirectory(mesbackup & CStr(e.Argument), repertoire)
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         dl = 0
+
+        If e.Error IsNot Nothing Then
+            MsgBox("échec de la restoration : " & e.Error.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         MsgBox("restoration terminer", MsgBoxStyle.Information)
 
