@@ -78,6 +78,7 @@ Public Class UtilitairesTests
             File.WriteAllText(Path.Combine(install, "version.txt"), "nouvelle")
             Directory.CreateDirectory(Path.Combine(install, "plugins"))
             File.WriteAllText(Path.Combine(install, "plugins", "garde.txt"), "garde")
+            File.WriteAllText(Path.Combine(install, "plugins", "module.txt"), "nouvelle")
             m.Put("programme/lecteur média/mis a jours/appli.txt", install)
             Dim old = Path.Combine(m.Home, "old")
             Directory.CreateDirectory(old)
@@ -85,6 +86,8 @@ Public Class UtilitairesTests
                 IO.File.Copy(file, Path.Combine(old, Path.GetFileName(file)))
             Next
             File.WriteAllText(Path.Combine(old, "version.txt"), "ancienne")
+            Directory.CreateDirectory(Path.Combine(old, "plugins"))
+            File.WriteAllText(Path.Combine(old, "plugins", "module.txt"), "ancienne")
             Dim zip = Path.Combine(m.PlayerData, "mis a jours", "version présédante", "version présédante.zip")
             Directory.CreateDirectory(Path.GetDirectoryName(zip))
             ZipFile.CreateFromDirectory(old, zip)
@@ -92,6 +95,7 @@ Public Class UtilitairesTests
             Assert.Contains("msgbox: restoration terminer", log)
             Assert.Equal("ancienne", File.ReadAllText(Path.Combine(install, "version.txt")))
             Assert.True(File.Exists(Path.Combine(install, "plugins", "garde.txt")))
+            Assert.Equal("ancienne", File.ReadAllText(Path.Combine(install, "plugins", "module.txt")))
             Assert.False(File.Exists(zip))
             m.WaitForWindow("lecteur média")
         End Using

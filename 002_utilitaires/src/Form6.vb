@@ -32,8 +32,13 @@ Public Class Form6
         ' is unpacked.
         strFile = File.ReadAllLines(misajours + "appli.txt")
         strline = strFile(0)
-        ' ExtractToDirectory throws if a target file already exists, so Timer1_Tick empties the
-        ' folder first.
+        ' ExtractToDirectory throws if a target file already exists, so Timer1_Tick deletes the
+        ' folder's top-level files first and the archive's files in subfolders are deleted here.
+        Using zip As ZipArchive = ZipFile.OpenRead(dosentère + "\version présédante.zip")
+            For Each entrée As ZipArchiveEntry In zip.Entries
+                If File.Exists(Path.Combine(strline, entrée.FullName)) Then File.Delete(Path.Combine(strline, entrée.FullName))
+            Next
+        End Using
         ZipFile.ExtractToDirectory(dosentère + "\version présédante.zip", strline)
 
     End Sub
@@ -43,6 +48,10 @@ Public Class Form6
         strFile = File.ReadAllLines(misajours + "appli.txt")
         strline = strFile(0)
         dl = 0
+        If e.Error IsNot Nothing Then
+            MsgBox("restoration impossible : " & e.Error.Message, vbExclamation)
+            Return
+        End If
         If File.Exists(dosentère + "\version présédante.zip") Then
             File.Delete(dosentère + "\version présédante.zip")
         Else
