@@ -25,7 +25,7 @@ Public Class Drive2
             dd = WebRequest.Create(variable.ipserver & "/" & "Utilisateur" & "/")
             dd.Credentials = New NetworkCredential("ftpclient", variable.passftp)
             dd.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim sr As New StreamReader(dd.GetResponse().GetResponseStream())
+            Using sr As New StreamReader(dd.GetResponse().GetResponseStream())
             Dim nom As String = sr.ReadLine()
             ' ReadLine returns Nothing at the end of the stream. An empty listing leaves the list
             ' empty.
@@ -39,6 +39,7 @@ Public Class Drive2
                 nom = sr.ReadLine
             End While
             sr.Close()
+            End Using
             Dim af As String() = System.IO.Directory.GetDirectories(variable.cozip)
             For Each element As String In af
                 Dim drinf As New System.IO.FileInfo(element)
@@ -109,16 +110,17 @@ Public Class Drive2
             dd = WebRequest.Create(variable.ipserver & "/" & "Utilisateur" & "/")
             dd.Credentials = New NetworkCredential("ftpclient", variable.passftp)
             dd.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim sr As New StreamReader(dd.GetResponse().GetResponseStream())
+            Using sr As New StreamReader(dd.GetResponse().GetResponseStream())
             Dim nom As String = sr.ReadLine()
             While nom IsNot Nothing
                 System.IO.Directory.CreateDirectory(variable.cozip + nom)
-                ComboBox1.Items.Add(nom)
+                If Not ComboBox1.Items.Contains(nom) Then ComboBox1.Items.Add(nom)
                 ComboBox1.Items.Remove("utilisateur.txt")
                 ComboBox1.Items.Remove("index.php")
                 nom = sr.ReadLine
             End While
             sr.Close()
+            End Using
             Dim af As String() = System.IO.Directory.GetDirectories(variable.cozip)
             For Each element As String In af
                 Dim drinf As New System.IO.FileInfo(element)
