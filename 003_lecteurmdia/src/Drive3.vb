@@ -2,7 +2,8 @@ Imports System.ComponentModel
 Imports System.IO
 Public Class Drive3
     ''' <summary>
-    ''' While this is 1, Drive3_Closing cancels every close. Set it to 0 before calling Close.
+    ''' While this is 1 and no retry is pending, Drive3_Closing cancels every close. Set it to 0
+    ''' before calling Close.
     ''' </summary>
     Dim fermer As Integer = 1
     Dim dl As Integer = 0
@@ -24,6 +25,7 @@ Public Class Drive3
             Me.Close()
         ElseIf File.Exists(Drive.FolderBrowserDialog1.SelectedPath + "/" & Drive.ListBox1.SelectedItem) Then
             MsgBox("le fichier que vous voulez télécharger existe têjâ", vbInformation)
+            fermer = 0
             Me.Close()
         Else
             If Drive.TextBox1.Text = "" Then
@@ -91,11 +93,16 @@ Public Class Drive3
 
     End Sub
     Private Sub téléchargerfr_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
-        Form1.NotifyIcon1.BalloonTipTitle = "téléchargement fini"
         fermer = 0
-        Form1.NotifyIcon1.BalloonTipText = "le téléchargement de " & Drive.ListBox1.SelectedItem & " est terminer"
-        Form1.NotifyIcon1.ShowBalloonTip(0)
-        MsgBox("le ficher: " & Drive.ListBox1.SelectedItem & " a bien êtê télécharger", vbInformation)
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            If File.Exists(Drive.FolderBrowserDialog1.SelectedPath + "/" & Drive.ListBox1.SelectedItem) Then File.Delete(Drive.FolderBrowserDialog1.SelectedPath + "/" & Drive.ListBox1.SelectedItem)
+            MsgBox("le téléchargement de " & Drive.ListBox1.SelectedItem & " a échoué", vbExclamation)
+        Else
+            Form1.NotifyIcon1.BalloonTipTitle = "téléchargement fini"
+            Form1.NotifyIcon1.BalloonTipText = "le téléchargement de " & Drive.ListBox1.SelectedItem & " est terminer"
+            Form1.NotifyIcon1.ShowBalloonTip(0)
+            MsgBox("le ficher: " & Drive.ListBox1.SelectedItem & " a bien êtê télécharger", vbInformation)
+        End If
         ' SelectedItem is read before this clear. After it, no item is selected.
         Drive.ListBox1.Items.Clear()
         Drive.ftp()
@@ -105,9 +112,11 @@ Public Class Drive3
     End Sub
 
     Private Sub Drive3_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
-        If fermer = 1 Then
+        If fermer = 1 AndAlso Not Timer1.Enabled Then
             MsgBox("le téléchargement de " & Drive.ListBox1.SelectedItem & " est en cours de téléchargement merci de patienter", vbInformation)
             e.Cancel = True
+        Else
+            Timer1.Stop()
         End If
     End Sub
     Public Sub dl10()
@@ -151,6 +160,7 @@ Public Class Drive3
         If Drive.TextBox1.Text = "" Then
             Me.Text = Drive.ListBox1.SelectedItem
             Try
+                If téléchargerfr IsNot Nothing Then téléchargerfr.Dispose()
                 téléchargerfr = New System.Net.WebClient
 
                 téléchargerfr.DownloadFileTaskAsync(New Uri(variable.ipsite & "/" & "Utilisateur" & "/" & Drive.tcon & "/" & "Dirve" & "/" & Drive.ListBox1.SelectedItem), Drive.FolderBrowserDialog1.SelectedPath + "/" & Drive.ListBox1.SelectedItem)
@@ -161,6 +171,7 @@ Public Class Drive3
         Else
             Me.Text = Drive.ListBox1.SelectedItem
             Try
+                If téléchargerfr IsNot Nothing Then téléchargerfr.Dispose()
                 téléchargerfr = New System.Net.WebClient
 
                 téléchargerfr.DownloadFileTaskAsync(New Uri(variable.ipsite & "/" & "Utilisateur" & "/" & Drive.tcon & "/" & "Dirve" & Drive.TextBox1.Text & "/" & Drive.ListBox1.SelectedItem), Drive.FolderBrowserDialog1.SelectedPath + "/" & Drive.ListBox1.SelectedItem)
