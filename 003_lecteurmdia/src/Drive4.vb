@@ -16,7 +16,7 @@ Public Class Drive4
         Else
         End If
         Me.Text = Drive.OpenFileDialog1.SafeFileName
-        ' Closing stays blocked from here until the upload completed handler resets this to 0.
+        ' Closing stays blocked while the upload runs, until the completed handler resets this to 0.
         fermer = 1
         Try
 
@@ -40,6 +40,12 @@ Public Class Drive4
         fermer = 0
         GunaProgressBar1.Value = 0
         Label1.Text = 0
+        téléchargerfr.Dispose()
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            MsgBox("l'importation de " & Drive.OpenFileDialog1.SafeFileName & " a échoué", MsgBoxStyle.Critical)
+            Me.Close()
+            Exit Sub
+        End If
         Form1.NotifyIcon1.BalloonTipTitle = "importation terminer"
         Form1.NotifyIcon1.BalloonTipText = "l'importation de " & Drive.OpenFileDialog1.SafeFileName & " est terminer"
         Form1.NotifyIcon1.ShowBalloonTip(0)
@@ -74,9 +80,11 @@ Public Class Drive4
     End Sub
 
     Private Sub Drive4_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
-        If fermer = 1 Then
+        If fermer = 1 AndAlso Not Timer1.Enabled Then
             MsgBox("l'importation de " & Drive.OpenFileDialog1.SafeFileName & " est en cours merci de patienter", MsgBoxStyle.Information)
             e.Cancel = True
+        Else
+            Timer1.Stop()
         End If
     End Sub
     Private WithEvents téléchargerfr As WebClient
@@ -109,6 +117,7 @@ Public Class Drive4
         Timer1.Stop
         Try
 
+            If téléchargerfr IsNot Nothing Then téléchargerfr.Dispose()
             téléchargerfr = New WebClient
             If Drive.TextBox1.Text = "" Then
                 téléchargerfr.UploadFileTaskAsync(variable.ipserver & "/" & "Utilisateur" & "/" & Drive.tcon & "/" & "Dirve" & "/" & Drive.OpenFileDialog1.SafeFileName, Drive.OpenFileDialog1.FileName)
