@@ -48,10 +48,20 @@ Public Class Drive5
     End Sub
     Private WithEvents téléchargerfr2 As Net.WebClient
     Private Sub téléchargerfr_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
+        If e.Error IsNot Nothing OrElse Not IO.File.Exists(compte & Drive.ListBox1.SelectedItem) Then
+            If IO.File.Exists(compte & Drive.ListBox1.SelectedItem) Then IO.File.Delete(compte & Drive.ListBox1.SelectedItem)
+            téléchargement = 0
+            MsgBox("le partage du fichier: " & Drive.ListBox1.SelectedItem & " a échoué", MsgBoxStyle.Exclamation)
+            Me.Close()
+            Exit Sub
+        End If
         Dim lenght As New IO.FileInfo(compte & Drive.ListBox1.SelectedItem)
         Select Case lenght.Length
             Case 0
                 IO.File.Delete(compte & Drive.ListBox1.SelectedItem)
+                téléchargement = 0
+                MsgBox("le partage du fichier: " & Drive.ListBox1.SelectedItem & " a échoué", MsgBoxStyle.Exclamation)
+                Me.Close()
             Case Else
                 ProgressBar1.Value = 0
                 Label1.Text = "0%"
@@ -94,6 +104,13 @@ Public Class Drive5
 
     End Sub
     Private Sub téléchargerfr2_UploadFileCompleted(sender As Object, e As UploadFileCompletedEventArgs) Handles téléchargerfr2.UploadFileCompleted
+        If e.Error IsNot Nothing Then
+            If IO.File.Exists(compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem) Then IO.File.Delete(compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem)
+            téléchargement = 0
+            MsgBox("le partage du fichier: " & Drive.ListBox1.SelectedItem & " a échoué", MsgBoxStyle.Exclamation)
+            Me.Close()
+            Exit Sub
+        End If
         IO.File.Delete(compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem)
         Try
 
@@ -155,8 +172,8 @@ Public Class Drive5
         Dim decrypted As Byte() = ct.TransformFinalBlock(cipherText, 0, cipherText.Length)
         Dim texteclaire As String = Encoding.UTF8.GetString(decrypted)
         Try
-            Dim message As New MailMessage
-            Dim SMTP As New SmtpClient("mail48.lwspanel.com")
+            Using message As New MailMessage
+            Using SMTP As New SmtpClient("mail48.lwspanel.com")
             Dim mails As String = texteclaire
             Dim txt As String = "l'utilisateur: " & Drive.tcon & " vous a partager le fichier: " & Drive.ListBox1.SelectedItem
             message.From = New MailAddress("noreply@partage.example")
@@ -172,6 +189,8 @@ Public Class Drive5
             SMTP.EnableSsl = True
             'NOUS allons envoyer le message
             SMTP.Send(message)
+            End Using
+            End Using
             fini()
 
         Catch ex As Exception
@@ -185,6 +204,7 @@ Public Class Drive5
         Timer1.Stop()
         If Drive.TextBox1.Text = "" Then
             Try
+                If téléchargerfr IsNot Nothing Then téléchargerfr.Dispose()
                 téléchargerfr = New System.Net.WebClient
                 téléchargerfr.DownloadFileTaskAsync(New System.Uri(ipsite & "/" & "Utilisateur" & "/" & Drive.tcon & "/" & "Dirve" & "/" & Drive.ListBox1.SelectedItem), compte & Drive.ListBox1.SelectedItem)
                 téléchargement = 1
@@ -195,6 +215,7 @@ Public Class Drive5
         Else
 
             Try
+                If téléchargerfr IsNot Nothing Then téléchargerfr.Dispose()
                 téléchargerfr = New System.Net.WebClient
                 téléchargerfr.DownloadFileTaskAsync(New System.Uri(ipsite & "/" & "Utilisateur" & "/" & Drive.tcon & "/" & "Dirve" & "/" & Drive.TextBox1.Text & "/" & Drive.ListBox1.SelectedItem), compte & Drive.ListBox1.SelectedItem)
                 téléchargement = 1
@@ -210,6 +231,7 @@ Public Class Drive5
         Timer2.Stop()
         Try
 
+            If téléchargerfr2 IsNot Nothing Then téléchargerfr2.Dispose()
             téléchargerfr2 = New Net.WebClient
             téléchargerfr2.UploadFileTaskAsync(ipserver & "/" & "Utilisateur" & "/" & Drive2.ComboBox1.SelectedItem & "/" & "Dirve" & "/" & "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem, compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem)
 
@@ -240,15 +262,24 @@ Public Class Drive5
     End Sub
 
     Private Sub Drive5_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
-        If téléchargement = 1 Then
+        If téléchargement = 1 AndAlso Not (Timer1.Enabled OrElse Timer2.Enabled OrElse Timer3.Enabled OrElse Timer4.Enabled) Then
             MsgBox("le partage du fichier: " & Drive.ListBox1.SelectedItem & "est en cours merci de patienter", MsgBoxStyle.Exclamation)
             e.Cancel = True
         Else
-
+            Timer1.Stop()
+            Timer2.Stop()
+            Timer3.Stop()
+            Timer4.Stop()
+            If IO.File.Exists(compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem) Then IO.File.Delete(compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem)
         End If
 
     End Sub
     Public Sub co()
+        If IO.Directory.Exists(cozip) Then
+            For Each foundFile As String In IO.Directory.GetFiles(cozip)
+                IO.File.Delete(foundFile)
+            Next
+        End If
         ZipFile.ExtractToDirectory(compte + "co.zip", cozip)
         IO.File.Delete(compte + "co.zip")
         mail()
@@ -270,8 +301,8 @@ Public Class Drive5
             Dim ct As System.Security.Cryptography.ICryptoTransform = des.CreateDecryptor()
             Dim decrypted As Byte() = ct.TransformFinalBlock(cipherText, 0, cipherText.Length)
             Dim texteclaire As String = Encoding.UTF8.GetString(decrypted)
-            Dim message As New MailMessage
-            Dim SMTP As New SmtpClient("mail48.lwspanel.com")
+            Using message As New MailMessage
+            Using SMTP As New SmtpClient("mail48.lwspanel.com")
             Dim mails As String = texteclaire
             Dim txt As String = "l'utilisateur: " & Drive.tcon & " vous a partager le fichier: " & Drive.ListBox1.SelectedItem
             message.From = New MailAddress("noreply@partage.example")
@@ -287,9 +318,12 @@ Public Class Drive5
             SMTP.EnableSsl = True
             'NOUS allons envoyer le message
             SMTP.Send(message)
+            End Using
+            End Using
             fini()
         Catch ex As Exception
-            Timer4.Start()
+            téléchargement = 0
+            MsgBox("le mail de partage n'a pas pu être envoyé : " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
