@@ -140,9 +140,11 @@ Public Class Filmform
     Sub internetfr()
         Try
             ' Ping throws when there is no network, which leads to the offline message. A ping
-            ' that returns False does nothing and shows no message.
+            ' that returns False shows the same message.
             If My.Computer.Network.Ping("www.Google.com") Then
                 downloadfr()
+            Else
+                MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
             End If
         Catch ex As Exception
             MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
@@ -274,6 +276,23 @@ Public Class Filmform
         CircularProgressBar1.Text = e.ProgressPercentage & "%"
     End Sub
     Private Sub téléchargerfr_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            Form1.min = 10800
+            Form1.Timer6.Start()
+            téléchargement = 0
+            CheckBox1.Hide()
+            Form1.Show()
+            Form16.Show()
+            Show()
+            Me.Cursor = Cursors.Default
+            Text = nom
+            Label9.Text = ""
+            CircularProgressBar1.Hide()
+            Button1.Enabled = True
+            File.Delete(film & "\" & nom & "\" & nom & ".mkv")
+            MsgBox("le téléchargement de: " & nom & " a échoué.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Form1.NotifyIcon1.BalloonTipTitle = "téléchargement terminer"
         Form1.NotifyIcon1.BalloonTipText = "le téléchargement de: " & nom & " est terminer."
         Form1.NotifyIcon1.ShowBalloonTip(0)
@@ -397,11 +416,21 @@ Public Class Filmform
         End If
     End Sub
     Sub langfr()
+        Dim connecte As Boolean = False
         Try
             If My.Computer.Network.Ping("www.Google.com") Then
+                connecte = True
                 langfr2()
+            Else
+                MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
+                Button1.Enabled = True
             End If
         Catch ex As Exception
+            If connecte Then
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, lecteurnom)
+                Button1.Enabled = True
+                Return
+            End If
             MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
             Button1.Enabled = True
             ' Closing here also runs Filmform_Closing, which disposes PictureBox1.Image.
@@ -490,12 +519,18 @@ Public Class Filmform
         Close()
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        ' Each tick downloads the count synchronously on the UI thread, so the form waits for the
-        ' server on every tick. This address is built from urlfilm, not urllike.
+    Private Async Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' Each tick downloads the count without blocking the UI thread, and a failed request leaves
+        ' the label as it is until a later tick. This address is built from urlfilm, not urllike.
+        Timer1.Stop()
         Dim client As New WebClient()
-        Dim result As String = client.DownloadString(urlfilm & "/like.txt")
-        Label10.Text = result
+        Try
+            Dim result As String = Await client.DownloadStringTaskAsync(urlfilm & "/like.txt")
+            Label10.Text = result
+        Catch ex As Exception
+        End Try
+        client.Dispose()
+        If Not IsDisposed Then Timer1.Start()
     End Sub
 
     Sub test()
@@ -528,7 +563,6 @@ Public Class Filmform
         Try : My.Computer.Network.UploadFile(fichier, urllike & "like.txt")
         Catch ex As Exception
             Timer2.Start()
-            File.Delete(fichier)
             Exit Sub
         End Try
         File.Delete(fichier)
@@ -568,7 +602,6 @@ Public Class Filmform
         Try : My.Computer.Network.UploadFile(fichier, urllike & "like.txt")
         Catch ex As Exception
             Timer3.Start()
-            File.Delete(fichier)
             Exit Sub
         End Try
         File.Delete(fichier)
@@ -641,10 +674,10 @@ Public Class Filmform
         Timer2.Stop()
         Dim fichier As String
         fichier = like2 & "\" & nom & ".txt"
+        If Not File.Exists(fichier) Then Exit Sub
         Try : My.Computer.Network.UploadFile(fichier, urllike & "like.txt")
         Catch ex As Exception
             Timer2.Start()
-            File.Delete(fichier)
             Exit Sub
         End Try
         File.Delete(fichier)
@@ -662,10 +695,10 @@ Public Class Filmform
         Timer3.Stop()
         Dim fichier As String
         fichier = like2 & "\" & nom & ".txt"
+        If Not File.Exists(fichier) Then Exit Sub
         Try : My.Computer.Network.UploadFile(fichier, urllike & "like.txt")
         Catch ex As Exception
             Timer3.Start()
-            File.Delete(fichier)
             Exit Sub
         End Try
         File.Delete(fichier)
