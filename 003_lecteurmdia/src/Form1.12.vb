@@ -517,7 +517,7 @@ Partial Public Class Form1
             ' reel(0) = 1 runs daily at hour reel(1) and minute reel(2). reel(0) = 2 also requires
             ' day of month reel(3).
             If TimeOfDay.Hour = reel(1) And TimeOfDay.Minute = reel(2) Then
-                If File.Exists("lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip") Then
+                If File.Exists(mesbacup & "\lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip") Then
                     Timer19.Start()
                 Else
                     ' Timer19 stays stopped while the worker runs and is restarted only in
@@ -534,7 +534,7 @@ Partial Public Class Form1
             End If
         ElseIf reel(0) = 2 Then
             If Today.Day = reel(3) And TimeOfDay.Hour = reel(1) And TimeOfDay.Minute = reel(2) Then
-                If File.Exists("lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip") Then
+                If File.Exists(mesbacup & "\lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip") Then
                     Timer19.Start()
                 Else
                     BackgroundWorker1.RunWorkerAsync()
@@ -567,6 +567,9 @@ Partial Public Class Form1
         Else
 
         End If
+        ' Parts of the name are not zero-padded, so 9 hours 5 minutes gives "a 9h5".
+        ' CreateFromDirectory throws if that file already exists.
+        ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
         ' lastedbackup lines are, in order: 1, day, month, year, hour, minute.
         Dim write15431 As New StreamWriter(lastedbackup)
         write15431.WriteLine(1)
@@ -577,15 +580,19 @@ Partial Public Class Form1
         write15431.WriteLine(TimeOfDay.Minute)
 
         write15431.Close()
-        ' Parts of the name are not zero-padded, so 9 hours 5 minutes gives "a 9h5".
-        ' CreateFromDirectory throws if that file already exists.
-        ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
 
 
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Dim reel As String() = IO.File.ReadAllLines(fichierconfigbackup)
+        If e.Error IsNot Nothing Then
+            NotifyIcon1.BalloonTipTitle = "backup"
+            NotifyIcon1.BalloonTipText = "échec de la backup"
+            NotifyIcon1.ShowBalloonTip(1)
+            Timer19.Start()
+            Exit Sub
+        End If
 
 
         If reel(4) = 2 And tree = 0 Then
@@ -670,8 +677,9 @@ Partial Public Class Form1
                     'Service compte-rendu
                     servertemps = 1
                     servertemps2 = 0
-                Else
-
+                    Timer9.Start()
+                ElseIf rs = 1 Then
+                    Timer9.Start()
                 End If
             Else
                 Timer9.Start()
