@@ -21,9 +21,9 @@ Partial Public Class Form1
     ''' </summary>
     Dim lines428() As String = File.ReadAllLines(compteco)
     ''' <summary>
-    ''' An empty file throws here.
+    ''' An empty file gives an empty string here.
     ''' </summary>
-    Private tcon = lines428(0)
+    Private tcon = If(lines428.Length > 0, lines428(0), "")
     Dim rdm As Integer = 0
     Dim dostempfilm As String = ""
 
