@@ -35,6 +35,7 @@ Partial Public Class Form1
             ' Mute before assigning URL, since setting URL on this control starts playback. The
             ' probe should never be heard.
             AxWindowsMediaPlayer2.settings.mute = True
+            AxWindowsMediaPlayer2.settings.autoStart = False
             AxWindowsMediaPlayer2.URL = OpenFileDialog2.FileName
             ' Pausing keeps the probe player from running on in the background while it is only
             ' used for its name.
@@ -133,7 +134,9 @@ Partial Public Class Form1
             Dim img() As String = IO.File.ReadAllLines(imgmusique)
             If img(0) = 1 Then
                 ' Image.FromFile keeps the picture file open until the Image is disposed.
+                Dim oldImg As Image = PictureBox2.Image
                 PictureBox2.Image = Image.FromFile(img(2))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             Else
 
             End If
