@@ -354,7 +354,7 @@ Partial Public Class Form1
     Private Sub VolumeMuteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VolumeMuteToolStripMenuItem.Click, Label1.Click
         ' The level is saved before muting because aze6 forces the volume to 0 on every tick while
         ' mute is on in fullscreen. volumemute is then the only record of the level to restore.
-        volumemute = AxWindowsMediaPlayer1.settings.volume
+        If Not AxWindowsMediaPlayer1.settings.mute Then volumemute = AxWindowsMediaPlayer1.settings.volume
         AxWindowsMediaPlayer1.settings.mute = True
         Label1.Text = "mute"
         PictureBox8.Show()
@@ -538,15 +538,18 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Any exception in this block ends in the same offline message. That includes a failed
-    ''' download, an unreadable or empty notification file, or a first line that is not numeric. A
-    ''' Ping that simply returns False skips everything silently, with no message.
+    ''' Any exception in this block ends in a message: the offline message when the Ping or the
+    ''' download fails, otherwise the exception's own text, as for an unreadable or empty
+    ''' notification file or a first line that is not numeric. A Ping that simply returns False
+    ''' skips everything silently, with no message.
     ''' </summary>
     Private Sub ComboBox1_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedValueChanged
+        Dim connecte As Boolean = False
         Try
             If My.Computer.Network.Ping("www.google.com") Then
                 Dim WC As New Net.WebClient
                 Dim data As String = WC.DownloadString("http://downloads.example/app/server%20temps.txt")
+                connecte = True
 
                 ' Only the first line of the notification file is read. An empty file makes
                 ' lignes(0) throw, which lands in the Catch below.
@@ -564,9 +567,11 @@ Partial Public Class Form1
 
                 End If
             End If
-        Catch ex As Exception
+        Catch ex As Exception When Not connecte
 
             MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Erreur")
 
         End Try
     End Sub
