@@ -259,7 +259,7 @@ Partial Public Class Form1
             '9999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999999
         ElseIf ComboBox1.SelectedItem = "Fun Radio France" Then
             PictureBox2.Image = My.Resources.Fun_Radio_France
-            AxWindowsMediaPlayer1.URL = " http://icecast.funradio.fr/fun-1-44-128?listen=webCwsBCggNCQgLDQUGBAcGBg"
+            AxWindowsMediaPlayer1.URL = "http://icecast.funradio.fr/fun-1-44-128?listen=webCwsBCggNCQgLDQUGBAcGBg"
             NotifyIcon1.BalloonTipTitle = lecteurnom
             NotifyIcon1.BalloonTipText = "vous écouter: Fun Radio France"
             ListBox1.Items.Add("Fun Radio France : " & Today & " : " & TimeOfDay)
@@ -355,8 +355,16 @@ Partial Public Class Form1
             r = ds & Un & "\flux.txt"
             ' A missing file throws here, and an empty file makes ks(0) throw. Only the first line
             ' is used as the stream URL, and any further lines are ignored.
-            Dim ks As String() = File.ReadAllLines(r)
-            AxWindowsMediaPlayer1.URL = ks(0)
+            Try
+                Dim ks As String() = File.ReadAllLines(r)
+                AxWindowsMediaPlayer1.URL = ks(0)
+            Catch
+                For Each srchInFile In ListBox1.Items
+                    objWriter.WriteLine(srchInFile)
+                Next
+                objWriter.Close()
+                Throw
+            End Try
             ListBox1.Items.Add(ComboBox1.SelectedItem & " : " & Today & " : " & TimeOfDay)
             For Each srchInFile In ListBox1.Items
                 objWriter.WriteLine(srchInFile)
