@@ -23,6 +23,7 @@ Partial Public Class Form1
         ' gets speed and go-to enabled, no cover art and a "regarder" balloon.
         If OpenFileDialog2.FileName.EndsWith(".mp3") Then
             Dim flux() As String
+            Try
             flux = System.IO.File.ReadAllLines(imgmusique)
             ' The line is compared to the integer 1, so with late binding the text is converted to
             ' a number. "1" matches, other numbers fall through, and non-numeric text throws. When
@@ -30,10 +31,20 @@ Partial Public Class Form1
             ' cover image path.
             If flux(0) = 1 Then
 
+                Dim ancienne As Image = PictureBox2.Image
                 PictureBox2.Image = Image.FromFile(flux(2))
+                If ancienne IsNot Nothing Then ancienne.Dispose()
             Else
 
             End If
+
+            Catch
+                For Each Items In ListBox1.Items
+                    containeraside.WriteLine(Items)
+                Next
+                containeraside.Close()
+                Throw
+            End Try
 
             ' currentMedia is read only after URL is assigned, so the name used in the balloon,
             ' the history and the title belongs to the new file.
@@ -170,16 +181,22 @@ Partial Public Class Form1
         End If
     End Sub
     Public Sub langfr4()
+        Dim connecte As Boolean = False
         Try
             ' Only an exception from Ping shows the offline message. If Ping returns False, the
             ' method ends silently, with the playlist untouched and nothing played.
             If My.Computer.Network.Ping("www.google.com") Then
                 ' The playlist is cleared only after the connection check succeeds, so a failed
                 ' check leaves the current media queued.
+                connecte = True
                 AxWindowsMediaPlayer1.currentPlaylist.clear()
                 langfr5()
             End If
         Catch ex As Exception
+            If connecte Then
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, lecteurnom)
+                Return
+            End If
             MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
         End Try
     End Sub
@@ -493,10 +510,18 @@ Partial Public Class Form1
             ' "C:\radios\Jazz\flux.txt".
             Dim st = ch & choix & "\flux.txt"
             Dim lires() As String
-            lires = System.IO.File.ReadAllLines(st)
-            ' Only the first line of flux.txt is used as the stream URL. An empty file makes this
-            ' index throw.
-            AxWindowsMediaPlayer1.URL = lires(0)
+            Try
+                lires = System.IO.File.ReadAllLines(st)
+                ' Only the first line of flux.txt is used as the stream URL. An empty file makes this
+                ' index throw.
+                AxWindowsMediaPlayer1.URL = lires(0)
+            Catch
+                For Each Items In ListBox1.Items
+                    containeraside.WriteLine(Items)
+                Next
+                containeraside.Close()
+                Throw
+            End Try
             ' The history entry uses the selected item as typed in the list, so the folder name
             ' and the history label are always the same text.
             ListBox1.Items.Add(ComboBox1.SelectedItem & " : " & Today() & " : " & TimeOfDay)
