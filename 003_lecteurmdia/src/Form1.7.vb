@@ -253,10 +253,9 @@ Partial Public Class Form1
             Dim score As New FileInfo(My.Application.CommandLineArgs(0))
             If score.Exists Then
                 TextBox3.Text = Path.GetFullPath(score.ToString)
-                ' EndsWith is case-sensitive, so ".MP3" does not match here and ends up in the
-                ' incompatible branch. Only the uppercase ".AVI" and ".MP4" are accepted for
-                ' video.
-                If TextBox3.Text.EndsWith(".mp3") Then
+                ' The extension checks ignore case, so ".MP3" matches here just like ".mp3", and
+                ' video extensions are accepted in any case.
+                If TextBox3.Text.EndsWith(".mp3", StringComparison.OrdinalIgnoreCase) Then
                     AxWindowsMediaPlayer1.URL = TextBox3.Text
                     PictureBox2.Show()
                     PictureBox1.Hide()
@@ -289,7 +288,7 @@ Partial Public Class Form1
                     ' .mp3.
                     start()
 
-                ElseIf TextBox3.Text.EndsWith(".mp4") Or TextBox3.Text.EndsWith(".mkv") Or TextBox3.Text.EndsWith(".avi") Or TextBox3.Text.EndsWith(".mov") Or TextBox3.Text.EndsWith(".wmv") Or TextBox3.Text.EndsWith(".ts") Or TextBox3.Text.EndsWith(".m4v") Or TextBox3.Text.EndsWith(".AVI") Or TextBox3.Text.EndsWith(".MP4") Then
+                ElseIf TextBox3.Text.EndsWith(".mp4", StringComparison.OrdinalIgnoreCase) Or TextBox3.Text.EndsWith(".mkv", StringComparison.OrdinalIgnoreCase) Or TextBox3.Text.EndsWith(".avi", StringComparison.OrdinalIgnoreCase) Or TextBox3.Text.EndsWith(".mov", StringComparison.OrdinalIgnoreCase) Or TextBox3.Text.EndsWith(".wmv", StringComparison.OrdinalIgnoreCase) Or TextBox3.Text.EndsWith(".ts", StringComparison.OrdinalIgnoreCase) Or TextBox3.Text.EndsWith(".m4v", StringComparison.OrdinalIgnoreCase) Or TextBox3.Text.EndsWith(".AVI", StringComparison.OrdinalIgnoreCase) Or TextBox3.Text.EndsWith(".MP4", StringComparison.OrdinalIgnoreCase) Then
                     PictureBox3.Anchor = AnchorStyles.None
                     OpenFileDialog2.FileName = TextBox3.Text
                     ' The main player is stopped and its playlist cleared first, so the previous
@@ -300,6 +299,7 @@ Partial Public Class Form1
                     ' The second player is muted and paused. It is only used to read the media
                     ' name, so it makes no sound and does not advance.
                     AxWindowsMediaPlayer2.settings.mute = True
+                    AxWindowsMediaPlayer2.settings.autoStart = False
                     AxWindowsMediaPlayer2.URL = OpenFileDialog2.FileName
                     AxWindowsMediaPlayer2.Ctlcontrols.pause()
                     Dim namefile As String = AxWindowsMediaPlayer2.currentMedia.name
@@ -338,7 +338,7 @@ Partial Public Class Form1
 
     Private Sub Form1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim ab As String
-        ab = lines428(0)
+        ab = If(lines428.Length > 0, lines428(0), "")
 
         ' The settings file must have at least five lines, because index 4 is read below.
         Dim settings() As String = System.IO.File.ReadAllLines(settings1)
@@ -390,6 +390,7 @@ Partial Public Class Form1
                     oufile2.WriteLine(0)
                     oufile2.Close()
                     NotifyIcon1.Visible = False
+                    NotifyIcon2.Visible = False
                     fermature.Show()
                 End If
 
