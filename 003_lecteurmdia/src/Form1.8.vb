@@ -30,9 +30,9 @@ Partial Public Class Form1
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Only the first of several dropped files is used.
             Dim f As String = e.Data.GetData(DataFormats.FileDrop)(0)
-            ' EndsWith is case-sensitive, so only the listed spellings pass; ".Mp4" or ".MKV" are
-            ' refused. If the data is not a file drop, the effect is left unchanged.
-            If f.EndsWith(".mp4") Or f.EndsWith(".mkv") Or f.EndsWith(".avi") Or f.EndsWith(".mov") Or f.EndsWith(".wmv") Or f.EndsWith(".ts") Or f.EndsWith(".m4v") Or f.EndsWith(".AVI") Or f.EndsWith(".MP4") Then
+            ' The extension checks ignore case, so ".Mp4" or ".MKV" pass as well. If the data is
+            ' not a file drop, the effect is left unchanged.
+            If f.EndsWith(".mp3", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mp4", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mkv", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".avi", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mov", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".wmv", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".ts", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".m4v", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".AVI", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".MP4", StringComparison.OrdinalIgnoreCase) Then
                 e.Effect = DragDropEffects.All
             Else
                 e.Effect = DragDropEffects.None
@@ -43,8 +43,8 @@ Partial Public Class Form1
         AjoutéAuFavorisToolStripMenuItem.Enabled = True
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim f As String = e.Data.GetData(DataFormats.FileDrop)(0)
-            ' The mp3 branch must match the exact lower-case ".mp3" ending.
-            If f.EndsWith(".mp3") Then
+            ' The mp3 branch matches a ".mp3" ending in any case.
+            If f.EndsWith(".mp3", StringComparison.OrdinalIgnoreCase) Then
                 ' The StreamWriter overwrites the history file, so the file always mirrors the
                 ' full ListBox content.
                 Dim fich As New StreamWriter(historique)
@@ -72,7 +72,7 @@ Partial Public Class Form1
                 AjoutéUnMarqueurToolStripMenuItem.Enabled = True
                 Me.Text = lecteurnom & ": " & AxWindowsMediaPlayer1.currentMedia.name
                 noti2()
-            ElseIf f.EndsWith(".mp4") Or f.EndsWith(".mkv") Or f.EndsWith(".avi") Or f.EndsWith(".mov") Or f.EndsWith(".wmv") Or f.EndsWith(".ts") Or f.EndsWith(".m4v") Or f.EndsWith(".AVI") Or f.EndsWith(".MP4") Then
+            ElseIf f.EndsWith(".mp4", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mkv", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".avi", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mov", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".wmv", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".ts", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".m4v", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".AVI", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".MP4", StringComparison.OrdinalIgnoreCase) Then
                 OpenFileDialog2.FileName = f
                 ' The first player is stopped and cleared before the video is handled, so the old
                 ' media does not keep playing underneath.
@@ -83,6 +83,7 @@ Partial Public Class Form1
                 ' media name can build the marker file path, e.g. "film" gives marqueur &
                 ' "film.txt".
                 AxWindowsMediaPlayer2.settings.mute = True
+                AxWindowsMediaPlayer2.settings.autoStart = False
                 AxWindowsMediaPlayer2.URL = OpenFileDialog2.FileName
                 AxWindowsMediaPlayer2.Ctlcontrols.pause()
                 Dim nomvide As String = AxWindowsMediaPlayer2.currentMedia.name
@@ -140,7 +141,7 @@ Partial Public Class Form1
         AjoutéAuFavorisToolStripMenuItem.Enabled = True
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim f As String = e.Data.GetData(DataFormats.FileDrop)(0)
-            If f.EndsWith(".mp4") Or f.EndsWith(".mkv") Or f.EndsWith(".avi") Or f.EndsWith(".mov") Or f.EndsWith(".wmv") Or f.EndsWith(".ts") Or f.EndsWith(".m4v") Or f.EndsWith(".AVI") Or f.EndsWith(".MP4") Then
+            If f.EndsWith(".mp3", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mp4", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mkv", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".avi", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mov", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".wmv", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".ts", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".m4v", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".AVI", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".MP4", StringComparison.OrdinalIgnoreCase) Then
                 e.Effect = DragDropEffects.All
             Else
                 e.Effect = DragDropEffects.None
@@ -151,7 +152,7 @@ Partial Public Class Form1
         AjoutéAuFavorisToolStripMenuItem.Enabled = True
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim f As String = e.Data.GetData(DataFormats.FileDrop)(0)
-            If f.EndsWith(".mp3") Then
+            If f.EndsWith(".mp3", StringComparison.OrdinalIgnoreCase) Then
                 Dim fich As New StreamWriter(historique)
                 AxWindowsMediaPlayer1.URL = f
                 TextBox1.Text = AxWindowsMediaPlayer1.URL
@@ -175,12 +176,13 @@ Partial Public Class Form1
                 AjoutéUnMarqueurToolStripMenuItem.Enabled = True
                 Me.Text = lecteurnom & ": " & AxWindowsMediaPlayer1.currentMedia.name
                 noti2()
-            ElseIf f.EndsWith(".mp4") Or f.EndsWith(".mkv") Or f.EndsWith(".avi") Or f.EndsWith(".mov") Or f.EndsWith(".wmv") Or f.EndsWith(".ts") Or f.EndsWith(".m4v") Or f.EndsWith(".AVI") Or f.EndsWith(".MP4") Then
+            ElseIf f.EndsWith(".mp4", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mkv", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".avi", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".mov", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".wmv", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".ts", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".m4v", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".AVI", StringComparison.OrdinalIgnoreCase) Or f.EndsWith(".MP4", StringComparison.OrdinalIgnoreCase) Then
                 OpenFileDialog2.FileName = f
                 AxWindowsMediaPlayer1.Ctlcontrols.stop()
                 AxWindowsMediaPlayer1.currentPlaylist.clear()
                 TextBox1.Clear()
                 AxWindowsMediaPlayer2.settings.mute = True
+                AxWindowsMediaPlayer2.settings.autoStart = False
                 AxWindowsMediaPlayer2.URL = OpenFileDialog2.FileName
                 AxWindowsMediaPlayer2.Ctlcontrols.pause()
                 Dim nomvide As String = AxWindowsMediaPlayer2.currentMedia.name
@@ -220,12 +222,15 @@ Partial Public Class Form1
     Private Sub MisAJoursToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MisAJoursToolStripMenuItem.Click
         Try
             Dim wc As New Net.WebClient
-            ' The download is only a connectivity probe and its text is ignored. Any exception,
-            ' network or HTTP, shows the offline message instead of Form2.
+            ' The download is only a connectivity probe and its text is ignored. A network failure
+            ' shows the offline message instead of Form2, and any other error, such as an HTTP
+            ' error from the server, shows its own message.
             Dim chek As String = wc.DownloadString("http://status.example/player/server%20temps.txt")
             Form2.ShowDialog()
-        Catch ex As Exception
+        Catch ex As Net.WebException When ex.Status <> Net.WebExceptionStatus.ProtocolError
             MsgBox("vous n'est pas connecter a internet", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
         End Try
     End Sub
     Private Sub BugEtModifycationToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles BugEtModifycationToolStripMenuItem1.Click
@@ -233,8 +238,10 @@ Partial Public Class Form1
             Dim wc As New Net.WebClient
             Dim chek As String = wc.DownloadString("http://status.example/player/server%20temps.txt")
             Form18.ShowDialog()
-        Catch ex As Exception
+        Catch ex As Net.WebException When ex.Status <> Net.WebExceptionStatus.ProtocolError
             MsgBox("vous n'est pas connecter a internet", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
         End Try
     End Sub
     Private Sub MessageAuDéveloppeurToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MessageAuDéveloppeurToolStripMenuItem.Click
@@ -398,8 +405,10 @@ Partial Public Class Form1
             Dim wc As New Net.WebClient
             Dim chek As String = wc.DownloadString("http://status.example/player/server%20temps.txt")
             Form83.ShowDialog()
-        Catch ex As Exception
+        Catch ex As Net.WebException When ex.Status <> Net.WebExceptionStatus.ProtocolError
             MsgBox("vous n'est pas connecter a internet", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
         End Try
     End Sub
     Private Sub DiffuserToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DiffuserToolStripMenuItem.Click
