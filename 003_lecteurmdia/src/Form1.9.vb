@@ -25,13 +25,15 @@ Partial Public Class Form1
             Try
                 Dim client As WebClient = New WebClient
                 ' The downloaded text is never used. The request only proves the status file can
-                ' be reached before Form2 opens. Any failure, whether no network or an HTTP error
-                ' from the server, lands in the Catch and shows the same "not connected" message.
+                ' be reached before Form2 opens. A network failure shows the "not connected" message,
+                ' and any other error, such as an HTTP error from the server, shows its own message.
                 Dim reponse As String = client.DownloadString("http://status.player-host.example/app/server%20temps.txt")
                 Form2.ShowDialog()
 
-            Catch ex As Exception
+            Catch ex As WebException When ex.Status <> WebExceptionStatus.ProtocolError
                 MsgBox("vous n'est pas connecter a internet", vbInformation)
+            Catch ex As Exception
+                MsgBox(ex.Message, vbCritical)
             End Try
 
         ElseIf e.KeyData = Keys.F11 Then
@@ -44,8 +46,10 @@ Partial Public Class Form1
                 ' status file could be fetched.
                 Dim reponse As String = client.DownloadString("http://status.player-host.example/app/server%20temps.txt")
                 Process.Start("https://player-host.example/")
-            Catch ex As Exception
+            Catch ex As WebException When ex.Status <> WebExceptionStatus.ProtocolError
                 MsgBox("vous n'est pas connecter a internet", vbInformation)
+            Catch ex As Exception
+                MsgBox(ex.Message, vbCritical)
 
             End Try
 
@@ -71,7 +75,7 @@ Partial Public Class Form1
             Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
             PictureBox8.Hide()
 
-        ElseIf e.Shift And e.KeyData = Keys.F3 Then
+        ElseIf e.KeyData = (Keys.Shift Or Keys.F3) Then
             volumep = AxWindowsMediaPlayer1.settings.volume.ToString
             volumep += 1
             AxWindowsMediaPlayer1.settings.volume = volumep
