@@ -333,7 +333,6 @@ Public Class Form11
             Else
                 lang4()
             End If
-            lang4()
         Else
             Dim sw1 As IO.StreamWriter
             sw1 = New System.IO.StreamWriter(settings1)
@@ -506,7 +505,6 @@ Public Class Form11
             sw4.Close()
             set3()
         End If
-        set3()
     End Sub
     Sub set3()
 
