@@ -46,6 +46,7 @@ Partial Public Class Form136
 
     Private Sub Timer5min_Tick(sender As Object, e As EventArgs) Handles Timer5min.Tick
         Timer5min.Stop()
+        Try
         If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
             ' The bookmark file is named after the current media, so a later save for the same
             ' title overwrites it. Line one holds the readable position and line two the position
@@ -56,9 +57,11 @@ Partial Public Class Form136
             writer.WriteLine(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition)
             writer.Close()
         End If
-        ' The timer is stopped before the write and restarted after it, so a failed write throws
-        ' out of the tick and leaves autosave stopped.
+        Finally
+        ' The timer is stopped before the write and restarted here, so even a failed write,
+        ' whose exception still goes on out of the tick, leaves autosave running.
         Timer5min.Start()
+        End Try
     End Sub
 
     Private Sub Timer6_Tick(sender As Object, e As EventArgs) Handles Timer6.Tick
@@ -248,7 +251,9 @@ Partial Public Class Form136
             End If
 
         Catch ex As Exception
+            Timer12.Stop()
             MsgBox("vous étre pas connecter a internet", vbInformation)
+            Timer12.Start()
         End Try
     End Sub
 
@@ -504,7 +509,12 @@ Partial Public Class Form136
                 Timer15.Start()
             Else
                 ' ExtractToDirectory throws when a file already exists in the target, so the cozip
-                ' folder is emptied after every use.
+                ' folder is emptied before and after every use.
+                If IO.Directory.Exists(variable.cozip) Then
+                    For Each foundFile As String In IO.Directory.GetFiles(variable.cozip)
+                        IO.File.Delete(foundFile)
+                    Next
+                End If
                 ZipFile.ExtractToDirectory(variable.compte & "co.zip", variable.cozip)
                 File.Delete(variable.compte & "co.zip")
                 deco789()
