@@ -13,7 +13,8 @@ Partial Public Class Form136
     Inherits System.Windows.Forms.Form
 
     Private volumep As Integer
-    Private tcon As Object = File.ReadAllLines(compteco)(0)
+    Dim lines428() As String = File.ReadAllLines(compteco)
+    Private tcon As Object = If(lines428.Length > 0, lines428(0), "")
     Private volumemute As Integer
 
     Public Sub startdb()
@@ -27,9 +28,9 @@ Partial Public Class Form136
                 ' player receives an absolute path.
                 TextBox3.Text = (System.IO.Path.GetFullPath(fi.ToString))
 
-                ' EndsWith here is case-sensitive, so ".MP3" in upper case falls through to the
-                ' incompatible balloon. The video test matches ".TS" only in upper case.
-                If TextBox3.Text.EndsWith(".mp3") Then
+                ' EndsWith here tests the lower-cased path, so extensions match in any case.
+                ' Any other extension falls through to the incompatible balloon.
+                If TextBox3.Text.ToLower().EndsWith(".mp3") Then
                     AxWindowsMediaPlayer1.URL = TextBox3.Text
                     PictureBox2.Show()
                     PictureBox1.Hide()
@@ -51,7 +52,7 @@ Partial Public Class Form136
                     fichier.Close()
                     Me.Text = "lecteur média: " & AxWindowsMediaPlayer1.currentMedia.name
                     start()
-                ElseIf TextBox3.Text.EndsWith(".mp4") Or TextBox3.Text.EndsWith(".avi") Or TextBox3.Text.EndsWith(".mkv") Or TextBox3.Text.EndsWith(".mov") Or TextBox3.Text.EndsWith(".wmv") Or TextBox3.Text.EndsWith(".TS") Then
+                ElseIf TextBox3.Text.ToLower().EndsWith(".mp4") Or TextBox3.Text.ToLower().EndsWith(".avi") Or TextBox3.Text.ToLower().EndsWith(".mkv") Or TextBox3.Text.ToLower().EndsWith(".mov") Or TextBox3.Text.ToLower().EndsWith(".wmv") Or TextBox3.Text.ToLower().EndsWith(".ts") Then
                     PictureBox3.Anchor = AnchorStyles.None
 
                     AxWindowsMediaPlayer1.URL = TextBox3.Text
@@ -284,15 +285,24 @@ Partial Public Class Form136
         Dim verificationmisajour As New WebClient
         Dim ver12 As String = verificationmisajour.DownloadString("https://files.example/s/ver.txt?dl=0")
         If vr = ver12 Then
-        ElseIf ver12 < vr And testdev2 = 1 Then
+        ElseIf versionplusrecente(ver12, CStr(vr)) And testdev2 = 1 Then
             Form162.Show()
-        ElseIf ver12 < vr Then
+        ElseIf versionplusrecente(ver12, CStr(vr)) Then
             NotifyIcon2.Visible = True
             NotifyIcon2.BalloonTipTitle = "mis a jour"
             NotifyIcon2.BalloonTipText = "une mis a jour du lecteur est disponible"
             NotifyIcon2.ShowBalloonTip(0)
         End If
     End Sub
+
+    Private Function versionplusrecente(serveur As String, installee As String) As Boolean
+        Dim vs As Version = Nothing
+        Dim vi As Version = Nothing
+        If Version.TryParse(serveur.Trim(), vs) AndAlso Version.TryParse(installee.Trim(), vi) Then
+            Return vs > vi
+        End If
+        Return String.CompareOrdinal(serveur.Trim(), installee.Trim()) > 0
+    End Function
 
     Private Sub NotifyIcon1_BalloonTipClicked(sender As Object, e As EventArgs) Handles NotifyIcon1.BalloonTipClicked
         ' NotifyIcon1 carries every kind of balloon, so the title tells them apart. Only
@@ -471,13 +481,13 @@ Partial Public Class Form136
         End If
     End Sub
     Public Sub ouvrirfr2()
-        ' Opening the writer truncates the history file before the extension test. Each branch
-        ' then writes the full ListBox back.
-        Dim fichier As New StreamWriter(historique)
+        ' Each matching branch opens the writer, which truncates the history file, and then
+        ' writes the full ListBox back.
         If OpenFileDialog2.FileName.EndsWith(".mp4") Or OpenFileDialog2.FileName.EndsWith(".avi") Or OpenFileDialog2.FileName.EndsWith(".mkv") Or OpenFileDialog2.FileName.EndsWith(".mov") Or OpenFileDialog2.FileName.EndsWith(".wmv") Or OpenFileDialog2.FileName.EndsWith(".ts") Then
             AxWindowsMediaPlayer1.URL = OpenFileDialog2.FileName
             Me.GunaComboBox1.Text = " "
             TextBox1.Text = AxWindowsMediaPlayer1.URL
+            Dim fichier As New StreamWriter(historique)
             ListBox1.Items.Add(AxWindowsMediaPlayer1.currentMedia.name & " : " & Today & " : " & TimeOfDay)
             For Each element In ListBox1.Items
                 fichier.WriteLine(element)
@@ -494,6 +504,7 @@ Partial Public Class Form136
         ElseIf OpenFileDialog2.FileName.EndsWith("mp3") Then
             AxWindowsMediaPlayer1.URL = OpenFileDialog2.FileName
             TextBox1.Text = AxWindowsMediaPlayer1.URL
+            Dim fichier As New StreamWriter(historique)
             ListBox1.Items.Add(AxWindowsMediaPlayer1.currentMedia.name & " : " & Today & " : " & TimeOfDay)
             For Each element In ListBox1.Items
                 fichier.WriteLine(element)
@@ -511,7 +522,6 @@ Partial Public Class Form136
     End Sub
     Public Sub ouvrirfr()
         Timer7.Start()
-        Dim fichier As New StreamWriter(historique)
         If OpenFileDialog2.FileName.EndsWith(".mp4") Or OpenFileDialog2.FileName.EndsWith(".avi") Or OpenFileDialog2.FileName.EndsWith(".mkv") Or OpenFileDialog2.FileName.EndsWith(".mov") Or OpenFileDialog2.FileName.EndsWith(".wmv") Or OpenFileDialog2.FileName.EndsWith(".AVI") Or OpenFileDialog2.FileName.EndsWith(".ts") Then
             AxWindowsMediaPlayer1.URL = OpenFileDialog2.FileName
             Me.GunaComboBox1.Text = " "
@@ -528,6 +538,7 @@ Partial Public Class Form136
             NotifyIcon1.BalloonTipTitle = "lecteur média"
             NotifyIcon1.BalloonTipText = "vous regarder: " + AxWindowsMediaPlayer1.currentMedia.name
             NotifyIcon1.ShowBalloonTip(1)
+            Dim fichier As New StreamWriter(historique)
             ListBox1.Items.Add(AxWindowsMediaPlayer1.currentMedia.name & " : " & Today & " : " & TimeOfDay)
             For Each element In ListBox1.Items
                 fichier.WriteLine(element)
@@ -539,7 +550,9 @@ Partial Public Class Form136
                 ' The cover path is the third line, so the file must have at least three lines
                 ' when the flag is 1. Bitmap.FromFile keeps the image file locked until the bitmap
                 ' is disposed.
+                Dim ancienneimage As Image = PictureBox2.Image
                 PictureBox2.Image = Bitmap.FromFile(line(2))
+                If ancienneimage IsNot Nothing Then ancienneimage.Dispose()
             Else
 
             End If
@@ -549,6 +562,7 @@ Partial Public Class Form136
             NotifyIcon1.BalloonTipTitle = "lecteur média"
             NotifyIcon1.BalloonTipText = "vous écouter: " + AxWindowsMediaPlayer1.currentMedia.name
             NotifyIcon1.ShowBalloonTip(1)
+            Dim fichier As New StreamWriter(historique)
             ListBox1.Items.Add(AxWindowsMediaPlayer1.currentMedia.name & " : " & Today & " : " & TimeOfDay)
             For Each element In ListBox1.Items
                 fichier.WriteLine(element)
