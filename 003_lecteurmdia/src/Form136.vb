@@ -42,9 +42,10 @@ Partial Public Class Form136
 Private Sub GunaPictureBox1_Click(sender As Object, e As EventArgs) Handles GunaPictureBox1.Click
     If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
         AxWindowsMediaPlayer2.settings.mute = True
+        AxWindowsMediaPlayer2.settings.autoStart = False
         AxWindowsMediaPlayer2.URL = OpenFileDialog2.FileName
-        ' Pause right after assigning the URL so the chosen video loads stopped instead of
-        ' starting on its own. Muting beforehand keeps any sound from the load silent.
+        ' Turn off auto-start and pause right after assigning the URL so the chosen video loads
+        ' stopped instead of starting on its own. Muting beforehand keeps any sound from the load silent.
         AxWindowsMediaPlayer2.Ctlcontrols.pause()
         Dim selectmediavideo As String = AxWindowsMediaPlayer2.currentMedia.name
         ' The bookmark path is marqueur followed directly by the media name and ".txt", so any
@@ -64,6 +65,6 @@ Private Sub GunaPictureBox1_Click(sender As Object, e As EventArgs) Handles Guna
 End Sub
 
     Private Sub GunaPictureBox4_Click(sender As Object, e As EventArgs) Handles GunaPictureBox4.Click
-        ContextMenuStrip1.Show()
+        ContextMenuStrip1.Show(MousePosition)
     End Sub
 End Class

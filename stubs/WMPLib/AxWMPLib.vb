@@ -1,6 +1,6 @@
 ' Stand-in for AxWMPLib (the Windows Media Player ActiveX control): a plain control that keeps URL,
 ' playlist, play state, position, volume and mute, and fires PlayStateChange then StatusChange
-' whenever the state changes. Setting URL starts "playing" (autoStart); it decodes nothing.
+' whenever the state changes. Setting URL starts "playing" unless settings.autoStart is off; it decodes nothing.
 Imports System.ComponentModel
 Imports WMPLib
 
@@ -56,7 +56,7 @@ Namespace AxWMPLib
                     _currentMedia = New IWMPMedia(_url)
                     currentPlaylist.appendItem(_currentMedia)
                     SetState(WMPPlayState.wmppsTransitioning)
-                    SetState(WMPPlayState.wmppsPlaying)
+                    SetState(If(settings.autoStart, WMPPlayState.wmppsPlaying, WMPPlayState.wmppsReady))
                 End If
             End Set
         End Property

@@ -59,6 +59,7 @@ Namespace WMPLib
     Public Class IWMPSettings
         Public Property volume As Integer = 50
         Public Property mute As Boolean
+        Public Property autoStart As Boolean = True
     End Class
 
     Public Class IWMPControls
