@@ -50,7 +50,7 @@ Public Class Form14
 
 
         Catch ex As Exception
-            Timer1.Start()
+            MsgBox("le message n'a pas pu être envoyé : " + ex.Message, vbCritical)
 
         End Try
     End Sub
