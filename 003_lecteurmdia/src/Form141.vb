@@ -117,11 +117,14 @@ Public Class Form141
         objdesprovider1.IV = keys1
         Dim objtransform1 As ICryptoTransform = objdesprovider1.CreateDecryptor()
         Dim decode_byte1 As Byte() = objtransform1.TransformFinalBlock(toDecode_byte1, 0, toDecode_byte1.Length)
+        objtransform1.Dispose()
+        objdesprovider1.Dispose()
         Dim result1 As System.String = System.Text.Encoding.UTF8.GetString(decode_byte1)
 
         Try
             Dim webClient3 As New System.Net.WebClient()
             Dim result3 As String = webClient3.DownloadString("http://files.app-mail.example/app/passmail.txt")
+            webClient3.Dispose()
             Dim bou As String = Label1.Text
 
             Dim body As String = "le code de vérification est le: " + bou
@@ -133,22 +136,22 @@ Public Class Form141
             Dim subject As String = "vérification de connection"
             Dim Password As String = result3
 
-            Dim mail As New MailMessage()
-            Dim smtp As New SmtpClient(smtpAddress)
+            Using mail As New MailMessage(), smtp As New SmtpClient(smtpAddress)
 
-            mail.From = New MailAddress(emailFrom)
-            mail.To.Add(emailTo)
-            mail.Subject = subject
-            mail.Body = body
+                mail.From = New MailAddress(emailFrom)
+                mail.To.Add(emailTo)
+                mail.Subject = subject
+                mail.Body = body
 
-            smtp.Port = portNumber
-            smtp.Credentials = New Net.NetworkCredential(emailFrom, Password)
-            smtp.EnableSsl = True
-            smtp.Send(mail)
+                smtp.Port = portNumber
+                smtp.Credentials = New Net.NetworkCredential(emailFrom, Password)
+                smtp.EnableSsl = True
+                smtp.Send(mail)
+            End Using
             IO.File.Delete(variable.cozip + "mail.txt")
             MsgBox("le code de vérification a été envoyé a l'addresse mail", vbInformation)
         Catch ex1 As Exception
-            Timer1.Start()
+            MsgBox("l'envoi du code de vérification a échoué", vbExclamation)
         End Try
     End Sub
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
@@ -157,7 +160,7 @@ Public Class Form141
             My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & Form3.TextBox7.Text & "/mail.txt", variable.cozip + "mail.txt")
             mail2()
         Catch ex As Exception
-            Timer2.Start()
+            MsgBox("impossible de récupérer l'adresse mail", vbExclamation)
         End Try
     End Sub
 End Class
