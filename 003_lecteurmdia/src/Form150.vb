@@ -136,7 +136,11 @@ Public Class Form150
         Next
         dl = 0
         Timer8.Start()
-        MsgBox("la Dicté: " & ListBox1.SelectedItem & " a bien êtê télécharger", MsgBoxStyle.Information)
+        If e.Error Is Nothing Then
+            MsgBox("la Dicté: " & ListBox1.SelectedItem & " a bien êtê télécharger", MsgBoxStyle.Information)
+        Else
+            MsgBox("le téléchargement de la Dicté: " & ListBox1.SelectedItem & " a échoué", MsgBoxStyle.Critical)
+        End If
         ProgressBar1.Hide()
         ProgressBar1.Value = 0
         Label3.Hide()
@@ -161,7 +165,7 @@ Public Class Form150
                 sw.Close()
                 TextBox1.Text = System.IO.File.ReadAllText(variable.dictétemp)
 
-                If TextBox1.Text.Contains(OpenFileDialog1.SafeFileName) Then
+                If ListBox1.Items.Contains(OpenFileDialog1.SafeFileName) Then
                     File.Delete(variable.dictétemp)
                     MsgBox("la dicté: " & OpenFileDialog1.SafeFileName & " est déja en ligne, merci de renomer vôtre fichier", MsgBoxStyle.Exclamation)
                 Else
@@ -193,12 +197,19 @@ Public Class Form150
         ProgressBar1.Hide()
         Label3.Text = ""
         ProgressBar1.Value = 0
+        If e.Error IsNot Nothing Then
+            up = 0
+            Timer8.Start()
+            MsgBox("la mise en ligne de la dicté: " & OpenFileDialog1.SafeFileName & " a échoué", MsgBoxStyle.Critical)
+            ftp()
+            Exit Sub
+        End If
 
 
         Dim sw As New StreamWriter(variable.dictéenligne & "/" & OpenFileDialog1.SafeFileName & ".txt")
 
 
-        sw.WriteLine(variable.ipserver & "/Dicté/" & OpenFileDialog1.SafeFileName, OpenFileDialog1.FileName)
+        sw.WriteLine(variable.ipserver & "/Dicté/" & OpenFileDialog1.SafeFileName)
 
         sw.Close()
         ListBox3.Items.Clear()
@@ -316,6 +327,7 @@ Public Class Form150
             request.Credentials = New NetworkCredential("ftpuser", variable.passftp)
 
             Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+            response.Close()
             File.Delete(variable.dictéenligne & "/" & ListBox3.SelectedItem)
             ftp()
             MsgBox("la Dicté: " & ListBox3.SelectedItem & " a bien êtê supprimer", MsgBoxStyle.Information)
@@ -417,10 +429,10 @@ Public Class Form150
 
             Next
 
+            closescomtpefini()
         Catch ex As Exception
             Timer4.Start()
         End Try
-        closescomtpefini()
     End Sub
     Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
         Timer5.Stop()
@@ -522,6 +534,7 @@ Public Class Form150
                     request1.Method = WebRequestMethods.Ftp.DeleteFile
                     request1.Credentials = New NetworkCredential("ftpuser", variable.passftp)
                     Dim response As FtpWebResponse = DirectCast(request1.GetResponse(), FtpWebResponse)
+                    response.Close()
                     filename = reader.ReadLine()
                 Loop
                 reader.Close()
@@ -546,14 +559,15 @@ Public Class Form150
                     request1.Method = WebRequestMethods.Ftp.DeleteFile
                     request1.Credentials = New NetworkCredential("ftpuser", variable.passftp)
                     Dim response As FtpWebResponse = DirectCast(request1.GetResponse(), FtpWebResponse)
+                    response.Close()
                     filenamedel = readerdel.ReadLine()
                 Loop
                 readerdel.Close()
+                closecompte()
             Catch ex As Exception
                 Timer7.Start()
             End Try
 
-            closecompte()
         End If
 
     End Sub
@@ -577,6 +591,7 @@ Public Class Form150
                 request1.Credentials = New NetworkCredential("ftpuser", variable.passftp)
 
                 Dim response As FtpWebResponse = DirectCast(request1.GetResponse(), FtpWebResponse)
+                response.Close()
                 filename = reader.ReadLine()
 
             Loop
@@ -613,9 +628,11 @@ Public Class Form150
                 request1.Credentials = New NetworkCredential("ftpuser", variable.passftp)
 
                 Dim response As FtpWebResponse = DirectCast(request1.GetResponse(), FtpWebResponse)
+                response.Close()
                 filename = reader.ReadLine()
-                closecompte()
             Loop
+            reader.Close()
+            closecompte()
 
         Catch ex As Exception
             Timer7.Start()
