@@ -24,6 +24,7 @@ Partial Public Class Form16
     ''' buttons for the page edge.
     ''' </summary>
     Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
+        Try
         ' ListBox2's item count is treated as the number of the last page. When the current page
         ' already equals it, nothing is downloaded or changed.
         If (pagesacctuel = ListBox2.Items.Count) Then
@@ -32,12 +33,14 @@ Partial Public Class Form16
             ' Button4 stays disabled while the synchronous downloads run on the UI thread. The
             ' edge check at the end of the method decides whether it comes back.
             Button4.Enabled = False
-            Dim client As WebClient = New WebClient()
+            Dim downloadString As String
+            Using client As WebClient = New WebClient()
 
-            ' This reads the film count of the page still on screen, because pagesacctuel has not
-            ' been advanced yet. CDbl throws on text that is not a number. Only counts 1 to 8
-            ' match a branch, so any other count releases nothing.
-            Dim downloadString As String = client.DownloadString(variable.ipsite & "Film/pages/page" & pagesacctuel & "/film.txt")
+                ' This reads the film count of the page still on screen, because pagesacctuel has not
+                ' been advanced yet. CDbl throws on text that is not a number. Only counts 1 to 8
+                ' match a branch, so any other count releases nothing.
+                downloadString = client.DownloadString(variable.ipsite & "Film/pages/page" & pagesacctuel & "/film.txt")
+            End Using
             If CDbl(downloadString) = 1 Then
                 ' Image.FromFile keeps its file locked until the image is disposed, so the current
                 ' page's posters must be released here or the delete loop below would fail on
@@ -87,6 +90,14 @@ Partial Public Class Form16
                 PictureBox7.Image.Dispose()
                 PictureBox8.Image.Dispose()
             End If
+            PictureBox1.Hide()
+            PictureBox2.Hide()
+            PictureBox3.Hide()
+            PictureBox4.Hide()
+            PictureBox5.Hide()
+            PictureBox6.Hide()
+            PictureBox7.Hide()
+            PictureBox8.Hide()
 
             ' This empties the whole temp folder, not only the posters. The path is rebuilt from
             ' dostempfilm and the bare file name, so dostempfilm must end with a path separator.
@@ -103,10 +114,12 @@ Partial Public Class Form16
             ' For example, moving from page 2 of 5 shows "Film streaming pages 3/5". The page
             ' value comes from the pages field and not from ListBox2.
             Me.Text = "Film streaming pages " & pagesacctuel & "/" & pages
-            Dim client1 As WebClient = New WebClient()
-            ' This is a second request, for the new page's count. It decides how many posters are
-            ' fetched and how many slots are shown.
-            Dim downloadString1 As String = client1.DownloadString(variable.ipsite & "Film/pages/page" & pagesacctuel & "/film.txt")
+            Dim downloadString1 As String
+            Using client1 As WebClient = New WebClient()
+                ' This is a second request, for the new page's count. It decides how many posters are
+                ' fetched and how many slots are shown.
+                downloadString1 = client1.DownloadString(variable.ipsite & "Film/pages/page" & pagesacctuel & "/film.txt")
+            End Using
             If CDbl(downloadString1) = 1 Then
                 ' Poster n of page P is fetched from pageP/filmn/image.jpg and saved as
                 ' imagen.jpg. It stays locked while shown, which is why the next page change
@@ -260,6 +273,7 @@ Partial Public Class Form16
             End If
         End If
 
+        Finally
         ' The edge check runs whether or not a page was loaded. That way the last page always
         ' leaves Button4 disabled, and a click there only refreshes button state.
         If (pagesacctuel = ListBox2.Items.Count) Then
@@ -273,5 +287,6 @@ Partial Public Class Form16
         End If
         ' Button5 is enabled unconditionally on every click, including when no page was loaded.
         Button5.Enabled = True
+        End Try
     End Sub
 End Class
