@@ -17,15 +17,18 @@ Partial Public Class Form16
         ' On page 1 the click does nothing.
         If pagesacctuel = 1 Then
         Else
-            ' Back stays disabled while the page loads. If any download or file call throws, the
-            ' handler stops and Back remains disabled.
+            ' Back stays disabled while the page loads. The edge check at the end runs even when a
+            ' download or file call throws, and decides whether Back comes back.
             Button5.Enabled = False
-            Dim webclient As New Net.WebClient()
+            Try
+            Dim afficher As String
             ' This count is read before the page number changes, so it tells how many boxes the
             ' current page filled and must release. Under late-bound comparison, text such as "3"
             ' matches 3, non-numeric text throws, and a count outside 1 to 8 matches no branch, so
             ' nothing is disposed.
-            Dim afficher As String = webclient.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film.txt")
+            Using webclient As New Net.WebClient()
+                afficher = webclient.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film.txt")
+            End Using
 
             ' Boxes 1 to n are assumed to hold images loaded for this page. Calling Dispose on a
             ' box whose Image is Nothing throws.
@@ -91,6 +94,14 @@ Partial Public Class Form16
                 PictureBox8.Image.Dispose()
 
             End If
+            PictureBox1.Hide()
+            PictureBox2.Hide()
+            PictureBox3.Hide()
+            PictureBox4.Hide()
+            PictureBox5.Hide()
+            PictureBox6.Hide()
+            PictureBox7.Hide()
+            PictureBox8.Hide()
             ' This deletes every file directly in dostempfilm, including posters not shown;
             ' subfolders are left alone. Because the file name is appended to dostempfilm,
             ' dostempfilm must end with a path separator, for example "C:\tmp\" & "image1.jpg".
@@ -107,11 +118,13 @@ Partial Public Class Form16
             ' For example, the title shows "Film streaming pages 2/5" when moving back from page 3
             ' of 5.
             Me.Text = "Film streaming pages " & pagesacctuel & "/" & pages
-            Dim webclient1 As New Net.WebClient()
+            Dim afficher1 As String
 
             ' This count of the earlier page decides how many posters are downloaded and how many
-            ' boxes are shown. A value outside 1 to 8 loads nothing and changes no visibility.
-            Dim afficher1 As String = webclient1.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film.txt")
+            ' boxes are shown. A value outside 1 to 8 loads nothing and leaves every box hidden.
+            Using webclient1 As New Net.WebClient()
+                afficher1 = webclient1.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film.txt")
+            End Using
 
             If afficher1 = 1 Then
                 ' Poster N of page P comes from ipsite & "Film/pages/pageP/filmN/image.jpg", so
@@ -263,6 +276,7 @@ Partial Public Class Form16
                 PictureBox8.Show()
             End If
 
+            Finally
             ' Once page 1 is reached there is no earlier page, so Back stays off and focus moves
             ' to Button4, since a disabled button cannot keep focus.
             If pagesacctuel = 1 Then
@@ -276,6 +290,7 @@ Partial Public Class Form16
             ' The page just left lies after this one, so Button4 is always enabled after moving
             ' back.
             Button4.Enabled = True
+            End Try
 
         End If
 
