@@ -111,26 +111,31 @@ Partial Public Class Form16
         ' is deleted after reading so the next click can reuse the name.
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film1/nom.txt", dostempfilm + "nom.txt")
         Dim lines As String() = File.ReadAllLines(dostempfilm + "nom.txt")
+        File.Delete(dostempfilm + "nom.txt")
         ' Only the first line of the file is kept.
         Filmform.nom = lines(0)
-        File.Delete(dostempfilm + "nom.txt")
         ' Reuses the thumbnail already stored in the temporary folder instead of downloading it
         ' again. FromFile keeps image1.jpg locked while this image lives.
+        Dim oldImage As Image = Filmform.PictureBox1.Image
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image1.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web1 As New System.Net.WebClient
         ' The duration is read straight into a string with no temporary file, so it keeps the
         ' whole text, line breaks included.
         Dim filmtemps As String = web1.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film1/time.txt")
         Filmform.time = filmtemps
         ' Author and date follow the same download, read first line, delete steps as the name.
-        My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film1/auteur.txt", dostempfilm + "auteur.txt")
-        Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
-        Filmform.auteur = lines2(0)
-        File.Delete(dostempfilm + "auteur.txt")
+        Try
+            My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film1/auteur.txt", dostempfilm + "auteur.txt")
+            Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
+            Filmform.auteur = lines2(0)
+        Finally
+            File.Delete(dostempfilm + "auteur.txt")
+        End Try
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film1/date.txt", dostempfilm + "date.txt")
         Dim lines1 As String() = File.ReadAllLines(dostempfilm + "date.txt")
-        Filmform.filmdate = lines1(0)
         File.Delete(dostempfilm + "date.txt")
+        Filmform.filmdate = lines1(0)
         ' ipsite is joined without a slash, so it must end with one. For example, page 2 gives
         ' ipsite & "Film/pages/page2/film1/".
         Filmform.urlfilm = ipsite & "Film/pages/page" & pagesacctuel & "/film1/"
@@ -144,20 +149,22 @@ Partial Public Class Form16
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film2/nom.txt", dostempfilm + "nom.txt")
         Dim lines As String() = File.ReadAllLines(dostempfilm + "nom.txt")
-        Filmform.nom = lines(0)
         File.Delete(dostempfilm + "nom.txt")
+        Filmform.nom = lines(0)
+        Dim oldImage As Image = Filmform.PictureBox1.Image
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image2.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web2 As New System.Net.WebClient
         Dim filmtemps As String = web2.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film2/time.txt")
         Filmform.time = filmtemps
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film2/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
-        Filmform.auteur = lines2(0)
         File.Delete(dostempfilm + "auteur.txt")
+        Filmform.auteur = lines2(0)
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film2/date.txt", dostempfilm + "date.txt")
         Dim lines1 As String() = File.ReadAllLines(dostempfilm + "date.txt")
-        Filmform.filmdate = lines1(0)
         File.Delete(dostempfilm + "date.txt")
+        Filmform.filmdate = lines1(0)
         Filmform.urlfilm = ipsite & "Film/pages/page" & pagesacctuel & "/film2/"
         Filmform.urllike = ipserver & "/Film/pages/page" & pagesacctuel & "/film2/"
         Filmform.ShowDialog()
@@ -166,20 +173,22 @@ Partial Public Class Form16
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film3/nom.txt", dostempfilm + "nom.txt")
         Dim lines As String() = File.ReadAllLines(dostempfilm + "nom.txt")
-        Filmform.nom = lines(0)
         File.Delete(dostempfilm + "nom.txt")
+        Filmform.nom = lines(0)
+        Dim oldImage As Image = Filmform.PictureBox1.Image
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image3.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web3 As New System.Net.WebClient
         Dim filmtemps As String = web3.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film3/time.txt")
         Filmform.time = filmtemps
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film3/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
-        Filmform.auteur = lines2(0)
         File.Delete(dostempfilm + "auteur.txt")
+        Filmform.auteur = lines2(0)
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film3/date.txt", dostempfilm + "date.txt")
         Dim lines1 As String() = File.ReadAllLines(dostempfilm + "date.txt")
-        Filmform.filmdate = lines1(0)
         File.Delete(dostempfilm + "date.txt")
+        Filmform.filmdate = lines1(0)
         Filmform.urlfilm = ipsite & "Film/pages/page" & pagesacctuel & "/film3/"
         Filmform.urllike = ipserver & "/Film/pages/page" & pagesacctuel & "/film3/"
         Filmform.ShowDialog()
@@ -188,20 +197,22 @@ Partial Public Class Form16
     Private Sub PictureBox4_Click(sender As Object, e As EventArgs) Handles PictureBox4.Click
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film4/nom.txt", dostempfilm + "nom.txt")
         Dim lines As String() = File.ReadAllLines(dostempfilm + "nom.txt")
-        Filmform.nom = lines(0)
         File.Delete(dostempfilm + "nom.txt")
+        Filmform.nom = lines(0)
+        Dim oldImage As Image = Filmform.PictureBox1.Image
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image4.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web4 As New System.Net.WebClient
         Dim filmtemps As String = web4.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film4/time.txt")
         Filmform.time = filmtemps
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film4/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
-        Filmform.auteur = lines2(0)
         File.Delete(dostempfilm + "auteur.txt")
+        Filmform.auteur = lines2(0)
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film4/date.txt", dostempfilm + "date.txt")
         Dim lines1 As String() = File.ReadAllLines(dostempfilm + "date.txt")
-        Filmform.filmdate = lines1(0)
         File.Delete(dostempfilm + "date.txt")
+        Filmform.filmdate = lines1(0)
         Filmform.urlfilm = ipsite & "Film/pages/page" & pagesacctuel & "/film4/"
         Filmform.urllike = ipserver & "/Film/pages/page" & pagesacctuel & "/film4/"
         Filmform.ShowDialog()
@@ -210,20 +221,22 @@ Partial Public Class Form16
     Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film5/nom.txt", dostempfilm + "nom.txt")
         Dim lines As String() = File.ReadAllLines(dostempfilm + "nom.txt")
-        Filmform.nom = lines(0)
         File.Delete(dostempfilm + "nom.txt")
+        Filmform.nom = lines(0)
+        Dim oldImage As Image = Filmform.PictureBox1.Image
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image5.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web5 As New System.Net.WebClient
         Dim filmtemps As String = web5.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film5/time.txt")
         Filmform.time = filmtemps
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film5/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
-        Filmform.auteur = lines2(0)
         File.Delete(dostempfilm + "auteur.txt")
+        Filmform.auteur = lines2(0)
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film5/date.txt", dostempfilm + "date.txt")
         Dim lines1 As String() = File.ReadAllLines(dostempfilm + "date.txt")
-        Filmform.filmdate = lines1(0)
         File.Delete(dostempfilm + "date.txt")
+        Filmform.filmdate = lines1(0)
         Filmform.urlfilm = ipsite & "Film/pages/page" & pagesacctuel & "/film5/"
         Filmform.urllike = ipserver & "/Film/pages/page" & pagesacctuel & "/film5/"
         Filmform.ShowDialog()
@@ -232,20 +245,22 @@ Partial Public Class Form16
     Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film6/nom.txt", dostempfilm + "nom.txt")
         Dim lines As String() = File.ReadAllLines(dostempfilm + "nom.txt")
-        Filmform.nom = lines(0)
         File.Delete(dostempfilm + "nom.txt")
+        Filmform.nom = lines(0)
+        Dim oldImage As Image = Filmform.PictureBox1.Image
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image6.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web6 As New System.Net.WebClient
         Dim filmtemps As String = web6.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film6/time.txt")
         Filmform.time = filmtemps
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film6/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
-        Filmform.auteur = lines2(0)
         File.Delete(dostempfilm + "auteur.txt")
+        Filmform.auteur = lines2(0)
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film6/date.txt", dostempfilm + "date.txt")
         Dim lines1 As String() = File.ReadAllLines(dostempfilm + "date.txt")
-        Filmform.filmdate = lines1(0)
         File.Delete(dostempfilm + "date.txt")
+        Filmform.filmdate = lines1(0)
         Filmform.urlfilm = ipsite & "Film/pages/page" & pagesacctuel & "/film6/"
         Filmform.urllike = ipserver & "/Film/pages/page" & pagesacctuel & "/film6/"
         Filmform.ShowDialog()
