@@ -19,6 +19,10 @@ Partial Public Class Form16
         Else
             Directory.CreateDirectory(dostempfilm)
         End If
+        ' Images left by an earlier opening are removed so the downloads can create them again.
+        For numImage As Integer = 1 To 8
+            File.Delete(dostempfilm & "image" & numImage & ".jpg")
+        Next
 
 
         '-------------lecture des pages net 1
