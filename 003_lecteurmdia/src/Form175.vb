@@ -33,7 +33,11 @@ Public Class Form175
         dl = 0
         ProgressBar1.Style = ProgressBarStyle.Blocks
         ProgressBar1.Value = 100
-        MsgBox("exportation terminé", MsgBoxStyle.Information)
+        If e.Error IsNot Nothing Then
+            MsgBox("échec de l'exportation: " & e.Error.Message, MsgBoxStyle.Critical)
+        Else
+            MsgBox("exportation terminé", MsgBoxStyle.Information)
+        End If
         Me.Close()
     End Sub
 
