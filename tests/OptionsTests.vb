@@ -256,6 +256,26 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub Importing_a_file_that_is_not_a_CLM_archive_keeps_the_data()
+        Using m = NewPlayer()
+            m.Put("programme/lecteur média/Favoris/radio.txt", "gardé")
+            m.Put("pas une archive.CLM", "texte")
+            Dim log = m.Run("lecteur média.exe", "OptionsTests.ImportNotAnArchive")
+            Assert.Contains("msgbox: l'importation a échoué", log)
+            Assert.Equal("gardé", File.ReadAllLines(Path.Combine(m.PlayerData, "Favoris", "radio.txt"))(0))
+        End Using
+    End Sub
+
+    Public Shared Sub ImportNotAnArchive()
+        Dim f As Object = Options(MainWindow())
+        Tab(f, "TabPage5")
+        Click(f, "Button17")
+        Choose(Ctl(f, "OpenFileDialog1"), Path.Combine(Application.StartupPath, "..", "pas une archive.CLM"))
+        Answer()
+        Threading.Thread.Sleep(5000)
+    End Sub
+
+    <Fact>
     Public Sub Profiles_are_made_deleted_exported_imported_and_locked_by_a_password()
         Using m = NewPlayer()
             Dim chloe = Path.Combine(m.Home, "chloe")

@@ -18,6 +18,8 @@ Public Class Form176
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        ' A missing or unreadable archive throws here, before anything is deleted.
+        ZipFile.OpenRead(importconfig).Dispose()
         ' The folder is emptied first because ExtractToDirectory throws when an entry's file
         ' already exists.
         Dim fichiers() As String = System.IO.Directory.GetFiles(repertoireavis)
@@ -36,7 +38,11 @@ Public Class Form176
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        MsgBox("importation téminer, un redémarage est nécesaire", MsgBoxStyle.Information)
+        If e.Error IsNot Nothing Then
+            MsgBox("l'importation a échoué : " & e.Error.Message, MsgBoxStyle.Critical)
+        Else
+            MsgBox("importation téminer, un redémarage est nécesaire", MsgBoxStyle.Information)
+        End If
         ' End stops the process at once, so the Closing check is not run.
         Process.Start("rememarage.exe")
         End
