@@ -5,6 +5,10 @@ Public Class Form178
     Dim dl As Integer = 1
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
+        ' Parts are not zero-padded: day 5, month 3 at 9:07 gives "5-3-... a 9h7".
+        ' CreateFromDirectory throws if the file exists, as with two backups in one minute.
+        System.IO.Compression.ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\" & "lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
+
         ' Line order (flag 1, day, month, year, hour, minute) must match the indexes read back in
         ' RunWorkerCompleted.
         Dim sw As New IO.StreamWriter(lastedbackup)
@@ -15,10 +19,6 @@ Public Class Form178
         sw.WriteLine(TimeOfDay.Hour)
         sw.WriteLine(TimeOfDay.Minute)
         sw.Close()
-
-        ' Parts are not zero-padded: day 5, month 3 at 9:07 gives "5-3-... a 9h7".
-        ' CreateFromDirectory throws if the file exists, as with two backups in one minute.
-        System.IO.Compression.ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\" & "lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
     End Sub
 
     Private Sub Form178_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -41,6 +41,11 @@ Public Class Form178
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         dl = 0
+        If e.Error IsNot Nothing Then
+            MsgBox("la backup a échoué: " & e.Error.Message, vbCritical)
+            Me.Close()
+            Return
+        End If
         MsgBox("la backup c'est éffectuer avec sucées", vbInformation)
         Form3.ListBox5.Items.Clear()
         For Each f As String In IO.Directory.GetFiles(mesbacup)
