@@ -6,6 +6,8 @@ Public Class Form179
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' Written in the order RunWorkerCompleted reads it: flag 1 at index 0, then day, month,
         ' year, hour, minute.
+        System.IO.Compression.ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\" & "lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
+
         Dim sw As New IO.StreamWriter(lastedbackup)
         sw.WriteLine(1)
         sw.WriteLine(Today.Day)
@@ -14,8 +16,6 @@ Public Class Form179
         sw.WriteLine(TimeOfDay.Hour)
         sw.WriteLine(TimeOfDay.Minute)
         sw.Close()
-
-        System.IO.Compression.ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\" & "lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
     End Sub
 
     Private Sub Form179_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -35,7 +35,11 @@ Public Class Form179
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         dl = 0
-        MsgBox("la backup c'est éffectuer avec sucées", vbInformation)
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, vbCritical)
+        Else
+            MsgBox("la backup c'est éffectuer avec sucées", vbInformation)
+        End If
 
         Form3.ListBox5.Items.Clear()
         ' Every file in mesbacup is listed by name only, without its path.
