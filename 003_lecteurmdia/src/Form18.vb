@@ -8,13 +8,20 @@ Public Class Form18
         langfr1()
     End Sub
     Sub langfr1()
+        Dim connecte As Boolean = False
         Try
             If My.Computer.Network.Ping("www.Google.com") Then
+                connecte = True
                 langfr2()
+            Else
+                MsgBox("Vous êtes actuellement pas connecté à Internet", 64 + 0, "Hors connexion")
+                Me.Close()
             End If
-        Catch ex As Exception
+        Catch ex As Exception When Not connecte
             MsgBox("Vous êtes actuellement pas connecté à Internet", 64 + 0, "Hors connexion")
             Me.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, 16 + 0)
         End Try
 
     End Sub
@@ -34,24 +41,26 @@ Public Class Form18
                 Else
                     vr1 = "version: Béta " + variable.vr2
                 End If
-                Dim webclient As New WebClient
-                Dim passmail = webclient.DownloadString("http://files.player.example/app/passmail.txt")
+                Dim passmail As String
+                Using webclient As New WebClient
+                    passmail = webclient.DownloadString("http://files.player.example/app/passmail.txt")
+                End Using
                 Dim nom = tbnom.Text
                 Dim mail1 = tbmail.Text
                 Dim quelletype = cbq.Text
                 Dim bugcm = cbb.Text
                 Dim explication = tbexplication.Text
                 Dim message = "compte lecteur média de: " + nom + vbCrLf + "mail: " + mail1 + vbCrLf + "bug ou modifycation: " + bugcm + vbCrLf + "quelle type: " + quelletype + vbCrLf + "explication: " + explication + vbCrLf + vr1 + vbCrLf + "OS: " + My.Computer.Info.OSFullName
-                Dim email As New MailMessage
-                Dim smtp As New SmtpClient("mail48.lwspanel.com")
-                email.From = New MailAddress("noreply@player.example")
-                email.To.Add("contact@player.example")
-                email.Subject = "bug ou modifycation"
-                email.Body = message
-                smtp.Port = "587"
-                smtp.Credentials = New NetworkCredential("noreply@player.example", passmail)
-                smtp.EnableSsl = True
-                smtp.Send(email)
+                Using email As New MailMessage, smtp As New SmtpClient("mail48.lwspanel.com")
+                    email.From = New MailAddress("noreply@player.example")
+                    email.To.Add("contact@player.example")
+                    email.Subject = "bug ou modifycation"
+                    email.Body = message
+                    smtp.Port = "587"
+                    smtp.Credentials = New NetworkCredential("noreply@player.example", passmail)
+                    smtp.EnableSsl = True
+                    smtp.Send(email)
+                End Using
                 MsgBox("le message a été envoyé", 64 + 0)
                 tbnom.Text = ""
                 tbprenom.Text = ""
@@ -76,8 +85,10 @@ Public Class Form18
                 Else
                     vr1 = "version: Béta " + variable.vr2
                 End If
-                Dim webclient As New WebClient
-                Dim passmail = webclient.DownloadString("http://files.player.example/app/passmail.txt")
+                Dim passmail As String
+                Using webclient As New WebClient
+                    passmail = webclient.DownloadString("http://files.player.example/app/passmail.txt")
+                End Using
                 Dim nom = tbnom.Text
                 Dim prenom = tbprenom.Text
                 Dim mail1 = tbmail.Text
@@ -85,16 +96,16 @@ Public Class Form18
                 Dim bugcm = cbb.Text
                 Dim explication = tbexplication.Text
                 Dim message = "nom: " + nom + vbCrLf + "prénom: " + prenom + vbCrLf + "mail: " + mail1 + vbCrLf + "bug ou modifycation: " + bugcm + vbCrLf + "quelle type: " + quelletype + vbCrLf + "explication: " + explication + vbCrLf + vr1 + vbCrLf + "OS: " + My.Computer.Info.OSFullName
-                Dim email As New MailMessage
-                Dim smtp As New SmtpClient("mail48.lwspanel.com")
-                email.From = New MailAddress("noreply@player.example")
-                email.To.Add("contact@player.example")
-                email.Subject = "bug ou modifycation"
-                email.Body = message
-                smtp.Port = "587"
-                smtp.Credentials = New NetworkCredential("noreply@player.example", passmail)
-                smtp.EnableSsl = True
-                smtp.Send(email)
+                Using email As New MailMessage, smtp As New SmtpClient("mail48.lwspanel.com")
+                    email.From = New MailAddress("noreply@player.example")
+                    email.To.Add("contact@player.example")
+                    email.Subject = "bug ou modifycation"
+                    email.Body = message
+                    smtp.Port = "587"
+                    smtp.Credentials = New NetworkCredential("noreply@player.example", passmail)
+                    smtp.EnableSsl = True
+                    smtp.Send(email)
+                End Using
                 MsgBox("le message a été envoyé", 64 + 0)
                 tbnom.Text = ""
                 tbprenom.Text = ""
@@ -117,8 +128,10 @@ Public Class Form18
 
                 Exit Sub
             End If
-            Dim webclient As New WebClient
-            Dim passmail = webclient.DownloadString("http://files.player.example/app/passmail.txt")
+            Dim passmail As String
+            Using webclient As New WebClient
+                passmail = webclient.DownloadString("http://files.player.example/app/passmail.txt")
+            End Using
             Dim nom = tbnom.Text
             Dim prenom = tbprenom.Text
             Dim mail1 = tbmail.Text
@@ -126,16 +139,16 @@ Public Class Form18
             Dim bugcm = cbb.Text
             Dim explication = tbexplication.Text
             Dim message = "nom: " + nom + vbCrLf + "prénom: " + prenom + vbCrLf + "mail: " + mail1 + vbCrLf + "bug ou modifycation: " + bugcm + vbCrLf + "quelle type: " + quelletype + vbCrLf + "explication: " + explication
-            Dim email As New MailMessage
-            Dim smtp As New SmtpClient("mail48.lwspanel.com")
-            email.From = New MailAddress("noreply@player.example")
-            email.To.Add("contact@player.example")
-            email.Subject = "bug ou modifycation"
-            email.Body = message
-            smtp.Port = "587"
-            smtp.Credentials = New NetworkCredential("noreply@player.example", passmail)
-            smtp.EnableSsl = True
-            smtp.Send(email)
+            Using email As New MailMessage, smtp As New SmtpClient("mail48.lwspanel.com")
+                email.From = New MailAddress("noreply@player.example")
+                email.To.Add("contact@player.example")
+                email.Subject = "bug ou modifycation"
+                email.Body = message
+                smtp.Port = "587"
+                smtp.Credentials = New NetworkCredential("noreply@player.example", passmail)
+                smtp.EnableSsl = True
+                smtp.Send(email)
+            End Using
             MsgBox("le message a été envoyé", 64 + 0)
             tbnom.Text = ""
             tbprenom.Text = ""
@@ -145,7 +158,7 @@ Public Class Form18
             tbexplication.Text = ""
             Me.Close()
         Catch ex As Exception
-            Timer1.Start()
+            MsgBox("le message n'a pas pu être envoyé" + vbCrLf + ex.Message, 16 + 0)
         End Try
     End Sub
 
@@ -240,7 +253,7 @@ Public Class Form18
             My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & tbnom.Text & "/mail.txt", variable.cozip & "mail.txt")
             dlcozip2()
         Catch ex As Exception
-            Timer3.Start()
+            MsgBox("impossible de récupérer l'adresse mail du compte" + vbCrLf + ex.Message, 48 + 0)
         End Try
     End Sub
 
@@ -253,24 +266,26 @@ Public Class Form18
             Else
                 vr1 = "version: Béta " + variable.vr2
             End If
-            Dim webclient As New WebClient
-            Dim passmail = webclient.DownloadString("http://files.player.example/app/passmail.txt")
+            Dim passmail As String
+            Using webclient As New WebClient
+                passmail = webclient.DownloadString("http://files.player.example/app/passmail.txt")
+            End Using
             Dim nom = tbnom.Text
             Dim mail1 = tbmail.Text
             Dim quelletype = cbq.Text
             Dim bugcm = cbb.Text
             Dim explication = tbexplication.Text
             Dim message = "compte lecteur média de: " + nom + vbCrLf + "mail: " + mail1 + vbCrLf + "bug ou modifycation: " + bugcm + vbCrLf + "quelle type: " + quelletype + vbCrLf + "explication: " + explication + vbCrLf + vr1 + vbCrLf + "OS: " + My.Computer.Info.OSFullName
-            Dim email As New MailMessage
-            Dim smtp As New SmtpClient("mail48.lwspanel.com")
-            email.From = New MailAddress("noreply@player.example")
-            email.To.Add("contact@player.example")
-            email.Subject = "bug ou modifycation"
-            email.Body = message
-            smtp.Port = "587"
-            smtp.Credentials = New NetworkCredential("noreply@player.example", passmail)
-            smtp.EnableSsl = True
-            smtp.Send(email)
+            Using email As New MailMessage, smtp As New SmtpClient("mail48.lwspanel.com")
+                email.From = New MailAddress("noreply@player.example")
+                email.To.Add("contact@player.example")
+                email.Subject = "bug ou modifycation"
+                email.Body = message
+                smtp.Port = "587"
+                smtp.Credentials = New NetworkCredential("noreply@player.example", passmail)
+                smtp.EnableSsl = True
+                smtp.Send(email)
+            End Using
             MsgBox("le message a été envoyé", 64 + 0)
             tbnom.Text = ""
             tbprenom.Text = ""
@@ -280,7 +295,7 @@ Public Class Form18
             tbexplication.Text = ""
             Me.Close()
         Catch ex As Exception
-            Timer2.Start()
+            MsgBox("le message n'a pas pu être envoyé" + vbCrLf + ex.Message, 16 + 0)
             Exit Sub
         End Try
     End Sub
