@@ -35,6 +35,8 @@ Public Class Form181
     End Sub
 
     Private Sub ComboBox1_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedValueChanged
+        ComboBox2.Items.Clear()
+        Button1.Hide()
         For Each subFolder2 As String In Directory.GetDirectories(dossérie & "\" & ComboBox1.SelectedItem & "\")
             Dim dinf As DirectoryInfo = New DirectoryInfo(subFolder2)
             ComboBox2.Items.Add(dinf.Name)
@@ -64,6 +66,10 @@ Public Class Form181
             Dim map1 As New IO.FileInfo(Files)
             ListBox1.Items.Add(map1.Name)
         Next
+        If ListBox1.Items.Count = 0 Then
+            MsgBox("vous avez téléchargé aucun épisode", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         Dim reader As String() = File.ReadAllLines(notification)
         Form1.AxWindowsMediaPlayer1.currentPlaylist.clear()
         Form1.GunaAdvenceButton1.Show()
