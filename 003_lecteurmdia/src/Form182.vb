@@ -6,6 +6,8 @@ Public Class Form182
     Dim dl As Integer = 1
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
+
         Dim writer As New StreamWriter(lastedbackup)
 
         writer.WriteLine(1)
@@ -15,8 +17,6 @@ Public Class Form182
         writer.WriteLine(TimeOfDay.Hour)
         writer.WriteLine(TimeOfDay.Minute)
         writer.Close()
-
-        ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
 
     End Sub
 
@@ -32,7 +32,11 @@ Public Class Form182
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         dl = 0
-        MsgBox("la backup c'est éffectuer avec sucées", MsgBoxStyle.Information)
+        If e.Error IsNot Nothing Then
+            MsgBox("la backup a échoué: " & e.Error.Message, MsgBoxStyle.Critical)
+        Else
+            MsgBox("la backup c'est éffectuer avec sucées", MsgBoxStyle.Information)
+        End If
         Form3.ListBox5.Items.Clear()
         For Each Files As String In Directory.GetFiles(mesbacup)
 
