@@ -26,7 +26,7 @@ Public Class Form185
             Browser.Method = Net.WebRequestMethods.Ftp.ListDirectory
 
 
-            Dim sr As New StreamReader(Browser.GetResponse.GetResponseStream())
+            Using sr As New StreamReader(Browser.GetResponse.GetResponseStream())
             Dim Line = sr.ReadLine
             While Not Line Is Nothing
                 ComboBox1.Items.Add(Line)
@@ -67,6 +67,7 @@ Public Class Form185
                 Close()
             Else
             End If
+            End Using
         Catch ex As Exception
             Timer2.Start()
         End Try
@@ -90,7 +91,7 @@ Public Class Form185
                      variable.cozip & ComboBox1.SelectedItem, "", "", False, 100000, True)
             veri()
         Catch ex As Exception
-            Timer1.Start()
+            MsgBox("le code de récupération n'a pas pu être téléchargé: " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -145,7 +146,7 @@ Public Class Form185
             Browser.Method = Net.WebRequestMethods.Ftp.ListDirectory
 
 
-            Dim sr As New StreamReader(Browser.GetResponse.GetResponseStream())
+            Using sr As New StreamReader(Browser.GetResponse.GetResponseStream())
             Dim Line = sr.ReadLine
             While Not Line Is Nothing
                 ComboBox1.Items.Add(Line)
@@ -186,8 +187,10 @@ Public Class Form185
                 Close()
             Else
             End If
+            End Using
         Catch ex As Exception
-            Timer2.Start()
+            MsgBox("impossible de récupérer les codes de récupération: " & ex.Message, MsgBoxStyle.Critical)
+            Close()
         End Try
     End Sub
 End Class
