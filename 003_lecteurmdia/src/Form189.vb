@@ -9,6 +9,9 @@ Public Class Form189
         Try
             If My.Computer.Network.Ping("www.Google.com") Then
                 langfr2()
+            Else
+                MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
+                Me.Close()
             End If
         Catch ex As Exception
             MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
@@ -34,22 +37,32 @@ Public Class Form189
 
                 Try
                     Dim objclientwebb As New System.Net.WebClient
-                    Dim passs As String = objclientwebb.DownloadString("http://app.videohub.example/app/passmail.txt")
+                    Dim passs As String
+                    Try
+                        passs = objclientwebb.DownloadString("http://app.videohub.example/app/passmail.txt")
+                    Finally
+                        objclientwebb.Dispose()
+                    End Try
                     Dim nom As String = tbnom.Text
                     Dim mail As String = tbmail.Text
                     Dim film As String = tbfilm.Text
                     Dim texts As String = "compte lecteur média de: " & nom & vbNewLine & "mail: " & mail & vbNewLine & "Série: " & film & vbNewLine & vr
                     Dim objMailMsg As New System.Net.Mail.MailMessage
                     Dim objSmtp As New System.Net.Mail.SmtpClient("mail48.lwspanel.com")
-                    objMailMsg.From = New System.Net.Mail.MailAddress("noreply@videohub.example")
-                    objMailMsg.To.Add("contact@videohub.example")
-                    objMailMsg.Subject = "Série à ajouter"
-                    objMailMsg.Body = texts
-                    objSmtp.Port = "587"
-                    objSmtp.Credentials = New System.Net.NetworkCredential("noreply@videohub.example", passs)
-                    objSmtp.EnableSsl = True
+                    Try
+                        objMailMsg.From = New System.Net.Mail.MailAddress("noreply@videohub.example")
+                        objMailMsg.To.Add("contact@videohub.example")
+                        objMailMsg.Subject = "Série à ajouter"
+                        objMailMsg.Body = texts
+                        objSmtp.Port = "587"
+                        objSmtp.Credentials = New System.Net.NetworkCredential("noreply@videohub.example", passs)
+                        objSmtp.EnableSsl = True
 
-                    objSmtp.Send(objMailMsg)
+                        objSmtp.Send(objMailMsg)
+                    Finally
+                        objMailMsg.Dispose()
+                        objSmtp.Dispose()
+                    End Try
                     MsgBox("le message a été envoyé", MsgBoxStyle.Information)
                     tbfilm.Text = ""
                     tbnom.Text = ""
@@ -77,7 +90,12 @@ Public Class Form189
             End If
 
             Dim objclientweb As New System.Net.WebClient
-            Dim pass As String = objclientweb.DownloadString("http://app.videohub.example/app/passmail.txt")
+            Dim pass As String
+            Try
+                pass = objclientweb.DownloadString("http://app.videohub.example/app/passmail.txt")
+            Finally
+                objclientweb.Dispose()
+            End Try
             Dim nomm As String = tbnom.Text
             Dim prenomm As String = tbprenom.Text
             Dim mailm As String = tbmail.Text
@@ -85,14 +103,19 @@ Public Class Form189
             Dim text As String = "nom: " & nomm & vbNewLine & "prénom: " & prenomm & vbNewLine & "mail: " & mailm & vbNewLine & "Série: " & filmm & vbNewLine & vr2
             Dim objMailMessage As New System.Net.Mail.MailMessage
             Dim objSmtpClient As New System.Net.Mail.SmtpClient("mail48.lwspanel.com")
-            objMailMessage.From = New System.Net.Mail.MailAddress("noreply@videohub.example")
-            objMailMessage.To.Add("contact@videohub.example")
-            objMailMessage.Subject = "Série à ajouter"
-            objMailMessage.Body = text
-            objSmtpClient.Port = "587"
-            objSmtpClient.Credentials = New System.Net.NetworkCredential("noreply@videohub.example", pass)
-            objSmtpClient.EnableSsl = True
-            objSmtpClient.Send(objMailMessage)
+            Try
+                objMailMessage.From = New System.Net.Mail.MailAddress("noreply@videohub.example")
+                objMailMessage.To.Add("contact@videohub.example")
+                objMailMessage.Subject = "Série à ajouter"
+                objMailMessage.Body = text
+                objSmtpClient.Port = "587"
+                objSmtpClient.Credentials = New System.Net.NetworkCredential("noreply@videohub.example", pass)
+                objSmtpClient.EnableSsl = True
+                objSmtpClient.Send(objMailMessage)
+            Finally
+                objMailMessage.Dispose()
+                objSmtpClient.Dispose()
+            End Try
             MsgBox("le message a été envoyé", MsgBoxStyle.Information)
             tbfilm.Text = ""
             tbnom.Text = ""
@@ -111,7 +134,12 @@ Public Class Form189
                 Return
             End If
             Dim objclientweb As New System.Net.WebClient
-            Dim pass As String = objclientweb.DownloadString("http://app.videohub.example/app/passmail.txt")
+            Dim pass As String
+            Try
+                pass = objclientweb.DownloadString("http://app.videohub.example/app/passmail.txt")
+            Finally
+                objclientweb.Dispose()
+            End Try
             Dim nomm As String = tbnom.Text
             Dim prenomm As String = tbprenom.Text
             Dim mailm As String = tbmail.Text
@@ -119,14 +147,19 @@ Public Class Form189
             Dim text As String = "nom: " & nomm & vbNewLine & "prénom: " & prenomm & vbNewLine & "mail: " & mailm & vbNewLine & "Série: " & filmm
             Dim objMailMessage As New System.Net.Mail.MailMessage
             Dim objSmtpClient As New System.Net.Mail.SmtpClient("mail48.lwspanel.com")
-            objMailMessage.From = New System.Net.Mail.MailAddress("noreply@videohub.example")
-            objMailMessage.To.Add("contact@videohub.example")
-            objMailMessage.Subject = "Série à ajouter"
-            objMailMessage.Body = text
-            objSmtpClient.Port = "587"
-            objSmtpClient.Credentials = New System.Net.NetworkCredential("noreply@videohub.example", pass)
-            objSmtpClient.EnableSsl = True
-            objSmtpClient.Send(objMailMessage)
+            Try
+                objMailMessage.From = New System.Net.Mail.MailAddress("noreply@videohub.example")
+                objMailMessage.To.Add("contact@videohub.example")
+                objMailMessage.Subject = "Série à ajouter"
+                objMailMessage.Body = text
+                objSmtpClient.Port = "587"
+                objSmtpClient.Credentials = New System.Net.NetworkCredential("noreply@videohub.example", pass)
+                objSmtpClient.EnableSsl = True
+                objSmtpClient.Send(objMailMessage)
+            Finally
+                objMailMessage.Dispose()
+                objSmtpClient.Dispose()
+            End Try
             MsgBox("le message a été envoyé", MsgBoxStyle.Information)
             tbfilm.Text = ""
             tbnom.Text = ""
@@ -134,7 +167,9 @@ Public Class Form189
             tbmail.Text = ""
             Me.Close()
         Catch ex As Exception
-            Timer1.Start()
+            If MsgBox("Le message n'a pas pu être envoyé. Réessayer ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation) = MsgBoxResult.Yes Then
+                Timer1.Start()
+            End If
         End Try
     End Sub
 
@@ -232,22 +267,32 @@ Public Class Form189
                 vr = "version: Béta " & variable.vr
             End If
             Dim objclientwebb As New System.Net.WebClient
-            Dim passs As String = objclientwebb.DownloadString("http://app.videohub.example/app/passmail.txt")
+            Dim passs As String
+            Try
+                passs = objclientwebb.DownloadString("http://app.videohub.example/app/passmail.txt")
+            Finally
+                objclientwebb.Dispose()
+            End Try
             Dim nom As String = tbnom.Text
             Dim mail As String = tbmail.Text
             Dim film As String = tbfilm.Text
             Dim texts As String = "compte lecteur média de: " & nom & vbNewLine & "mail: " & mail & vbNewLine & "Série: " & film & vbNewLine & vr
             Dim objMailMsg As New System.Net.Mail.MailMessage
             Dim objSmtp As New System.Net.Mail.SmtpClient("mail48.lwspanel.com")
-            objMailMsg.From = New System.Net.Mail.MailAddress("noreply@videohub.example")
-            objMailMsg.To.Add("contact@videohub.example")
-            objMailMsg.Subject = "Série à ajouter"
-            objMailMsg.Body = texts
-            objSmtp.Port = "587"
-            objSmtp.Credentials = New System.Net.NetworkCredential("noreply@videohub.example", passs)
-            objSmtp.EnableSsl = True
+            Try
+                objMailMsg.From = New System.Net.Mail.MailAddress("noreply@videohub.example")
+                objMailMsg.To.Add("contact@videohub.example")
+                objMailMsg.Subject = "Série à ajouter"
+                objMailMsg.Body = texts
+                objSmtp.Port = "587"
+                objSmtp.Credentials = New System.Net.NetworkCredential("noreply@videohub.example", passs)
+                objSmtp.EnableSsl = True
 
-            objSmtp.Send(objMailMsg)
+                objSmtp.Send(objMailMsg)
+            Finally
+                objMailMsg.Dispose()
+                objSmtp.Dispose()
+            End Try
             MsgBox("le message a été envoyé", MsgBoxStyle.Information)
             tbfilm.Text = ""
             tbnom.Text = ""
@@ -255,7 +300,9 @@ Public Class Form189
             Me.Close()
             Return
         Catch ex As Exception
-            Timer2.Start()
+            If MsgBox("Le message n'a pas pu être envoyé. Réessayer ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation) = MsgBoxResult.Yes Then
+                Timer2.Start()
+            End If
         End Try
     End Sub
 
@@ -265,7 +312,9 @@ Public Class Form189
             My.Computer.Network.DownloadFile(ipsite & "utilisateur/" & tbnom.Text & "/mail.txt", cozip & "mail.txt")
             dlcozip2()
         Catch ex As Exception
-            Timer3.Start()
+            If MsgBox("L'adresse mail n'a pas pu être récupérée. Réessayer ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation) = MsgBoxResult.Yes Then
+                Timer3.Start()
+            End If
         End Try
     End Sub
 End Class
