@@ -67,9 +67,14 @@ Public Class Form190
             My.Forms.Form1.Timer6.Start()
             Me.Close()
             My.Forms.Form92.ShowDialog()
+            If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Critical)
         Else
             My.Forms.formséries.CheckBox1.Hide()
-            MsgBox("téléchargement terminer", MsgBoxStyle.Information)
+            If e.Error Is Nothing Then
+                MsgBox("téléchargement terminer", MsgBoxStyle.Information)
+            Else
+                MsgBox(e.Error.Message, MsgBoxStyle.Critical)
+            End If
             My.Forms.Form1.Timer6.Start()
             Me.Close()
         End If
