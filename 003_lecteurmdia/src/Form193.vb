@@ -44,10 +44,17 @@ Public Class Form193
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
+        If IO.File.Exists(dosplaylist & "/" & playlistnom & ".zip") Then IO.File.Delete(dosplaylist & "/" & playlistnom & ".zip")
         IO.Compression.ZipFile.CreateFromDirectory(dosplaylist & playlistnom, dosplaylist & "/" & playlistnom & ".zip")
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+
+        If e.Error IsNot Nothing Then
+            up = 0
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical)
+            Return
+        End If
 
         Try
             My.Computer.Network.UploadFile(dosplaylist & "\info.txt", ipserver & "/playlist/" & Form191.ComboBox1.SelectedItem & "/" & playlistnom & "/info.txt")
@@ -157,6 +164,10 @@ Public Class Form193
 
     Private Sub téléchargerfr_UploadFileCompleted(sender As Object, e As System.Net.UploadFileCompletedEventArgs) Handles téléchargerfr.UploadFileCompleted
 
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            Timer3.Start()
+            Return
+        End If
 
         Call vérfifi()
 
@@ -202,7 +213,6 @@ Public Class Form193
             Dim LINE() As String = IO.File.ReadAllLines(compteco)
 
 
-            MsgBox(dosplaylist & "\info2.txt", ipsite & ipserver & "/utilisateur/" & LINE(0) & "/playlist/" & playlistnom & " - catégorie - " & Form191.ComboBox1.SelectedItem & "/info2.txt")
 
 
             My.Computer.Network.UploadFile(dosplaylist & "\info2.txt", ipserver & "/utilisateur/" & LINE(0) & "/playlist/" & playlistnom & " - catégorie - " & Form191.ComboBox1.SelectedItem & "/info2.txt")
@@ -440,7 +450,7 @@ Public Class Form193
     End Function
 
     ''' <summary>
-    ''' This runs from the completion event whether or not the transfer succeeded, so success is
+    ''' This runs from the completion event once the transfer reports no error, and success is
     ''' judged by the server listing. Each listed name becomes an empty folder under cozip, and the
     ''' archive counts as arrived when a folder of its name exists there. Names are joined as cozip
     ''' &amp; Ligne, so cozip must end with a separator.
@@ -451,15 +461,15 @@ Public Class Form193
             Dim Demande As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/" & Form191.ComboBox1.SelectedItem & "/" & playlistnom & "/")
             Demande.Credentials = New NetworkCredential("ftputilisateur", passftp)
             Demande.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim LeSR As New StreamReader(Demande.GetResponse.GetResponseStream)
-            Dim Ligne As String = LeSR.ReadLine
-            While Not Ligne Is Nothing
-                If dansCozip(Ligne) Then
-                    IO.Directory.CreateDirectory(cozip & Ligne)
-                End If
-                Ligne = LeSR.ReadLine()
-            End While
-            LeSR.Close()
+            Using LeSR As New StreamReader(Demande.GetResponse.GetResponseStream)
+                Dim Ligne As String = LeSR.ReadLine
+                While Not Ligne Is Nothing
+                    If dansCozip(Ligne) Then
+                        IO.Directory.CreateDirectory(cozip & Ligne)
+                    End If
+                    Ligne = LeSR.ReadLine()
+                End While
+            End Using
 
             If IO.Directory.Exists(cozip & playlistnom & ".zip") Then
 
@@ -547,15 +557,15 @@ Public Class Form193
             Dim Demande As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/" & Form191.ComboBox1.SelectedItem & "/" & playlistnom & "/")
             Demande.Credentials = New NetworkCredential("ftputilisateur", passftp)
             Demande.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim LeSR As New StreamReader(Demande.GetResponse.GetResponseStream)
-            Dim Ligne As String = LeSR.ReadLine
-            While Not Ligne Is Nothing
-                If dansCozip(Ligne) Then
-                    IO.Directory.CreateDirectory(cozip & Ligne)
-                End If
-                Ligne = LeSR.ReadLine()
-            End While
-            LeSR.Close()
+            Using LeSR As New StreamReader(Demande.GetResponse.GetResponseStream)
+                Dim Ligne As String = LeSR.ReadLine
+                While Not Ligne Is Nothing
+                    If dansCozip(Ligne) Then
+                        IO.Directory.CreateDirectory(cozip & Ligne)
+                    End If
+                    Ligne = LeSR.ReadLine()
+                End While
+            End Using
 
             If IO.Directory.Exists(cozip & playlistnom & ".zip") Then
 
