@@ -22,6 +22,10 @@ Public Class Form194
             Dim webdata As String = webClient.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & playliststore.ListBox8.SelectedItem & "/info2.txt")
             Label1.Text = webdata
         Catch ex As Exception
+            Label1.Text = ex.Message
+            If Not IO.File.Exists(compteco) Then
+                Exit Sub
+            End If
             Timer1.Start()
             Exit Sub
         End Try
@@ -40,6 +44,10 @@ Public Class Form194
             Dim webdata As String = webClient.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & playliststore.ListBox8.SelectedItem & "/info2.txt")
             Label1.Text = webdata
         Catch ex As Exception
+            Label1.Text = ex.Message
+            If Not IO.File.Exists(compteco) Then
+                Exit Sub
+            End If
             Timer1.Start()
             Exit Sub
         End Try
