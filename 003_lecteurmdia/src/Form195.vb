@@ -18,26 +18,26 @@ Public Class Form195
             ftpRequest.Credentials = New NetworkCredential("ftpuser", passftp)
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
 
-            Dim reader As System.IO.StreamReader
-            reader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
-            Dim dossier As String
-            dossier = reader.ReadLine()
-
-            While dossier IsNot Nothing
-                créerdossier(dossier)
-                ComboBox1.Items.Add(dossier)
-                ComboBox1.Items.Remove("utilisateur.txt")
-                ComboBox1.Items.Remove("index.php")
+            Using reader As New StreamReader(ftpRequest.GetResponse().GetResponseStream())
+                Dim dossier As String
                 dossier = reader.ReadLine()
-            End While
-            reader.Close()
-            ComboBox1.SelectedIndex = 0
+
+                While dossier IsNot Nothing
+                    créerdossier(dossier)
+                    ComboBox1.Items.Add(dossier)
+                    ComboBox1.Items.Remove("utilisateur.txt")
+                    ComboBox1.Items.Remove("index.php")
+                    dossier = reader.ReadLine()
+                End While
+                reader.Close()
+            End Using
 
             For Each Subdir As String In Directory.GetDirectories(cozip)
                 Dim Madirectory As New System.IO.FileInfo(Subdir)
                 IO.Directory.Delete(cozip & Madirectory.Name)
             Next
             ComboBox1.Items.Remove(My.Forms.tchat.utilisateurnom)
+            ComboBox1.SelectedIndex = 0
 
             If ComboBox1.Items.Count = 0 Then
                 Timer1.Start()
@@ -53,32 +53,33 @@ Public Class Form195
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
+        ComboBox1.Items.Clear()
 
         Try
             Dim ftpRequest As FtpWebRequest = WebRequest.Create(ipserver & "/" & "Utilisateur" & "/")
             ftpRequest.Credentials = New NetworkCredential("ftpuser", passftp)
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
 
-            Dim reader As System.IO.StreamReader
-            reader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
-            Dim dossier As String
-            dossier = reader.ReadLine()
-
-            While dossier IsNot Nothing
-                créerdossier(dossier)
-                ComboBox1.Items.Add(dossier)
-                ComboBox1.Items.Remove("utilisateur.txt")
-                ComboBox1.Items.Remove("index.php")
+            Using reader As New StreamReader(ftpRequest.GetResponse().GetResponseStream())
+                Dim dossier As String
                 dossier = reader.ReadLine()
-            End While
-            reader.Close()
-            ComboBox1.SelectedIndex = 0
+
+                While dossier IsNot Nothing
+                    créerdossier(dossier)
+                    ComboBox1.Items.Add(dossier)
+                    ComboBox1.Items.Remove("utilisateur.txt")
+                    ComboBox1.Items.Remove("index.php")
+                    dossier = reader.ReadLine()
+                End While
+                reader.Close()
+            End Using
 
             For Each Subdir As String In Directory.GetDirectories(cozip)
                 Dim Madirectory As New System.IO.FileInfo(Subdir)
                 IO.Directory.Delete(cozip & Madirectory.Name)
             Next
             ComboBox1.Items.Remove(My.Forms.tchat.utilisateurnom)
+            ComboBox1.SelectedIndex = 0
 
             If ComboBox1.Items.Count = 0 Then
                 Timer1.Start()
@@ -402,6 +403,7 @@ Public Class Form195
                 créerdossier(dossier)
                 dossier = reader.ReadLine()
             End While
+            reader.Close()
 
             If Directory.Exists(cozip + My.Forms.tchat.utilisateurnom) Then
                 For Each Subdir As String In Directory.GetDirectories(cozip)
@@ -437,6 +439,7 @@ Public Class Form195
                 créerdossier(dossier)
                 dossier = reader.ReadLine()
             End While
+            reader.Close()
 
             If Directory.Exists(cozip + My.Forms.tchat.utilisateurnom) Then
                 For Each Subdir As String In Directory.GetDirectories(cozip)
@@ -474,6 +477,7 @@ Public Class Form195
                 créerdossier(dossier)
                 dossier = reader.ReadLine()
             End While
+            reader.Close()
 
             If Directory.Exists(cozip + My.Forms.tchat.utilisateurnom) Then
                 For Each Subdir As String In Directory.GetDirectories(cozip)
@@ -511,6 +515,7 @@ Public Class Form195
                 créerdossier(dossier)
                 dossier = reader.ReadLine()
             End While
+            reader.Close()
 
             If Directory.Exists(cozip + My.Forms.tchat.utilisateurnom) Then
                 For Each Subdir As String In Directory.GetDirectories(cozip)
@@ -547,6 +552,7 @@ Public Class Form195
                 créerdossier(dossier)
                 dossier = reader.ReadLine()
             End While
+            reader.Close()
 
             If Directory.Exists(cozip & ComboBox1.SelectedItem) Then
                 For Each Subdir As String In Directory.GetDirectories(cozip)
@@ -584,6 +590,7 @@ Public Class Form195
                 créerdossier(dossier)
                 dossier = reader.ReadLine()
             End While
+            reader.Close()
 
             If Directory.Exists(cozip & ComboBox1.SelectedItem) Then
                 For Each Subdir As String In Directory.GetDirectories(cozip)
