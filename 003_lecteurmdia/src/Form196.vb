@@ -70,7 +70,9 @@ Public Class Form196
 
     Private Sub GunaCirclePictureBox1_Click(sender As Object, e As EventArgs) Handles GunaCirclePictureBox1.Click
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            Dim ancienneImage As Image = GunaCirclePictureBox1.Image
             GunaCirclePictureBox1.Image = image.FromFile(OpenFileDialog1.FileName)
+            If ancienneImage IsNot Nothing Then ancienneImage.Dispose()
         End If
     End Sub
     Sub dlimage()
@@ -116,6 +118,8 @@ Public Class Form196
 
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Dim dossier As String = dosprofils & "/" & TextBox1.Text & "/"
+        Dim existait As Boolean = Directory.Exists(dossier)
         Try
 
             Directory.CreateDirectory(dosprofils & "/" & TextBox1.Text & "/")
@@ -132,7 +136,8 @@ Public Class Form196
 
 
         Catch ex As Exception
-            MsgBox("des carractère interdit son de votre nom", MsgBoxStyle.Exclamation)
+            If Not existait AndAlso Directory.Exists(dossier) Then Directory.Delete(dossier, True)
+            MsgBox("des carractère interdit son de votre nom" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Class
