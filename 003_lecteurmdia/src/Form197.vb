@@ -168,12 +168,12 @@ Public Class Form197
             comtpeco2 = compte + "connecter.txt"
 
             localhost = compte + "localhost.txt"
-            settingcompte = cozip + "/setting.txt"
             date1 = compte + "date.txt"
             php = compte + "index.php"
             dictéenligne = discté + "\en Dicté en ligne\"
             dictétemp = repertoire + "dicté temp.txt"
             cozip = compte + "\co\"
+            settingcompte = cozip + "/setting.txt"
             imgmusique = repertoire + "img.txt"
             ettt = repertoire + "éditeur de texte.txt"
             marqueurtemp = repertoire + "marqueur temps.txt"
