@@ -13,8 +13,10 @@ Public Class Form198
             TextBox1.Clear()
 
         Else
+            Dim dossierCree As Boolean = False
             Try
                 Directory.CreateDirectory(dosprofils & "/" & TextBox1.Text & "/")
+                dossierCree = True
 
                 Dim writer As New StreamWriter(dosprofils & "/" & TextBox1.Text & "/" & "default.txt")
                 writer.WriteLine(0)
@@ -30,9 +32,16 @@ Public Class Form198
                 Me.Close()
 
             Catch ex As Exception
-                ' Every failure above lands here, and any step already done, such as the folder,
-                ' stays.
-                MsgBox("des carractère interdit son de votre nom", vbExclamation)
+                ' Every failure above lands here; a folder already created is removed again.
+                If dossierCree Then
+                    Try
+                        Directory.Delete(dosprofils & "/" & TextBox1.Text & "/", True)
+                    Catch
+                    End Try
+                    MsgBox(ex.Message, vbExclamation)
+                Else
+                    MsgBox("des carractère interdit son de votre nom", vbExclamation)
+                End If
             End Try
 
         End If
@@ -44,7 +53,9 @@ Public Class Form198
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             ' FromFile keeps the chosen file locked while the image lives.
+            Dim ancienne As Image = Me.GunaCirclePictureBox1.Image
             Me.GunaCirclePictureBox1.Image = Image.FromFile(OpenFileDialog1.FileName)
+            If ancienne IsNot Nothing Then ancienne.Dispose()
         End If
 
     End Sub
@@ -96,6 +107,11 @@ Public Class Form198
 
         ComboBox1.Items.Clear()
 
+        Dim img As Image = GunaCirclePictureBox1.Image
+        If img IsNot Nothing Then
+            GunaCirclePictureBox1.Image = New Bitmap(img)
+            img.Dispose()
+        End If
 
     End Sub
 End Class
