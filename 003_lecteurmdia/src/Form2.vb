@@ -77,7 +77,7 @@ Public Class Form2
 
             If canalmis = 0 Then
                 MsgBox("Le lecteur est a jour version: " & vr, MsgBoxStyle.Information, Nothing)
-                If My.Computer.Info.OSVersion.Contains("7") Then
+                If Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major = 6 AndAlso Environment.OSVersion.Version.Minor = 1 Then
                     MsgBox("Tu est encore sur windows 7 en 2022 !!!", MsgBoxStyle.Information, Nothing)
                 End If
                 Close()
@@ -90,7 +90,7 @@ Public Class Form2
                 If vrdev = Versionr111 Then
 
                     MsgBox("Le lecteur est a jour version: " & vr2, MsgBoxStyle.Information, Nothing)
-                    If My.Computer.Info.OSVersion.Contains("7") Then
+                    If Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major = 6 AndAlso Environment.OSVersion.Version.Minor = 1 Then
                         MsgBox("Tu est encore sur windows 7 en 2022 !!!", MsgBoxStyle.Information, Nothing)
                     End If
                     Close()
@@ -132,7 +132,12 @@ Public Class Form2
         Try
             If My.Computer.Network.Ping("www.Google.com") Then
 
-                misfr()
+                Try
+                    misfr()
+                Catch ex2 As Exception
+                    MsgBox(ex2.Message, MsgBoxStyle.Critical, "Erreur")
+                    Close()
+                End Try
             End If
         Catch ex As Exception
             MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
