@@ -54,7 +54,11 @@ Public Class Form202
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         File.Delete(dosprofils + nomprofils + "\nom.txt")
         dl = 0
-        MsgBox("exportation du profil: " + nomprofils + " est terminer", vbInformation)
+        If e.Error IsNot Nothing Then
+            MsgBox("l'exportation du profil: " + nomprofils + " a échoué" + vbNewLine + e.Error.Message, vbExclamation)
+        Else
+            MsgBox("exportation du profil: " + nomprofils + " est terminer", vbInformation)
+        End If
         Me.Close()
     End Sub
 
@@ -85,7 +89,19 @@ Public Class Form202
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
-        Dim infoLines = System.IO.File.ReadAllLines(dosprofils + "\temp\nom.txt")
+        Dim infoLines As String() = Nothing
+        Try
+            If e.Error Is Nothing Then infoLines = System.IO.File.ReadAllLines(dosprofils + "\temp\nom.txt")
+        Catch ex As Exception
+            infoLines = Nothing
+        End Try
+        If infoLines Is Nothing OrElse infoLines.Length = 0 Then
+            SupprimerDossierTemp()
+            dl = 0
+            MsgBox("le profil est corronpus", vbExclamation)
+            Me.Close()
+            Return
+        End If
         If Directory.Exists(dosprofils + infoLines(0)) = True Then
             dl = 0
             MsgBox("le profil: " + infoLines(0) + " exist dêjâ", vbExclamation)
@@ -109,6 +125,7 @@ Public Class Form202
                     Throw New InvalidDataException()
                 End If
                 Directory.CreateDirectory(dosprofils + infoLines(0))
+                nom = infoLines(0)
                 Me.Text = "importation du profil: " + infoLines(0)
                 BackgroundWorker3.RunWorkerAsync()
             Catch ex As Exception
@@ -134,6 +151,12 @@ Public Class Form202
         Return nomDossier.IndexOfAny(Path.GetInvalidFileNameChars()) < 0
     End Function
 
+    Private Sub SupprimerDossierTemp()
+        If Directory.Exists(dosprofils + "\temp\") Then
+            Directory.Delete(dosprofils + "\temp\", True)
+        End If
+    End Sub
+
     Private Sub BackgroundWorker3_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted
         For Each F As String In Directory.GetFiles(dosprofils + "\temp\")
             Dim FpInfo As New System.IO.FileInfo(F)
@@ -146,6 +169,13 @@ Public Class Form202
         ' The temp folder must be gone before the profile folders are listed below, or it would be
         ' counted as a profile.
         Directory.Delete(dosprofils + "\temp\")
+        If e.Error IsNot Nothing Then
+            dl = 0
+            Directory.Delete(dosprofils + nom, True)
+            MsgBox("l'importation du profil: " + nom + " a échoué" + vbNewLine + e.Error.Message, vbExclamation)
+            Me.Close()
+            Return
+        End If
         ' nom.txt only describes the archive, so it is removed from the imported profile.
         File.Delete(dosprofils + nom + "\nom.txt")
 
