@@ -192,9 +192,9 @@ Public Class MiniPlayerMusicTests
         Using m = NewPlayer()
             Dim log = m.Run("lecteur média.exe", "MiniPlayerMusicTests.MusicClips")
             Has(log, "msgbox: aucun clip trouvez",
-                "clip: Clip de: Clip du jour | /Musique/Youtube//Clip du jour/video.mp4 | False",
+                "clip: Clip de: Clip du jour | /Musique/Youtube/Clip du jour/video.mp4 | False",
                 "clip closed: True",
-                "karaoke: karaoké de: Mélodie libre | /Musique/Libre de droit//Mélodie libre/karaoke.mp4 | karaoké de: Mélodie libre | False",
+                "karaoke: karaoké de: Mélodie libre | /Musique/Libre de droit/Mélodie libre/karaoke.mp4 | karaoké de: Mélodie libre | False",
                 "karaoke paused: 2 | lecture",
                 "karaoke closed: True | False",
                 "msgbox: les paramétre ont bien êtê enregisterer",

@@ -368,14 +368,14 @@ Public Class Form25
         If AxWindowsMediaPlayer1.URL = "" Then
         Else
             If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                If AxWindowsMediaPlayer1.URL.Contains("Autre") Then
+                If AxWindowsMediaPlayer1.URL.Contains("/Musique/Autre/") Then
                     Try
                         téléchargerfr = New WebClient()
                         téléchargerfr.DownloadFileTaskAsync(New Uri(AxWindowsMediaPlayer1.URL), FolderBrowserDialog1.SelectedPath & "/" & ListBox1.SelectedItem & ".mp3")
                     Catch ex As Exception
 
                     End Try
-                ElseIf AxWindowsMediaPlayer1.URL.Contains("Rap") Then
+                ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Rap/") Then
                     Try
                         téléchargerfr = New WebClient()
                         téléchargerfr.DownloadFileTaskAsync(New Uri(AxWindowsMediaPlayer1.URL), FolderBrowserDialog1.SelectedPath & "/" & ListBox2.SelectedItem & ".mp3")
@@ -383,7 +383,7 @@ Public Class Form25
 
                     End Try
 
-                ElseIf AxWindowsMediaPlayer1.URL.Contains("Classique") Then
+                ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Classique/") Then
                     Try
                         téléchargerfr = New WebClient()
                         téléchargerfr.DownloadFileTaskAsync(New Uri(AxWindowsMediaPlayer1.URL), FolderBrowserDialog1.SelectedPath & "/" & ListBox3.SelectedItem & ".mp3")
@@ -391,28 +391,28 @@ Public Class Form25
 
                     End Try
 
-                ElseIf AxWindowsMediaPlayer1.URL.Contains("Pop") Then
+                ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Pop/") Then
                     Try
                         téléchargerfr = New WebClient()
                         téléchargerfr.DownloadFileTaskAsync(New Uri(AxWindowsMediaPlayer1.URL), FolderBrowserDialog1.SelectedPath & "/" & ListBox4.SelectedItem & ".mp3")
                     Catch ex As Exception
 
                     End Try
-                ElseIf AxWindowsMediaPlayer1.URL.Contains("Youtube") Then
+                ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Youtube/") Then
                     Try
                         téléchargerfr = New WebClient()
                         téléchargerfr.DownloadFileTaskAsync(New Uri(AxWindowsMediaPlayer1.URL), FolderBrowserDialog1.SelectedPath & "/" & ListBox5.SelectedItem & ".mp3")
                     Catch ex As Exception
 
                     End Try
-                ElseIf AxWindowsMediaPlayer1.URL.Contains("Jazz") Then
+                ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Jazz/") Then
                     Try
                         téléchargerfr = New WebClient()
                         téléchargerfr.DownloadFileTaskAsync(New Uri(AxWindowsMediaPlayer1.URL), FolderBrowserDialog1.SelectedPath & "/" & ListBox6.SelectedItem & ".mp3")
                     Catch ex As Exception
 
                     End Try
-                ElseIf AxWindowsMediaPlayer1.URL.Contains("Libre de droit") Then
+                ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Libre de droit/") Then
                     Try
                         téléchargerfr = New WebClient()
                         téléchargerfr.DownloadFileTaskAsync(New Uri(AxWindowsMediaPlayer1.URL), FolderBrowserDialog1.SelectedPath & "/" & ListBox7.SelectedItem & ".mp3")
@@ -434,7 +434,11 @@ Public Class Form25
     Private Sub téléchargerfr_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
         ProgressBar1.Value = 0
         ProgressBar1.Hide()
-        MsgBox("Le musique a bien êtê télécharger", MsgBoxStyle.Information)
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            MsgBox("Le téléchargement de la musique a échoué", MsgBoxStyle.Exclamation)
+        Else
+            MsgBox("Le musique a bien êtê télécharger", MsgBoxStyle.Information)
+        End If
     End Sub
 
     Private Sub GunaMetroTrackBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles GunaMetroTrackBar1.Scroll
@@ -457,10 +461,10 @@ Public Class Form25
 
         If AxWindowsMediaPlayer1.URL = "" Then
         Else
-            If AxWindowsMediaPlayer1.URL.Contains("Autre") Then
+            If AxWindowsMediaPlayer1.URL.Contains("/Musique/Autre/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox1.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox1.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\video.txt")
                 If reponse = 0 Then
@@ -487,10 +491,10 @@ Public Class Form25
                     Form27.Text = "Clip de: " & ListBox1.SelectedItem
                     Form27.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Rap") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Rap/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox2.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox2.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\video.txt")
                 If reponse = 0 Then
@@ -517,10 +521,10 @@ Public Class Form25
                     Form27.Text = "Clip de: " & ListBox2.SelectedItem
                     Form27.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Classique") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Classique/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox3.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox3.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\video.txt")
                 If reponse = 0 Then
@@ -547,10 +551,10 @@ Public Class Form25
                     Form27.Text = "Clip de: " & ListBox3.SelectedItem
                     Form27.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Pop") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Pop/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox4.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox4.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\video.txt")
                 If reponse = 0 Then
@@ -577,10 +581,10 @@ Public Class Form25
                     Form27.Text = "Clip de: " & ListBox4.SelectedItem
                     Form27.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Youtube") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Youtube/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox5.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox5.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\video.txt")
                 If reponse = 0 Then
@@ -607,10 +611,10 @@ Public Class Form25
                     Form27.Text = "Clip de: " & ListBox5.SelectedItem
                     Form27.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Jazz") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Jazz/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox6.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox6.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\video.txt")
                 If reponse = 0 Then
@@ -637,10 +641,10 @@ Public Class Form25
                     Form27.Text = "Clip de: " & ListBox6.SelectedItem
                     Form27.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Libre de droit") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Libre de droit/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox7.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox7.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\video.txt")
                 If reponse = 0 Then
@@ -681,10 +685,10 @@ Public Class Form25
     Private Sub PictureBox10_Click(sender As Object, e As EventArgs) Handles PictureBox10.Click
         If AxWindowsMediaPlayer1.URL = "" Then
         Else
-            If AxWindowsMediaPlayer1.URL.Contains("Autre") Then
+            If AxWindowsMediaPlayer1.URL.Contains("/Musique/Autre/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox1.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox1.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
 
                 My.Computer.Network.DownloadFile(nom1 & "\publier.txt", repertoire & "publier.txt")
@@ -696,10 +700,10 @@ Public Class Form25
 
                 MsgBox("Nom: " & AxWindowsMediaPlayer1.currentMedia.name & vbNewLine & vbNewLine & "Durée: " & AxWindowsMediaPlayer1.currentMedia.durationString & vbNewLine & vbNewLine & "publier par: " & lines(0), MsgBoxStyle.Information)
 
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Rap") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Rap/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox2.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox2.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
 
                 My.Computer.Network.DownloadFile(nom1 & "\publier.txt", repertoire & "publier.txt")
@@ -711,10 +715,10 @@ Public Class Form25
 
                 MsgBox("Nom: " & AxWindowsMediaPlayer1.currentMedia.name & vbNewLine & vbNewLine & "Durée: " & AxWindowsMediaPlayer1.currentMedia.durationString & vbNewLine & vbNewLine & "publier par: " & lines(0), MsgBoxStyle.Information)
 
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Classique") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Classique/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox3.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox3.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
 
                 My.Computer.Network.DownloadFile(nom1 & "\publier.txt", repertoire & "publier.txt")
@@ -725,10 +729,10 @@ Public Class Form25
                 File.Delete(repertoire & "publier.txt")
 
                 MsgBox("Nom: " & AxWindowsMediaPlayer1.currentMedia.name & vbNewLine & vbNewLine & "Durée: " & AxWindowsMediaPlayer1.currentMedia.durationString & vbNewLine & vbNewLine & "publier par: " & lines(0), MsgBoxStyle.Information)
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Pop") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Pop/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox4.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox4.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
 
                 My.Computer.Network.DownloadFile(nom1 & "\publier.txt", repertoire & "publier.txt")
@@ -739,10 +743,10 @@ Public Class Form25
                 File.Delete(repertoire & "publier.txt")
 
                 MsgBox("Nom: " & AxWindowsMediaPlayer1.currentMedia.name & vbNewLine & vbNewLine & "Durée: " & AxWindowsMediaPlayer1.currentMedia.durationString & vbNewLine & vbNewLine & "publier par: " & lines(0), MsgBoxStyle.Information)
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Youtube") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Youtube/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox5.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox5.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
 
                 My.Computer.Network.DownloadFile(nom1 & "\publier.txt", repertoire & "publier.txt")
@@ -753,10 +757,10 @@ Public Class Form25
                 File.Delete(repertoire & "publier.txt")
 
                 MsgBox("Nom: " & AxWindowsMediaPlayer1.currentMedia.name & vbNewLine & vbNewLine & "Durée: " & AxWindowsMediaPlayer1.currentMedia.durationString & vbNewLine & vbNewLine & "publier par: " & lines(0), MsgBoxStyle.Information)
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Jazz") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Jazz/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox6.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox6.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
 
                 My.Computer.Network.DownloadFile(nom1 & "\publier.txt", repertoire & "publier.txt")
@@ -767,10 +771,10 @@ Public Class Form25
                 File.Delete(repertoire & "publier.txt")
 
                 MsgBox("Nom: " & AxWindowsMediaPlayer1.currentMedia.name & vbNewLine & vbNewLine & "Durée: " & AxWindowsMediaPlayer1.currentMedia.durationString & vbNewLine & vbNewLine & "publier par: " & lines(0), MsgBoxStyle.Information)
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Libre de droit") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Libre de droit/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox7.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox7.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
 
                 My.Computer.Network.DownloadFile(nom1 & "\publier.txt", repertoire & "publier.txt")
@@ -795,10 +799,10 @@ Public Class Form25
     Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
         If AxWindowsMediaPlayer1.URL = "" Then
         Else
-            If AxWindowsMediaPlayer1.URL.Contains("Autre") Then
+            If AxWindowsMediaPlayer1.URL.Contains("/Musique/Autre/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox1.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox1.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\cara.txt")
                 If reponse = 0 Then
@@ -826,10 +830,10 @@ Public Class Form25
                     Form75.Show()
                     Form88.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Rap") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Rap/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox2.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox2.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\cara.txt")
                 If reponse = 0 Then
@@ -857,10 +861,10 @@ Public Class Form25
                     Form75.Show()
                     Form88.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Classique") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Classique/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox3.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox3.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\cara.txt")
                 If reponse = 0 Then
@@ -888,10 +892,10 @@ Public Class Form25
                     Form75.Show()
                     Form88.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Pop") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Pop/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox4.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox4.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\cara.txt")
                 If reponse = 0 Then
@@ -919,10 +923,10 @@ Public Class Form25
                     Form75.Show()
                     Form88.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Youtube") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Youtube/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox5.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox5.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\cara.txt")
                 If reponse = 0 Then
@@ -950,10 +954,10 @@ Public Class Form25
                     Form75.Show()
                     Form88.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Jazz") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Jazz/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox6.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox6.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\cara.txt")
                 If reponse = 0 Then
@@ -981,10 +985,10 @@ Public Class Form25
                     Form75.Show()
                     Form88.Show()
                 End If
-            ElseIf AxWindowsMediaPlayer1.URL.Contains("Libre de droit") Then
+            ElseIf AxWindowsMediaPlayer1.URL.Contains("/Musique/Libre de droit/") Then
                 Dim ochemin As String = AxWindowsMediaPlayer1.URL.Replace(ListBox7.SelectedItem, "")
                 Dim nom As String = ochemin.ToString.Replace(".mp3", "")
-                Dim nom1 As String = nom & ListBox7.SelectedItem
+                Dim nom1 As String = AxWindowsMediaPlayer1.URL.Substring(0, AxWindowsMediaPlayer1.URL.LastIndexOf("/"))
                 Dim téléchargerfr As New System.Net.WebClient
                 Dim reponse = téléchargerfr.DownloadString(nom1 & "\cara.txt")
                 If reponse = 0 Then
@@ -1233,7 +1237,7 @@ Public Class Form25
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
@@ -1252,6 +1256,7 @@ Public Class Form25
         Else
             Dim réponse As MsgBoxResult = MsgBox("voulez vous vraiment supprimer: " & ListBox8.SelectedItem & "?", MsgBoxStyle.YesNo)
             If réponse = MsgBoxResult.Yes Then
+                If System.IO.File.Exists(musique & "url.txt") Then System.IO.File.Delete(musique & "url.txt")
                 My.Computer.Network.DownloadFile(ipsite & "/utilisateur/" & nomutilisateur & "/musique/" & ListBox8.SelectedItem & "/url.txt", musique & "url.txt")
                 Dim lines() As String
                 lines = IO.File.ReadAllLines(musique & "url.txt")
@@ -1279,7 +1284,7 @@ Public Class Form25
 
                 sReponse3.Close()
                 listb2ab = ListBox9.Items.Count
-                ListBox9.SetSelected(0, True)
+                If ListBox9.Items.Count > 0 Then ListBox9.SetSelected(0, True)
                 For i As Integer = 1 To ListBox9.Items.Count
 
                     Dim requeteFtp As FtpWebRequest
@@ -1287,6 +1292,7 @@ Public Class Form25
                     requeteFtp.Method = Net.WebRequestMethods.Ftp.DeleteFile
                     requeteFtp.Credentials = New NetworkCredential("utilisateur_ftp", passftp)
                     Dim response As FtpWebResponse = requeteFtp.GetResponse
+                    response.Close()
 
                     listb2ab -= 1
                     ListBox9.SetSelected(listb2ab, True)
@@ -1297,17 +1303,20 @@ Public Class Form25
                 request.Method = WebRequestMethods.Ftp.RemoveDirectory
                 request.Credentials = New NetworkCredential("utilisateur_ftp", passftp)
                 Dim reponse As FtpWebResponse = request.GetResponse()
+                reponse.Close()
 
                 Dim requestFile As FtpWebRequest = CType(FtpWebRequest.Create(ipserver & "/utilisateur/" & nomutilisateur & "/musique/" & ListBox8.SelectedItem & "/url.txt"), FtpWebRequest)
                 requestFile.Method = WebRequestMethods.Ftp.DeleteFile
                 requestFile.Credentials = New NetworkCredential("utilisateur_ftp", passftp)
                 Dim responseFile As FtpWebResponse = requestFile.GetResponse()
+                responseFile.Close()
 
                 Dim request1 As FtpWebRequest = CType(FtpWebRequest.Create(ipserver & "/utilisateur/" & nomutilisateur & "/musique/" & ListBox8.SelectedItem & "/"), FtpWebRequest)
 
                 request1.Method = WebRequestMethods.Ftp.RemoveDirectory
                 request1.Credentials = New NetworkCredential("utilisateur_ftp", passftp)
                 Dim reponse1 As FtpWebResponse = request1.GetResponse()
+                reponse1.Close()
                 System.IO.File.Delete(musique & "url.txt")
                 ListBox9.Items.Clear()
                 listb2ab = 0
