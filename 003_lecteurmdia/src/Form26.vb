@@ -32,7 +32,7 @@ Public Class Form26
         ' The genre is found by a substring of the playing URL, and the first matching branch
         ' wins. Each genre reads its title from its own list on Form25. If nothing matches,
         ' nothing is downloaded.
-        If Form25.AxWindowsMediaPlayer1.URL.Contains("Autre") Then
+        If Form25.AxWindowsMediaPlayer1.URL.Contains("/Musique/Autre/") Then
             Try
                 téléchargerfr = New WebClient
                 ' The task is not awaited, so the Catch only sees errors raised before the
@@ -41,39 +41,39 @@ Public Class Form26
                 téléchargerfr.DownloadFileTaskAsync(New Uri(Form25.AxWindowsMediaPlayer1.URL), dosplaylist & "/" & ComboBox1.SelectedItem & "/" & Form25.ListBox1.SelectedItem & ".mp3")
             Catch ex As Exception
             End Try
-        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("Rap") Then
+        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("/Musique/Rap/") Then
             Try
                 téléchargerfr = New WebClient
                 téléchargerfr.DownloadFileTaskAsync(New Uri(Form25.AxWindowsMediaPlayer1.URL), dosplaylist & "/" & ComboBox1.SelectedItem & "/" & Form25.ListBox2.SelectedItem & ".mp3")
             Catch ex As Exception
 
             End Try
-        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("Classique") Then
+        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("/Musique/Classique/") Then
             Try
                 téléchargerfr = New WebClient
                 téléchargerfr.DownloadFileTaskAsync(New Uri(Form25.AxWindowsMediaPlayer1.URL), dosplaylist & "/" & ComboBox1.SelectedItem & "/" & Form25.ListBox3.SelectedItem & ".mp3")
             Catch ex As Exception
 
             End Try
-        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("Pop") Then
+        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("/Musique/Pop/") Then
             Try
                 téléchargerfr = New WebClient
                 téléchargerfr.DownloadFileTaskAsync(New Uri(Form25.AxWindowsMediaPlayer1.URL), dosplaylist & "/" & ComboBox1.SelectedItem & "/" & Form25.ListBox4.SelectedItem & ".mp3")
             Catch ex As Exception
             End Try
-        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("Youtube") Then
+        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("/Musique/Youtube/") Then
             Try
                 téléchargerfr = New WebClient
                 téléchargerfr.DownloadFileTaskAsync(New Uri(Form25.AxWindowsMediaPlayer1.URL), dosplaylist & "/" & ComboBox1.SelectedItem & "/" & Form25.ListBox5.SelectedItem & ".mp3")
             Catch ex As Exception
             End Try
-        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("Jazz") Then
+        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("/Musique/Jazz/") Then
             Try
                 téléchargerfr = New WebClient
                 téléchargerfr.DownloadFileTaskAsync(New Uri(Form25.AxWindowsMediaPlayer1.URL), dosplaylist & "/" & ComboBox1.SelectedItem & "/" & Form25.ListBox6.SelectedItem & ".mp3")
             Catch ex As Exception
             End Try
-        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("Libre de droit") Then
+        ElseIf Form25.AxWindowsMediaPlayer1.URL.Contains("/Musique/Libre de droit/") Then
             Try
                 téléchargerfr = New WebClient
                 téléchargerfr.DownloadFileTaskAsync(New Uri(Form25.AxWindowsMediaPlayer1.URL), dosplaylist & "/" & ComboBox1.SelectedItem & "/" & Form25.ListBox7.SelectedItem & ".mp3")
@@ -95,6 +95,10 @@ Public Class Form26
         ProgressBar1.Value = 0
         ProgressBar1.Hide()
         ComboBox1.Show()
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            MsgBox("Le téléchargement a échoué.", vbCritical)
+            Return
+        End If
         ' This must read SelectedItem before Items.Clear drops the selection.
         MsgBox("La musique est bien êtê ajjoutter a la playliste: " & ComboBox1.SelectedItem, vbInformation)
         ComboBox1.Items.Clear()
