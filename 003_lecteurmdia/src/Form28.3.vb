@@ -46,11 +46,12 @@ Partial Public Class Form28
             ' deleted, moved or locked since the drag began makes this line throw inside the event
             ' handler. With this constructor StreamReader reads UTF-8 unless a byte order mark
             ' says otherwise.
-            Dim sr As New StreamReader(fichier)
+            Using sr As New StreamReader(fichier)
 
             ' ReadToEnd reads the whole file into memory, and assigning it replaces everything
             ' already in the box. An empty file leaves the box empty.
             TextBox1.Text = sr.ReadToEnd()
+            End Using
         End If
     End Sub
 
