@@ -155,7 +155,13 @@ Public Class Form30
 
         request.Credentials = New NetworkCredential("brirono", passftp)
         request.Method = WebRequestMethods.Ftp.ListDirectory
-        Dim reader As IO.StreamReader = New IO.StreamReader(request.GetResponse().GetResponseStream())
+        Dim reader As IO.StreamReader = Nothing
+        Try
+            reader = New IO.StreamReader(request.GetResponse().GetResponseStream())
+        Catch ex As WebException
+            MsgBox(ex.Message, vbExclamation)
+            Exit Sub
+        End Try
         Dim line As String = reader.ReadLine
         While Not line Is Nothing
             IO.Directory.CreateDirectory(musique & "\temps\" & line & "\")
@@ -201,12 +207,12 @@ Public Class Form30
     End Sub
 
     ''' <summary>
-    ''' Any exception, including a song folder that already exists, ends the chain here without a
+    ''' Any exception, including a song folder that already exists, ends the chain here with a
     ''' message, so up3a1 and the uploads never run.
     ''' </summary>
     Public Sub up3a()
         Try
-            Dim req As FtpWebRequest = WebRequest.Create(ipserver & "/Musique/" & ComboBox3.SelectedItem & "/" & nom & "/")
+            Dim req As FtpWebRequest = WebRequest.Create(ipserver & "/Musique/" & ComboBox3.SelectedItem & "/" & Uri.EscapeDataString(nom) & "/")
             Dim responseStream As Stream = Nothing
             req.Credentials = New NetworkCredential("brirono", passftp)
             req.Method = WebRequestMethods.Ftp.MakeDirectory
@@ -217,6 +223,8 @@ Public Class Form30
             up3a1()
         Catch ex As Exception
             'si le dossier existe
+            Me.Text = "Mis en ligne: " & nom
+            MsgBox(ex.Message, vbExclamation)
         End Try
 
     End Sub
@@ -229,7 +237,7 @@ Public Class Form30
         sw2.Close()
         Try
             ' The user's entry is named "song - category", e.g. "a - Rap".
-            Dim req As FtpWebRequest = WebRequest.Create(ipserver & "/utilisateur/" & Form25.nomutilisateur & "/musique/" & nom & " - " & ComboBox3.SelectedItem & "/")
+            Dim req As FtpWebRequest = WebRequest.Create(ipserver & "/utilisateur/" & Form25.nomutilisateur & "/musique/" & Uri.EscapeDataString(nom) & " - " & ComboBox3.SelectedItem & "/")
             Dim responseStream As Stream = Nothing
             req.Credentials = New NetworkCredential("brirono", passftp)
             req.Method = WebRequestMethods.Ftp.MakeDirectory
@@ -238,11 +246,13 @@ Public Class Form30
             responseStream.Close()
             response.Close()
 
-            My.Computer.Network.UploadFile(musique & "\temps\url.txt", ipserver & "/utilisateur/" & Form25.nomutilisateur & "/musique/" & nom & " - " & ComboBox3.SelectedItem & "/url.txt")
+            My.Computer.Network.UploadFile(musique & "\temps\url.txt", ipserver & "/utilisateur/" & Form25.nomutilisateur & "/musique/" & Uri.EscapeDataString(nom) & " - " & ComboBox3.SelectedItem & "/url.txt")
             up3a2()
 
         Catch ex As Exception
             ' si le fichier existe
+            Me.Text = "Mis en ligne: " & nom
+            MsgBox(ex.Message, vbExclamation)
         End Try
 
 
@@ -340,7 +350,7 @@ Public Class Form30
         Dim fp() As String = IO.Directory.GetFiles(musique & "\temps\")
         For Each f As String In fp
             Dim fi As New FileInfo(f)
-            My.Computer.Network.UploadFile(musique & "\temps\" & fi.Name, ipserver & "/Musique/" & ComboBox3.SelectedItem & "/" & nom & "/" & fi.Name)
+            My.Computer.Network.UploadFile(musique & "\temps\" & fi.Name, ipserver & "/Musique/" & ComboBox3.SelectedItem & "/" & Uri.EscapeDataString(nom) & "/" & Uri.EscapeDataString(fi.Name))
         Next
         Me.Text = "Mis en ligne Terminer"
         MsgBox("La musique: " & nom & " a bien êtê mis en ligne", vbInformation)
