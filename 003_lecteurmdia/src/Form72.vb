@@ -64,6 +64,13 @@ Public Class Form72
     End Sub
 
     Private Sub téléchargerfr_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            misa = 0
+            Button1.Enabled = True
+            Button2.Enabled = True
+            MsgBox("le téléchargement a échoué", vbExclamation)
+            Exit Sub
+        End If
         Dim mismaj As StreamWriter = New StreamWriter(dosparamètres & "\widgets\mis a jours.txt")
         mismaj.WriteLine(0)
         mismaj.Close()
@@ -75,6 +82,7 @@ Public Class Form72
         lançerwidgets.WriteLine(0)
         lançerwidgets.Close()
         Form1.NotifyIcon1.Visible = False
+        File.Delete(misajours & "lecteur média update.exe")
         My.Computer.Network.DownloadFile("http://downloads.example/app/update.exe", misajours & "lecteur média update.exe")
         Dim lignes As String() = File.ReadAllLines(dosparamètres & "\widgets\lançer.txt")
         If lignes(0) = 1 Then
