@@ -45,12 +45,14 @@ Partial Public Class Form8
                 PictureBox3.Hide()
             End If
 
-            AxWindowsMediaPlayer1.Ctlcontrols.play()
-            PauseToolStripMenuItem.Enabled = True
-            PlayToolStripMenuItem.Enabled = False
-            StopToolStripMenuItem.Enabled = True
-            PictureBox2.Show()
-            PictureBox3.Hide()
+            If AxWindowsMediaPlayer1.currentPlaylist.count > 0 Then
+                AxWindowsMediaPlayer1.Ctlcontrols.play()
+                PauseToolStripMenuItem.Enabled = True
+                PlayToolStripMenuItem.Enabled = False
+                StopToolStripMenuItem.Enabled = True
+                PictureBox2.Show()
+                PictureBox3.Hide()
+            End If
         End If
     End Sub
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
@@ -115,7 +117,7 @@ Partial Public Class Form8
 
         Try
             ' A ping that returns False does nothing and shows no message. A ping or download that
-            ' throws, or a failure inside radiofr, shows the offline box instead.
+            ' throws shows the offline box instead; a failure inside radiofr shows its own message.
             If My.Computer.Network.Ping("www.Google.com") Then
                 Dim wb As New System.Net.WebClient
                 Dim webdata As String = wb.DownloadString("http://server.example/player/server%20temps.txt")
@@ -125,8 +127,10 @@ Partial Public Class Form8
                 GunaMetroTrackBar1.Value = 1
             End If
 
-        Catch ex As Exception
+        Catch ex As Exception When TypeOf ex Is System.Net.NetworkInformation.PingException OrElse TypeOf ex Is System.Net.WebException OrElse TypeOf ex Is InvalidOperationException
             MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Hors connexion")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Erreur")
         End Try
 
     End Sub
