@@ -291,11 +291,19 @@ Partial Public Class Form8
             ' "C:\radios\Europe 2\flux.txt". A missing folder or file makes ReadAllLines throw
             ' here.
             Dim dossier As String = radio & ComboBox1.SelectedItem & "\flux.txt"
-            Dim MesLignes As String() = System.IO.File.ReadAllLines(dossier)
+            Try
+                Dim MesLignes As String() = System.IO.File.ReadAllLines(dossier)
 
-            ' Only the first line of flux.txt is used as the stream address. An empty file makes
-            ' this index fail.
-            AxWindowsMediaPlayer1.URL = MesLignes(0)
+                ' Only the first line of flux.txt is used as the stream address. An empty file makes
+                ' this index fail.
+                AxWindowsMediaPlayer1.URL = MesLignes(0)
+            Catch
+                For Each StrItem As Object In Form1.ListBox1.Items
+                    sw.WriteLine(StrItem)
+                Next
+                sw.Close()
+                Throw
+            End Try
             Form1.ListBox1.Items.Add(ComboBox1.SelectedItem & " : " & Today & " : " & TimeOfDay)
             For Each StrItem As Object In Form1.ListBox1.Items
                 sw.WriteLine(StrItem)
