@@ -16,8 +16,8 @@ Public Class drive6
 
         End If
         Me.Text = Drive.OpenFileDialog1.SafeFileName
-        ' Set before the upload starts, so the window cannot be closed until the completed handler
-        ' clears it.
+        ' Set before the upload starts, so the window cannot be closed while the upload runs. The
+        ' completed handler clears it.
         fermer = 1
         If Drive.TextBox1.Text = "" Then
             Try
@@ -48,6 +48,11 @@ Public Class drive6
         fermer = 0
         GunaProgressBar1.Value = 0
         Label1.Text = "0"
+        If e.Error IsNot Nothing Then
+            MsgBox("l'importation de " + Drive.OpenFileDialog1.SafeFileName + " a échoué: " + e.Error.Message, vbExclamation)
+            Me.Close()
+            Exit Sub
+        End If
         Form1.NotifyIcon1.BalloonTipTitle = "importation terminer"
         Form1.NotifyIcon1.BalloonTipText = "l'importation de " + Drive.OpenFileDialog1.SafeFileName + " est terminer"
         Form1.NotifyIcon1.ShowBalloonTip(0)
@@ -88,11 +93,12 @@ Public Class drive6
         End If
     End Sub
     Private Sub drive6_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        If fermer = 1 Then
+        If fermer = 1 AndAlso Not Timer1.Enabled Then
             MsgBox("l'importation de " + Drive.OpenFileDialog1.SafeFileName + " est en cours merci de patienter", vbInformation)
             e.Cancel = True
 
         Else
+            Timer1.Stop()
 
 
         End If
@@ -124,6 +130,7 @@ Public Class drive6
         Timer1.Stop()
         If Drive.TextBox1.Text = "" Then
             Try
+                If téléchargerfr IsNot Nothing Then téléchargerfr.Dispose()
                 téléchargerfr = New Net.WebClient()
                 téléchargerfr.UploadFileTaskAsync(ipserver & "/" & "Utilisateur" & "/" & Drive.tcon & "/" & "Dirve" & "/" & Drive.OpenFileDialog1.SafeFileName, Drive.OpenFileDialog1.FileName)
             Catch ex As Exception
@@ -132,6 +139,7 @@ Public Class drive6
             End Try
         Else
             Try
+                If téléchargerfr IsNot Nothing Then téléchargerfr.Dispose()
                 téléchargerfr = New Net.WebClient()
                 téléchargerfr.UploadFileTaskAsync(ipserver & "/" & "Utilisateur" & "/" & Drive.tcon & "/" & "Dirve" & Drive.TextBox1.Text & "/" & Drive.OpenFileDialog1.SafeFileName, Drive.OpenFileDialog1.FileName)
             Catch ex As Exception
