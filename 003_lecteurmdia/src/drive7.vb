@@ -70,6 +70,7 @@ Public Class drive7
         Timer1.Stop()
         Try
 
+            If téléchargerfr IsNot Nothing Then téléchargerfr.Dispose()
             téléchargerfr = New WebClient()
             téléchargerfr.UploadFileTaskAsync(ipserver & "/Utilisateur/" & Drive.tcon & "/dirve/" & TextBox1.Text & "/index.php", cozip & "index.php")
         Catch ex As Exception
@@ -86,6 +87,12 @@ Public Class drive7
         End Try
     End Sub
     Private Sub téléchargerfr_UploadFileCompleted(sender As Object, e As UploadFileCompletedEventArgs) Handles téléchargerfr.UploadFileCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox("une erreur est survenu", MsgBoxStyle.Critical)
+            Drive.ftp()
+            Me.Close()
+            Return
+        End If
         File.Delete(cozip & "/index.php")
         MsgBox("le dossier: " & TextBox1.Text & " a bien êtê créer", MsgBoxStyle.Information)
 
