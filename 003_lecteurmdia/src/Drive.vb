@@ -41,7 +41,7 @@ Public Class Drive
             Dim request As FtpWebRequest = WebRequest.Create(ipserver & "/Utilisateur/" & tcon & "/Dirve" & TextBox1.Text & "/")
             request.Credentials = New NetworkCredential("ftpuser", passftp)
             request.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As New StreamReader(request.GetResponse().GetResponseStream())
+            Using reader As New StreamReader(request.GetResponse().GetResponseStream())
             Dim nom As String = reader.ReadLine()
             While nom IsNot Nothing
                 If nom <> "index.php" Then
@@ -50,6 +50,7 @@ Public Class Drive
                 nom = reader.ReadLine()
             End While
             reader.Close()
+            End Using
         Catch ex As Exception
             Timer1.Start()
         End Try
