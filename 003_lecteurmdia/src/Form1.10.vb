@@ -46,7 +46,7 @@ Partial Public Class Form1
         End If
 
         Dim lines() As String = System.IO.File.ReadAllLines(compteco)
-        Form3.Label21.Text = lines(0)
+        Form3.Label21.Text = If(lines.Length > 0, lines(0), "")
         Timer7.Start()
         AjoutéUnMarqueurToolStripMenuItem.Enabled = False
         'bouton ajouter un marqueur
@@ -325,6 +325,7 @@ Partial Public Class Form1
     Private Sub Timer5min_Tick(sender As Object, e As EventArgs) Handles Timer5min.Tick
         'marqueur
         Timer5min.Stop()
+        Try
         If AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying Then
             ' Each save overwrites the marker file for this media. The file holds the position
             ' text, then the position in seconds, e.g. "01:05" and 65.2.
@@ -335,15 +336,18 @@ Partial Public Class Form1
             sw11.WriteLine(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition)
             sw11.Close()
         End If
+        Finally
         Timer5min.Start()
+        End Try
     End Sub
 
     Private Sub Timer1min_Tick(sender As Object, e As EventArgs) Handles Timer1min.Tick
         'marqueur
         Timer1min.Stop()
+        Try
         ' Unlike Timer5min, the save condition also looks at how TextBox1.Text ends. Any change to
         ' this list has to be copied into every interval handler.
-        If (AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying And TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mp3") Or TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mkv") Or TextBox1.Text.EndsWith("Titanic") Or TextBox1.Text.EndsWith("Taxi 1") Or TextBox1.Text.EndsWith("Ready Player One") Or TextBox1.Text.EndsWith("Toy Story 4") Or TextBox1.Text.EndsWith("Bumblebee 2018") Or TextBox1.Text.EndsWith("Venom 2018") Or TextBox1.Text.EndsWith("Harry Potter 1") Or TextBox1.Text.EndsWith("Harry Potter 2") Or TextBox1.Text.EndsWith("Harry Potter 3") Or TextBox1.Text.EndsWith("Harry Potter 4") Or TextBox1.Text.EndsWith("Harry Potter 5") Or TextBox1.Text.EndsWith("Harry Potter 6") Or TextBox1.Text.EndsWith("Harry Potter 7 part 1") Or TextBox1.Text.EndsWith("Harry Potter 7 part 2") Or TextBox1.Text.EndsWith("Alibi.com") Or TextBox1.Text.EndsWith("ça chapitre 1") Or TextBox1.Text.EndsWith(".mov") Or TextBox1.Text.EndsWith(".wmv") Or TextBox1.Text.EndsWith("Charlie et la chocolaterie") Or TextBox1.Text.EndsWith("ça chapitre 2") Or TextBox1.Text.EndsWith("taxi 2") Or TextBox1.Text.EndsWith("taxi 3") Or TextBox1.Text.EndsWith("taxi 4") Or TextBox1.Text.EndsWith("taxi 5") Or TextBox1.Text.EndsWith("Apollo 11") Or TextBox1.Text.EndsWith("Men In Black International") Or TextBox1.Text.EndsWith("Chappie") Or TextBox1.Text.EndsWith("Pinocchio") Or TextBox1.Text.EndsWith("1917") Or TextBox1.Text.EndsWith("La Vie Scolaire") Or TextBox1.Text.EndsWith("Robocop") Or TextBox1.Text.EndsWith("IRobot") Or TextBox1.Text.EndsWith("Sonic") Or TextBox1.Text.EndsWith("Ducobu 1") Or TextBox1.Text.EndsWith("Ducobu 2") Or TextBox1.Text.EndsWith("Ducobu 3") Or TextBox1.Text.EndsWith("Le monde de némo") Or TextBox1.Text.EndsWith("Le monde de dory") Or TextBox1.Text.EndsWith("TS") Or TextBox1.Text.EndsWith("Le 15h17 pour paris") Or TextBox1.Text.EndsWith("youtube")) Then
+        If (AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying And (TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mp3") Or TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mkv") Or TextBox1.Text.EndsWith("Titanic") Or TextBox1.Text.EndsWith("Taxi 1") Or TextBox1.Text.EndsWith("Ready Player One") Or TextBox1.Text.EndsWith("Toy Story 4") Or TextBox1.Text.EndsWith("Bumblebee 2018") Or TextBox1.Text.EndsWith("Venom 2018") Or TextBox1.Text.EndsWith("Harry Potter 1") Or TextBox1.Text.EndsWith("Harry Potter 2") Or TextBox1.Text.EndsWith("Harry Potter 3") Or TextBox1.Text.EndsWith("Harry Potter 4") Or TextBox1.Text.EndsWith("Harry Potter 5") Or TextBox1.Text.EndsWith("Harry Potter 6") Or TextBox1.Text.EndsWith("Harry Potter 7 part 1") Or TextBox1.Text.EndsWith("Harry Potter 7 part 2") Or TextBox1.Text.EndsWith("Alibi.com") Or TextBox1.Text.EndsWith("ça chapitre 1") Or TextBox1.Text.EndsWith(".mov") Or TextBox1.Text.EndsWith(".wmv") Or TextBox1.Text.EndsWith("Charlie et la chocolaterie") Or TextBox1.Text.EndsWith("ça chapitre 2") Or TextBox1.Text.EndsWith("taxi 2") Or TextBox1.Text.EndsWith("taxi 3") Or TextBox1.Text.EndsWith("taxi 4") Or TextBox1.Text.EndsWith("taxi 5") Or TextBox1.Text.EndsWith("Apollo 11") Or TextBox1.Text.EndsWith("Men In Black International") Or TextBox1.Text.EndsWith("Chappie") Or TextBox1.Text.EndsWith("Pinocchio") Or TextBox1.Text.EndsWith("1917") Or TextBox1.Text.EndsWith("La Vie Scolaire") Or TextBox1.Text.EndsWith("Robocop") Or TextBox1.Text.EndsWith("IRobot") Or TextBox1.Text.EndsWith("Sonic") Or TextBox1.Text.EndsWith("Ducobu 1") Or TextBox1.Text.EndsWith("Ducobu 2") Or TextBox1.Text.EndsWith("Ducobu 3") Or TextBox1.Text.EndsWith("Le monde de némo") Or TextBox1.Text.EndsWith("Le monde de dory") Or TextBox1.Text.EndsWith("TS") Or TextBox1.Text.EndsWith("Le 15h17 pour paris") Or TextBox1.Text.EndsWith("youtube"))) Then
             Dim file_path As String = marqueur & "\" & AxWindowsMediaPlayer1.currentMedia.name & ".txt"
             Dim sw11 As StreamWriter
             sw11 = New StreamWriter(file_path)
@@ -351,14 +355,17 @@ Partial Public Class Form1
             sw11.WriteLine(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition)
             sw11.Close()
         End If
+        Finally
         Timer1min.Start()
+        End Try
     End Sub
     '3min
 
     Private Sub Timer3min_Tick(sender As Object, e As EventArgs) Handles Timer3min.Tick
         'marqueur
         Timer3min.Stop()
-        If (AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying And TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mp3") Or TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mkv") Or TextBox1.Text.EndsWith("Titanic") Or TextBox1.Text.EndsWith("Taxi 1") Or TextBox1.Text.EndsWith("Ready Player One") Or TextBox1.Text.EndsWith("Toy Story 4") Or TextBox1.Text.EndsWith("Bumblebee 2018") Or TextBox1.Text.EndsWith("Venom 2018") Or TextBox1.Text.EndsWith("Harry Potter 1") Or TextBox1.Text.EndsWith("Harry Potter 2") Or TextBox1.Text.EndsWith("Harry Potter 3") Or TextBox1.Text.EndsWith("Harry Potter 4") Or TextBox1.Text.EndsWith("Harry Potter 5") Or TextBox1.Text.EndsWith("Harry Potter 6") Or TextBox1.Text.EndsWith("Harry Potter 7 part 1") Or TextBox1.Text.EndsWith("Harry Potter 7 part 2") Or TextBox1.Text.EndsWith("Alibi.com") Or TextBox1.Text.EndsWith("ça chapitre 1") Or TextBox1.Text.EndsWith(".mov") Or TextBox1.Text.EndsWith(".wmv") Or TextBox1.Text.EndsWith("Charlie et la chocolaterie") Or TextBox1.Text.EndsWith("ça chapitre 2") Or TextBox1.Text.EndsWith("taxi 2") Or TextBox1.Text.EndsWith("taxi 3") Or TextBox1.Text.EndsWith("taxi 4") Or TextBox1.Text.EndsWith("taxi 5") Or TextBox1.Text.EndsWith("Apollo 11") Or TextBox1.Text.EndsWith("Men In Black International") Or TextBox1.Text.EndsWith("Chappie") Or TextBox1.Text.EndsWith("Pinocchio") Or TextBox1.Text.EndsWith("1917") Or TextBox1.Text.EndsWith("La Vie Scolaire") Or TextBox1.Text.EndsWith("Robocop") Or TextBox1.Text.EndsWith("IRobot") Or TextBox1.Text.EndsWith("Sonic") Or TextBox1.Text.EndsWith("Ducobu 1") Or TextBox1.Text.EndsWith("Ducobu 2") Or TextBox1.Text.EndsWith("Ducobu 3") Or TextBox1.Text.EndsWith("Le monde de némo") Or TextBox1.Text.EndsWith("Le monde de dory") Or TextBox1.Text.EndsWith("TS") Or TextBox1.Text.EndsWith("Le 15h17 pour paris") Or TextBox1.Text.EndsWith("youtube")) Then
+        Try
+        If (AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying And (TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mp3") Or TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mkv") Or TextBox1.Text.EndsWith("Titanic") Or TextBox1.Text.EndsWith("Taxi 1") Or TextBox1.Text.EndsWith("Ready Player One") Or TextBox1.Text.EndsWith("Toy Story 4") Or TextBox1.Text.EndsWith("Bumblebee 2018") Or TextBox1.Text.EndsWith("Venom 2018") Or TextBox1.Text.EndsWith("Harry Potter 1") Or TextBox1.Text.EndsWith("Harry Potter 2") Or TextBox1.Text.EndsWith("Harry Potter 3") Or TextBox1.Text.EndsWith("Harry Potter 4") Or TextBox1.Text.EndsWith("Harry Potter 5") Or TextBox1.Text.EndsWith("Harry Potter 6") Or TextBox1.Text.EndsWith("Harry Potter 7 part 1") Or TextBox1.Text.EndsWith("Harry Potter 7 part 2") Or TextBox1.Text.EndsWith("Alibi.com") Or TextBox1.Text.EndsWith("ça chapitre 1") Or TextBox1.Text.EndsWith(".mov") Or TextBox1.Text.EndsWith(".wmv") Or TextBox1.Text.EndsWith("Charlie et la chocolaterie") Or TextBox1.Text.EndsWith("ça chapitre 2") Or TextBox1.Text.EndsWith("taxi 2") Or TextBox1.Text.EndsWith("taxi 3") Or TextBox1.Text.EndsWith("taxi 4") Or TextBox1.Text.EndsWith("taxi 5") Or TextBox1.Text.EndsWith("Apollo 11") Or TextBox1.Text.EndsWith("Men In Black International") Or TextBox1.Text.EndsWith("Chappie") Or TextBox1.Text.EndsWith("Pinocchio") Or TextBox1.Text.EndsWith("1917") Or TextBox1.Text.EndsWith("La Vie Scolaire") Or TextBox1.Text.EndsWith("Robocop") Or TextBox1.Text.EndsWith("IRobot") Or TextBox1.Text.EndsWith("Sonic") Or TextBox1.Text.EndsWith("Ducobu 1") Or TextBox1.Text.EndsWith("Ducobu 2") Or TextBox1.Text.EndsWith("Ducobu 3") Or TextBox1.Text.EndsWith("Le monde de némo") Or TextBox1.Text.EndsWith("Le monde de dory") Or TextBox1.Text.EndsWith("TS") Or TextBox1.Text.EndsWith("Le 15h17 pour paris") Or TextBox1.Text.EndsWith("youtube"))) Then
             Dim file_path As String = marqueur & "\" & AxWindowsMediaPlayer1.currentMedia.name & ".txt"
             Dim sw11 As StreamWriter
             sw11 = New StreamWriter(file_path)
@@ -366,7 +373,9 @@ Partial Public Class Form1
             sw11.WriteLine(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition)
             sw11.Close()
         End If
+        Finally
         Timer3min.Start()
+        End Try
     End Sub
 
 
@@ -374,7 +383,8 @@ Partial Public Class Form1
     Private Sub Timer10min_Tick(sender As Object, e As EventArgs) Handles Timer10min.Tick
         'marqueur
         Timer10min.Stop()
-        If (AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying And TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mp3") Or TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mkv") Or TextBox1.Text.EndsWith("Titanic") Or TextBox1.Text.EndsWith("Taxi 1") Or TextBox1.Text.EndsWith("Ready Player One") Or TextBox1.Text.EndsWith("Toy Story 4") Or TextBox1.Text.EndsWith("Bumblebee 2018") Or TextBox1.Text.EndsWith("Venom 2018") Or TextBox1.Text.EndsWith("Harry Potter 1") Or TextBox1.Text.EndsWith("Harry Potter 2") Or TextBox1.Text.EndsWith("Harry Potter 3") Or TextBox1.Text.EndsWith("Harry Potter 4") Or TextBox1.Text.EndsWith("Harry Potter 5") Or TextBox1.Text.EndsWith("Harry Potter 6") Or TextBox1.Text.EndsWith("Harry Potter 7 part 1") Or TextBox1.Text.EndsWith("Harry Potter 7 part 2") Or TextBox1.Text.EndsWith("Alibi.com") Or TextBox1.Text.EndsWith("ça chapitre 1") Or TextBox1.Text.EndsWith(".mov") Or TextBox1.Text.EndsWith(".wmv") Or TextBox1.Text.EndsWith("Charlie et la chocolaterie") Or TextBox1.Text.EndsWith("ça chapitre 2") Or TextBox1.Text.EndsWith("taxi 2") Or TextBox1.Text.EndsWith("taxi 3") Or TextBox1.Text.EndsWith("taxi 4") Or TextBox1.Text.EndsWith("taxi 5") Or TextBox1.Text.EndsWith("Apollo 11") Or TextBox1.Text.EndsWith("Men In Black International") Or TextBox1.Text.EndsWith("Chappie") Or TextBox1.Text.EndsWith("Pinocchio") Or TextBox1.Text.EndsWith("1917") Or TextBox1.Text.EndsWith("La Vie Scolaire") Or TextBox1.Text.EndsWith("Robocop") Or TextBox1.Text.EndsWith("IRobot") Or TextBox1.Text.EndsWith("Sonic") Or TextBox1.Text.EndsWith("Ducobu 1") Or TextBox1.Text.EndsWith("Ducobu 2") Or TextBox1.Text.EndsWith("Ducobu 3") Or TextBox1.Text.EndsWith("Le monde de némo") Or TextBox1.Text.EndsWith("Le monde de dory") Or TextBox1.Text.EndsWith("TS") Or TextBox1.Text.EndsWith("Le 15h17 pour paris") Or TextBox1.Text.EndsWith("youtube")) Then
+        Try
+        If (AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying And (TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mp3") Or TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mkv") Or TextBox1.Text.EndsWith("Titanic") Or TextBox1.Text.EndsWith("Taxi 1") Or TextBox1.Text.EndsWith("Ready Player One") Or TextBox1.Text.EndsWith("Toy Story 4") Or TextBox1.Text.EndsWith("Bumblebee 2018") Or TextBox1.Text.EndsWith("Venom 2018") Or TextBox1.Text.EndsWith("Harry Potter 1") Or TextBox1.Text.EndsWith("Harry Potter 2") Or TextBox1.Text.EndsWith("Harry Potter 3") Or TextBox1.Text.EndsWith("Harry Potter 4") Or TextBox1.Text.EndsWith("Harry Potter 5") Or TextBox1.Text.EndsWith("Harry Potter 6") Or TextBox1.Text.EndsWith("Harry Potter 7 part 1") Or TextBox1.Text.EndsWith("Harry Potter 7 part 2") Or TextBox1.Text.EndsWith("Alibi.com") Or TextBox1.Text.EndsWith("ça chapitre 1") Or TextBox1.Text.EndsWith(".mov") Or TextBox1.Text.EndsWith(".wmv") Or TextBox1.Text.EndsWith("Charlie et la chocolaterie") Or TextBox1.Text.EndsWith("ça chapitre 2") Or TextBox1.Text.EndsWith("taxi 2") Or TextBox1.Text.EndsWith("taxi 3") Or TextBox1.Text.EndsWith("taxi 4") Or TextBox1.Text.EndsWith("taxi 5") Or TextBox1.Text.EndsWith("Apollo 11") Or TextBox1.Text.EndsWith("Men In Black International") Or TextBox1.Text.EndsWith("Chappie") Or TextBox1.Text.EndsWith("Pinocchio") Or TextBox1.Text.EndsWith("1917") Or TextBox1.Text.EndsWith("La Vie Scolaire") Or TextBox1.Text.EndsWith("Robocop") Or TextBox1.Text.EndsWith("IRobot") Or TextBox1.Text.EndsWith("Sonic") Or TextBox1.Text.EndsWith("Ducobu 1") Or TextBox1.Text.EndsWith("Ducobu 2") Or TextBox1.Text.EndsWith("Ducobu 3") Or TextBox1.Text.EndsWith("Le monde de némo") Or TextBox1.Text.EndsWith("Le monde de dory") Or TextBox1.Text.EndsWith("TS") Or TextBox1.Text.EndsWith("Le 15h17 pour paris") Or TextBox1.Text.EndsWith("youtube"))) Then
 
 
             Dim file_path As String = marqueur & "\" & AxWindowsMediaPlayer1.currentMedia.name & ".txt"
@@ -384,13 +394,16 @@ Partial Public Class Form1
             sw11.WriteLine(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition)
             sw11.Close()
         End If
+        Finally
         Timer10min.Start()
+        End Try
     End Sub
     '15min
     Private Sub Timer15min_Tick(sender As Object, e As EventArgs) Handles Timer15min.Tick
         'marqueur
         Timer15min.Stop()
-        If (AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying And TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mp3") Or TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mkv") Or TextBox1.Text.EndsWith("Titanic") Or TextBox1.Text.EndsWith("Taxi 1") Or TextBox1.Text.EndsWith("Ready Player One") Or TextBox1.Text.EndsWith("Toy Story 4") Or TextBox1.Text.EndsWith("Bumblebee 2018") Or TextBox1.Text.EndsWith("Venom 2018") Or TextBox1.Text.EndsWith("Harry Potter 1") Or TextBox1.Text.EndsWith("Harry Potter 2") Or TextBox1.Text.EndsWith("Harry Potter 3") Or TextBox1.Text.EndsWith("Harry Potter 4") Or TextBox1.Text.EndsWith("Harry Potter 5") Or TextBox1.Text.EndsWith("Harry Potter 6") Or TextBox1.Text.EndsWith("Harry Potter 7 part 1") Or TextBox1.Text.EndsWith("Harry Potter 7 part 2") Or TextBox1.Text.EndsWith("Alibi.com") Or TextBox1.Text.EndsWith("ça chapitre 1") Or TextBox1.Text.EndsWith(".mov") Or TextBox1.Text.EndsWith(".wmv") Or TextBox1.Text.EndsWith("Charlie et la chocolaterie") Or TextBox1.Text.EndsWith("ça chapitre 2") Or TextBox1.Text.EndsWith("taxi 2") Or TextBox1.Text.EndsWith("taxi 3") Or TextBox1.Text.EndsWith("taxi 4") Or TextBox1.Text.EndsWith("taxi 5") Or TextBox1.Text.EndsWith("Apollo 11") Or TextBox1.Text.EndsWith("Men In Black International") Or TextBox1.Text.EndsWith("Chappie") Or TextBox1.Text.EndsWith("Pinocchio") Or TextBox1.Text.EndsWith("1917") Or TextBox1.Text.EndsWith("La Vie Scolaire") Or TextBox1.Text.EndsWith("Robocop") Or TextBox1.Text.EndsWith("IRobot") Or TextBox1.Text.EndsWith("Sonic") Or TextBox1.Text.EndsWith("Ducobu 1") Or TextBox1.Text.EndsWith("Ducobu 2") Or TextBox1.Text.EndsWith("Ducobu 3") Or TextBox1.Text.EndsWith("Le monde de némo") Or TextBox1.Text.EndsWith("Le monde de dory") Or TextBox1.Text.EndsWith("TS") Or TextBox1.Text.EndsWith("Le 15h17 pour paris") Or TextBox1.Text.EndsWith("youtube")) Then
+        Try
+        If (AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying And (TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mp3") Or TextBox1.Text.EndsWith(".mp4") Or TextBox1.Text.EndsWith(".mkv") Or TextBox1.Text.EndsWith("Titanic") Or TextBox1.Text.EndsWith("Taxi 1") Or TextBox1.Text.EndsWith("Ready Player One") Or TextBox1.Text.EndsWith("Toy Story 4") Or TextBox1.Text.EndsWith("Bumblebee 2018") Or TextBox1.Text.EndsWith("Venom 2018") Or TextBox1.Text.EndsWith("Harry Potter 1") Or TextBox1.Text.EndsWith("Harry Potter 2") Or TextBox1.Text.EndsWith("Harry Potter 3") Or TextBox1.Text.EndsWith("Harry Potter 4") Or TextBox1.Text.EndsWith("Harry Potter 5") Or TextBox1.Text.EndsWith("Harry Potter 6") Or TextBox1.Text.EndsWith("Harry Potter 7 part 1") Or TextBox1.Text.EndsWith("Harry Potter 7 part 2") Or TextBox1.Text.EndsWith("Alibi.com") Or TextBox1.Text.EndsWith("ça chapitre 1") Or TextBox1.Text.EndsWith(".mov") Or TextBox1.Text.EndsWith(".wmv") Or TextBox1.Text.EndsWith("Charlie et la chocolaterie") Or TextBox1.Text.EndsWith("ça chapitre 2") Or TextBox1.Text.EndsWith("taxi 2") Or TextBox1.Text.EndsWith("taxi 3") Or TextBox1.Text.EndsWith("taxi 4") Or TextBox1.Text.EndsWith("taxi 5") Or TextBox1.Text.EndsWith("Apollo 11") Or TextBox1.Text.EndsWith("Men In Black International") Or TextBox1.Text.EndsWith("Chappie") Or TextBox1.Text.EndsWith("Pinocchio") Or TextBox1.Text.EndsWith("1917") Or TextBox1.Text.EndsWith("La Vie Scolaire") Or TextBox1.Text.EndsWith("Robocop") Or TextBox1.Text.EndsWith("IRobot") Or TextBox1.Text.EndsWith("Sonic") Or TextBox1.Text.EndsWith("Ducobu 1") Or TextBox1.Text.EndsWith("Ducobu 2") Or TextBox1.Text.EndsWith("Ducobu 3") Or TextBox1.Text.EndsWith("Le monde de némo") Or TextBox1.Text.EndsWith("Le monde de dory") Or TextBox1.Text.EndsWith("TS") Or TextBox1.Text.EndsWith("Le 15h17 pour paris") Or TextBox1.Text.EndsWith("youtube"))) Then
 
 
             Dim file_path As String = marqueur & "\" & AxWindowsMediaPlayer1.currentMedia.name & ".txt"
@@ -400,6 +413,8 @@ Partial Public Class Form1
             sw11.WriteLine(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition)
             sw11.Close()
         End If
+        Finally
         Timer15min.Start()
+        End Try
     End Sub
 End Class
