@@ -73,7 +73,9 @@ Partial Public Class Form1
                 testdeco()
             End If
         Catch ex As Exception
+            Timer12.Stop()
             MsgBox("vous étre pas connecter a internet", vbInformation)
+            Timer12.Start()
         End Try
     End Sub
 
