@@ -74,8 +74,10 @@ Partial Public Class Form136
             Dim wc As New WebClient
             Dim chek As String = wc.DownloadString("http://status.example/player/server%20temps.txt")
             Form83.ShowDialog()
-        Catch ex As Exception
+        Catch ex As WebException When ex.Status <> WebExceptionStatus.ProtocolError
             MsgBox("vous n'est pas connecter a internet", MsgBoxStyle.Information)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical)
         End Try
     End Sub
 
