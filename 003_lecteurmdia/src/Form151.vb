@@ -39,7 +39,7 @@ Public Class Form151
     End Sub
 
     ' Le signalement au staff ; connecté à un compte, il porte son nom et le compte reçoit une confirmation.
-    Sub signaler()
+    Sub signaler(Optional relance As Boolean = False)
         Try
             Dim connecte() As String = File.ReadAllLines(variable.comtpeco2)
             Dim par As String = "signaler par un utilisateur"
@@ -53,11 +53,15 @@ Public Class Form151
                 fini()
             End If
         Catch ex As Exception
-            Timer1.Start()
+            If relance Then
+                MsgBox("le signalement n'a pas pu être envoyé : " & ex.Message, MsgBoxStyle.Critical)
+            Else
+                Timer1.Start()
+            End If
         End Try
     End Sub
 
-    Sub confirmer()
+    Sub confirmer(Optional relance As Boolean = False)
         Try
             Dim compte() As String = File.ReadAllLines(variable.compteco)
             My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & compte(0) & "/mail.txt", variable.cozip + "mail.txt", "", "", False, 100000, True)
@@ -73,23 +77,27 @@ Public Class Form151
             File.Delete(variable.cozip + "mail.txt")
             fini()
         Catch ex As Exception
-            Timer2.Start()
+            If relance Then
+                MsgBox("la confirmation du signalement n'a pas pu être envoyée : " & ex.Message, MsgBoxStyle.Critical)
+            Else
+                Timer2.Start()
+            End If
         End Try
     End Sub
 
     Sub envoyer(destinataire As String, texte As String)
         Dim client As New WebClient
         Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
-        Dim j As New MailMessage
-        Dim Smtp_Server As New SmtpClient("mail48.lwspanel.com")
-        j.From = New MailAddress("noreply@player.example")
-        j.To.Add(destinataire)
-        j.Subject = "dictée signalé"
-        j.Body = texte
-        Smtp_Server.Port = "587"
-        Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
-        Smtp_Server.EnableSsl = True
-        Smtp_Server.Send(j)
+        Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
+            j.From = New MailAddress("noreply@player.example")
+            j.To.Add(destinataire)
+            j.Subject = "dictée signalé"
+            j.Body = texte
+            Smtp_Server.Port = "587"
+            Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
+            Smtp_Server.EnableSsl = True
+            Smtp_Server.Send(j)
+        End Using
     End Sub
 
     Sub fini()
@@ -100,11 +108,11 @@ Public Class Form151
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
-        signaler()
+        signaler(True)
     End Sub
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Timer2.Stop()
-        confirmer()
+        confirmer(True)
     End Sub
 End Class
