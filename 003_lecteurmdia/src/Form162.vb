@@ -40,6 +40,13 @@ Public Class Form162
     End Sub
 
     Private Sub téléchargerfr_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            misa = 0
+            misdlno = 0
+            MsgBox("le téléchargement a échoué", vbExclamation)
+            Me.Close()
+            Exit Sub
+        End If
         Dim mismaj As StreamWriter = New StreamWriter(dosparamètres & "\widgets\mis a jours.txt")
         mismaj.WriteLine(0)
         mismaj.Close()
