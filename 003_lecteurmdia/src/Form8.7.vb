@@ -254,11 +254,19 @@ Partial Public Class Form8
             ' separator. For example, radio "radios\" and item "Ma radio" give "radios\Ma
             ' radio\flux.txt".
             Dim Mondossier = radio & ComboBox1.SelectedItem & "\flux.txt"
-            ' A missing file throws here. The history list and file are then left unchanged.
-            Dim lignes As String() = System.IO.File.ReadAllLines(Mondossier)
-            ' Only the first line is used as the stream address. An empty file throws here, before
-            ' any history entry is added.
-            AxWindowsMediaPlayer1.URL = lignes(0)
+            Try
+                ' A missing file throws here. The history list and file are then left unchanged.
+                Dim lignes As String() = System.IO.File.ReadAllLines(Mondossier)
+                ' Only the first line is used as the stream address. An empty file throws here, before
+                ' any history entry is added.
+                AxWindowsMediaPlayer1.URL = lignes(0)
+            Catch
+                For Each StrItem As Object In Form1.ListBox1.Items
+                    sw.WriteLine(StrItem)
+                Next
+                sw.Close()
+                Throw
+            End Try
             Form1.ListBox1.Items.Add(ComboBox1.SelectedItem & " : " & Today & " : " & TimeOfDay)
 
             Dim Lista As Object
