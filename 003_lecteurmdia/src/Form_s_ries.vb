@@ -43,6 +43,10 @@ Public Class séries
             ' page is loaded.
             Directory.CreateDirectory(dostempfilm)
         End If
+        ' Images left by an earlier opening are removed so the downloads can create them again.
+        For numImage As Integer = 1 To 8
+            File.Delete(dostempfilm & "image" & numImage & ".jpg")
+        Next
 
         ' Only the first line of the theme file is read, so the file must have at least one line.
         ' Comparing it with 2 converts the text to a number, so text that is not numeric throws
@@ -439,17 +443,20 @@ Public Class séries
     ''' the listing.
     ''' </summary>
     Private Sub Button6_Click_1(sender As Object, e As EventArgs) Handles Button6.Click
+        Try
 
         If pagesacctuel = ListBox1.Items.Count Then
         Else
             ' The button is disabled while the next page downloads. It is enabled again below
             ' unless the new page is the last one.
             Button6.Enabled = False
-            Dim client As New WebClient
+            Dim resulat As String
             ' This reads the poster count of the page being left, before pagesacctuel changes. The
             ' count decides how many PictureBoxes hold an image that must be disposed, so moving
             ' this after the increment would dispose the wrong number of boxes.
-            Dim resulat = client.DownloadString(ipsite & "Série/pages/page" & pagesacctuel & "/Série.txt")
+            Using client As New WebClient
+                resulat = client.DownloadString(ipsite & "Série/pages/page" & pagesacctuel & "/Série.txt")
+            End Using
 
             If resulat = 1 Then
                 PictureBox1.Image.Dispose()
@@ -502,6 +509,14 @@ Public Class séries
                 PictureBox7.Image.Dispose()
                 PictureBox8.Image.Dispose()
             End If
+            PictureBox1.Hide()
+            PictureBox2.Hide()
+            PictureBox3.Hide()
+            PictureBox4.Hide()
+            PictureBox5.Hide()
+            PictureBox6.Hide()
+            PictureBox7.Hide()
+            PictureBox8.Hide()
 
             For Each fichier As String In Directory.GetFiles(dostempfilm)
                 Dim datfilm As New FileInfo(fichier)
@@ -516,10 +531,12 @@ Public Class séries
             ' After the first move, the title reads, for example, "Séries streaming pages 2/5".
             Me.Text = "Séries streaming pages " & pagesacctuel & "/" & pages
 
-            Dim client1 As New WebClient
+            Dim result1 As String
             ' This is the poster count of the new page. It decides which boxes get a new image and
             ' which are hidden.
-            Dim result1 = client1.DownloadString(ipsite & "Série/pages/page" & pagesacctuel & "/Série.txt")
+            Using client1 As New WebClient
+                result1 = client1.DownloadString(ipsite & "Série/pages/page" & pagesacctuel & "/Série.txt")
+            End Using
 
             If result1 = 1 Then
                 My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série1/image.jpg", dostempfilm & "image1.jpg")
@@ -745,6 +762,7 @@ Public Class séries
             End If
         End If
 
+        Finally
         ' This runs even when the click did nothing, so the buttons always end up matching the
         ' current page.
         If pagesacctuel = ListBox1.Items.Count Then
@@ -757,6 +775,7 @@ Public Class séries
 
         ' After a step forward, a previous page always exists, so the previous button is enabled.
         Button5.Enabled = True
+        End Try
     End Sub
 
     ''' <summary>
@@ -767,10 +786,13 @@ Public Class séries
         If pagesacctuel = 1 Then
         Else
             Button5.Enabled = False
-            Dim client As New WebClient
+            Try
+            Dim resulat As String
             ' This reads the poster count of the page being left, before pagesacctuel is
             ' decremented, for the same reason as in the next-page handler.
-            Dim resulat = client.DownloadString(ipsite & "Série/pages/page" & pagesacctuel & "/Série.txt")
+            Using client As New WebClient
+                resulat = client.DownloadString(ipsite & "Série/pages/page" & pagesacctuel & "/Série.txt")
+            End Using
 
             If resulat = 1 Then
                 PictureBox1.Image.Dispose()
@@ -823,6 +845,14 @@ Public Class séries
                 PictureBox7.Image.Dispose()
                 PictureBox8.Image.Dispose()
             End If
+            PictureBox1.Hide()
+            PictureBox2.Hide()
+            PictureBox3.Hide()
+            PictureBox4.Hide()
+            PictureBox5.Hide()
+            PictureBox6.Hide()
+            PictureBox7.Hide()
+            PictureBox8.Hide()
 
 
             For Each fichier As String In Directory.GetFiles(dostempfilm)
@@ -836,8 +866,10 @@ Public Class séries
             Me.Text = "Séries streaming pages " & pagesacctuel & "/" & pages
 
 
-            Dim client1 As New WebClient
-            Dim result1 = client1.DownloadString(ipsite & "Série/pages/page" & pagesacctuel & "/Série.txt")
+            Dim result1 As String
+            Using client1 As New WebClient
+                result1 = client1.DownloadString(ipsite & "Série/pages/page" & pagesacctuel & "/Série.txt")
+            End Using
 
             If result1 = 1 Then
                 My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série1/image.jpg", dostempfilm & "image1.jpg")
@@ -1063,6 +1095,7 @@ Public Class séries
             End If
 
 
+            Finally
             ' Returning to page 1 disables the previous button and moves the focus to the next
             ' button.
             If pagesacctuel = 1 Then
@@ -1074,6 +1107,7 @@ Public Class séries
             End If
             ' After a step back, a next page always exists.
             Button6.Enabled = True
+            End Try
         End If
     End Sub
 
@@ -1085,12 +1119,14 @@ Public Class séries
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série1/nom.txt", dostempfilm & "nom.txt")
         Dim alllv As String() = File.ReadAllLines(dostempfilm & "nom.txt")
+        File.Delete(dostempfilm & "nom.txt")
         ' nom.txt needs at least one line; an empty file throws here.
         formséries.nom = alllv(0)
-        File.Delete(dostempfilm & "nom.txt")
         ' A second Image is loaded from the same temp jpg as the poster, so the detail window
         ' shows the picture already on screen without downloading it again.
+        Dim oldImage As System.Drawing.Image = formséries.PictureBox1.Image
         formséries.PictureBox1.Image = System.Drawing.Image.FromFile(dostempfilm & "image1.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         ' urllike points to the series folder through the FTP server, and url points to it through
         ' ipsite.
         formséries.urllike = ipserver & "/Série/pages/page" & pagesacctuel & "/Série1/"
@@ -1101,9 +1137,11 @@ Public Class séries
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série2/nom.txt", dostempfilm & "nom.txt")
         Dim alllv As String() = File.ReadAllLines(dostempfilm & "nom.txt")
-        formséries.nom = alllv(0)
         File.Delete(dostempfilm & "nom.txt")
+        formséries.nom = alllv(0)
+        Dim oldImage As System.Drawing.Image = formséries.PictureBox1.Image
         formséries.PictureBox1.Image = System.Drawing.Image.FromFile(dostempfilm & "image2.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         formséries.urllike = ipserver & "/Série/pages/page" & pagesacctuel & "/Série2/"
         formséries.url = ipsite & "/Série/pages/page" & pagesacctuel & "/Série2/"
         formséries.ShowDialog()
@@ -1112,9 +1150,11 @@ Public Class séries
     Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
         My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série3/nom.txt", dostempfilm & "nom.txt")
         Dim alllv As String() = File.ReadAllLines(dostempfilm & "nom.txt")
-        formséries.nom = alllv(0)
         File.Delete(dostempfilm & "nom.txt")
+        formséries.nom = alllv(0)
+        Dim oldImage As System.Drawing.Image = formséries.PictureBox1.Image
         formséries.PictureBox1.Image = System.Drawing.Image.FromFile(dostempfilm & "image3.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         formséries.urllike = ipserver & "/Série/pages/page" & pagesacctuel & "/Série3/"
         formséries.url = ipsite & "/Série/pages/page" & pagesacctuel & "/Série3/"
         formséries.ShowDialog()
@@ -1123,9 +1163,11 @@ Public Class séries
     Private Sub PictureBox4_Click(sender As Object, e As EventArgs) Handles PictureBox4.Click
         My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série4/nom.txt", dostempfilm & "nom.txt")
         Dim alllv As String() = File.ReadAllLines(dostempfilm & "nom.txt")
-        formséries.nom = alllv(0)
         File.Delete(dostempfilm & "nom.txt")
+        formséries.nom = alllv(0)
+        Dim oldImage As System.Drawing.Image = formséries.PictureBox1.Image
         formséries.PictureBox1.Image = System.Drawing.Image.FromFile(dostempfilm & "image4.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         formséries.urllike = ipserver & "/Série/pages/page" & pagesacctuel & "/Série4/"
         formséries.url = ipsite & "/Série/pages/page" & pagesacctuel & "/Série4/"
         formséries.ShowDialog()
@@ -1134,9 +1176,11 @@ Public Class séries
     Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
         My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série5/nom.txt", dostempfilm & "nom.txt")
         Dim alllv As String() = File.ReadAllLines(dostempfilm & "nom.txt")
-        formséries.nom = alllv(0)
         File.Delete(dostempfilm & "nom.txt")
+        formséries.nom = alllv(0)
+        Dim oldImage As System.Drawing.Image = formséries.PictureBox1.Image
         formséries.PictureBox1.Image = System.Drawing.Image.FromFile(dostempfilm & "image5.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         formséries.urllike = ipserver & "/Série/pages/page" & pagesacctuel & "/Série5/"
         formséries.url = ipsite & "/Série/pages/page" & pagesacctuel & "/Série5/"
         formséries.ShowDialog()
@@ -1145,9 +1189,11 @@ Public Class séries
     Private Sub PictureBox6_Click(sender As Object, e As EventArgs) Handles PictureBox6.Click
         My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série6/nom.txt", dostempfilm & "nom.txt")
         Dim alllv As String() = File.ReadAllLines(dostempfilm & "nom.txt")
-        formséries.nom = alllv(0)
         File.Delete(dostempfilm & "nom.txt")
+        formséries.nom = alllv(0)
+        Dim oldImage As System.Drawing.Image = formséries.PictureBox1.Image
         formséries.PictureBox1.Image = System.Drawing.Image.FromFile(dostempfilm & "image6.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         formséries.urllike = ipserver & "/Série/pages/page" & pagesacctuel & "/Série6/"
         formséries.url = ipsite & "/Série/pages/page" & pagesacctuel & "/Série6/"
         formséries.ShowDialog()
@@ -1156,9 +1202,11 @@ Public Class séries
     Private Sub PictureBox7_Click(sender As Object, e As EventArgs) Handles PictureBox7.Click
         My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série7/nom.txt", dostempfilm & "nom.txt")
         Dim alllv As String() = File.ReadAllLines(dostempfilm & "nom.txt")
-        formséries.nom = alllv(0)
         File.Delete(dostempfilm & "nom.txt")
+        formséries.nom = alllv(0)
+        Dim oldImage As System.Drawing.Image = formséries.PictureBox1.Image
         formséries.PictureBox1.Image = System.Drawing.Image.FromFile(dostempfilm & "image7.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         formséries.urllike = ipserver & "/Série/pages/page" & pagesacctuel & "/Série7/"
         formséries.url = ipsite & "/Série/pages/page" & pagesacctuel & "/Série7/"
         formséries.ShowDialog()
@@ -1167,9 +1215,11 @@ Public Class séries
     Private Sub PictureBox8_Click(sender As Object, e As EventArgs) Handles PictureBox8.Click
         My.Computer.Network.DownloadFile(ipsite & "Série/pages/page" & pagesacctuel & "/Série8/nom.txt", dostempfilm & "nom.txt")
         Dim alllv As String() = File.ReadAllLines(dostempfilm & "nom.txt")
-        formséries.nom = alllv(0)
         File.Delete(dostempfilm & "nom.txt")
+        formséries.nom = alllv(0)
+        Dim oldImage As System.Drawing.Image = formséries.PictureBox1.Image
         formséries.PictureBox1.Image = System.Drawing.Image.FromFile(dostempfilm & "image8.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         formséries.urllike = ipserver & "/Série/pages/page" & pagesacctuel & "/Série8/"
         formséries.url = ipsite & "/Série/pages/page" & pagesacctuel & "/Série8/"
         formséries.ShowDialog()
