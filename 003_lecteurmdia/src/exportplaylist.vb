@@ -147,7 +147,8 @@ Public Class exportplaylist
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' nom.txt holds the playlist name and is written inside the playlist folder before
-        ' zipping, so the archive carries it. It is deleted again in RunWorkerCompleted.
+        ' zipping, so the archive carries it. It is deleted again in RunWorkerCompleted if the
+        ' zipping succeeded.
         Dim WriteFile As StreamWriter = New StreamWriter(dosplaylist + tc + "\nom.txt")
         WriteFile.WriteLine(tc)
         WriteFile.Close()
@@ -158,6 +159,13 @@ Public Class exportplaylist
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            dl = 0
+            drive = 0
+            MsgBox("l'exportation de la playlist: " & ComboBox1.SelectedItem & " a échoué" & vbNewLine & e.Error.Message, MsgBoxStyle.Exclamation)
+            Me.Close()
+            Exit Sub
+        End If
         If drive = 0 Then
             ProgressBar1.Style = ProgressBarStyle.Blocks
             ProgressBar1.Value = 100
