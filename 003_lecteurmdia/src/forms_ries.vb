@@ -153,16 +153,23 @@ Public Class formséries
 
 
     ''' <summary>
-    ''' Timer1 is enabled in the designer with a 1 ms interval. The shared counter is fetched on
-    ''' every tick while the form is open, and each fetch blocks the UI thread until it returns.
+    ''' Timer1 is enabled in the designer with a 1 ms interval. Each tick stops it, fetches the
+    ''' shared counter without blocking the UI thread and starts it again, and a failed request
+    ''' leaves the label as it is until a later tick.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+    Private Async Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        Timer1.Stop()
         Dim wc As New WebClient
         ' The counter is read from url but uploaded to urllike by the like handlers. Both must
         ' reach the same like.txt for the count to reflect changes.
-        Dim monstring As String = wc.DownloadString(url & "/like.txt")
+        Try
+            Dim monstring As String = Await wc.DownloadStringTaskAsync(url & "/like.txt")
 
-        Label10.Text = monstring
+            Label10.Text = monstring
+        Catch ex As Exception
+        End Try
+        wc.Dispose()
+        If Not IsDisposed Then Timer1.Start()
     End Sub
 
     Private Sub ComboBox1_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedValueChanged
@@ -505,8 +512,21 @@ Public Class formséries
     End Sub
 
     Private Sub téléchargerfr_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
-        ' This runs on success, failure or cancellation alike, since e.Error and e.Cancelled are
-        ' not read here.
+        ' A failed or cancelled download restores the controls and deletes the partial archive, and
+        ' only a finished one opens Form190.
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            Form1.Timer6.Start()
+            CheckBox1.Hide()
+            Me.Text = nom
+            Label9.Text = ""
+            CircularProgressBar1.Hide()
+            ComboBox1.Enabled = True
+            ComboBox2.Enabled = True
+            Button1.Enabled = True
+            File.Delete(dossérie & "/" & nom & "/" & ComboBox1.SelectedItem & ".zip")
+            MsgBox("le téléchargement de: " & nom & " a échoué.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Form190.ShowDialog()
     End Sub
 
@@ -578,7 +598,6 @@ Public Class formséries
         Catch ex As Exception
             Timer2.Start()
 
-            File.Delete(FileName)
             Exit Sub
         End Try
 
@@ -603,12 +622,12 @@ Public Class formséries
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Timer2.Stop()
         Dim FileName As String = like2 & "\" & "like.txt"
+        If Not File.Exists(FileName) Then Exit Sub
         Try
             My.Computer.Network.UploadFile(FileName, urllike & "/like.txt")
         Catch ex As Exception
             Timer2.Start()
 
-            File.Delete(FileName)
             Exit Sub
         End Try
 
@@ -650,7 +669,6 @@ Public Class formséries
         Catch ex As Exception
             Timer3.Start()
 
-            File.Delete(FileName)
             Exit Sub
         End Try
 
@@ -669,12 +687,12 @@ Public Class formséries
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         Timer3.Stop()
         Dim FileName As String = like2 & "\" & "like.txt"
+        If Not File.Exists(FileName) Then Exit Sub
         Try
             My.Computer.Network.UploadFile(FileName, urllike & "/like.txt")
         Catch ex As Exception
-            Timer2.Start()
+            Timer3.Start()
 
-            File.Delete(FileName)
             Exit Sub
         End Try
 
