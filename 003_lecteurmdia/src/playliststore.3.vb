@@ -60,7 +60,7 @@ Partial Public Class playliststore
         dl = 0
         ProgressBar1.Style = ProgressBarStyle.Blocks
         ProgressBar1.Value = 100
-        File.Delete(dosplaylist + listselected + ".zip")
+        If e.Error Is Nothing Then File.Delete(dosplaylist + listselected + ".zip")
         Button1.Enabled = True
         ListBox1.Enabled = True
         ListBox2.Enabled = True
@@ -76,7 +76,11 @@ Partial Public Class playliststore
             ListBox7.Items.Add(folder.Name)
 
         Next
-        MsgBox("la playlist: " & listselected & " a bien êtê télécharger", MsgBoxStyle.Information)
+        If e.Error IsNot Nothing Then
+            MsgBox("le téléchargement de la playlist: " & listselected & " a échoué" & vbNewLine & e.Error.Message, MsgBoxStyle.Critical)
+        Else
+            MsgBox("la playlist: " & listselected & " a bien êtê télécharger", MsgBoxStyle.Information)
+        End If
         listselected = ""
         ProgressBar1.Value = 0
         ProgressBar1.Hide()
@@ -216,14 +220,14 @@ Partial Public Class playliststore
             Dim ftp As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/")
             ftp.Credentials = New NetworkCredential("brirono", passftp)
             ftp.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim rd As New StreamReader(ftp.GetResponse.GetResponseStream)
-            Dim str As String = rd.ReadLine
-            Do Until str Is Nothing
-                ' ListDirectory returns bare names, so each one is appended directly to cozip.
-                Directory.CreateDirectory(cozip + str)
-                str = rd.ReadLine
-            Loop
-            rd.Close()
+            Using rd As New StreamReader(ftp.GetResponse.GetResponseStream)
+                Dim str As String = rd.ReadLine
+                Do Until str Is Nothing
+                    ' ListDirectory returns bare names, so each one is appended directly to cozip.
+                    Directory.CreateDirectory(cozip + str)
+                    str = rd.ReadLine
+                Loop
+            End Using
 
             If Directory.Exists(cozip & "\playlist\") Then
                 ' Directory.Delete is not recursive. It only succeeds while these folders are
@@ -296,13 +300,14 @@ Partial Public Class playliststore
             Dim requete As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/playlist/")
             requete.Credentials = New NetworkCredential("brirono", passftp)
             requete.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim rd As New StreamReader(requete.GetResponse.GetResponseStream)
+            Using rd As New StreamReader(requete.GetResponse.GetResponseStream)
             Dim str As String = rd.ReadLine
             Do Until str Is Nothing
                 ListBox8.Items.Add(str)
                 str = rd.ReadLine
             Loop
             rd.Close()
+            End Using
             ' Label7 is shown only when the user has no published playlist.
             If (ListBox8.Items.Count = 0) Then
                 Label7.Show()
@@ -326,13 +331,13 @@ Partial Public Class playliststore
             Dim ftp As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/")
             ftp.Credentials = New NetworkCredential("brirono", passftp)
             ftp.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim rd As New StreamReader(ftp.GetResponse.GetResponseStream)
-            Dim str As String = rd.ReadLine
-            Do Until str Is Nothing
-                Directory.CreateDirectory(cozip + str)
-                str = rd.ReadLine
-            Loop
-            rd.Close()
+            Using rd As New StreamReader(ftp.GetResponse.GetResponseStream)
+                Dim str As String = rd.ReadLine
+                Do Until str Is Nothing
+                    Directory.CreateDirectory(cozip + str)
+                    str = rd.ReadLine
+                Loop
+            End Using
             If Directory.Exists(compte & "\playlist\") Then
                 For Each foldername As String In Directory.GetDirectories(cozip)
                     Dim folder As New DirectoryInfo(foldername)
@@ -360,13 +365,14 @@ Partial Public Class playliststore
             Dim requete As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/playlist/")
             requete.Credentials = New NetworkCredential("brirono", passftp)
             requete.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim rd As New StreamReader(requete.GetResponse.GetResponseStream)
+            Using rd As New StreamReader(requete.GetResponse.GetResponseStream)
             Dim str As String = rd.ReadLine
             Do Until str Is Nothing
                 ListBox8.Items.Add(str)
                 str = rd.ReadLine
             Loop
             rd.Close()
+            End Using
             If (ListBox8.Items.Count = 0) Then
                 Label7.Show()
             Else
