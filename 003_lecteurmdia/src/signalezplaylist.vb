@@ -93,18 +93,18 @@ Public Class signalezplaylist
         Try
             Dim client As New WebClient
             Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
-            Dim j As New MailMessage
-            Dim Smtp_Server As New SmtpClient("mail48.lwspanel.com")
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par un utilisateur" + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
-            j.From = New MailAddress("noreply@player.example")
-            j.To.Add(to5)
-            j.Subject = "playlist signalé"
-            j.Body = msg
-            Smtp_Server.Port = "587"
-            Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
-            Smtp_Server.EnableSsl = True
-            Smtp_Server.Send(j)
+            Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
+                j.From = New MailAddress("noreply@player.example")
+                j.To.Add(to5)
+                j.Subject = "playlist signalé"
+                j.Body = msg
+                Smtp_Server.Port = "587"
+                Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
+                Smtp_Server.EnableSsl = True
+                Smtp_Server.Send(j)
+            End Using
             nom = ""
             catégorie = ""
             variable.payliststorelit = 0
@@ -120,25 +120,25 @@ Public Class signalezplaylist
         Try
             Dim client As New WebClient
             Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
-            Dim j As New MailMessage
-            Dim Smtp_Server As New SmtpClient("mail48.lwspanel.com")
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par un utilisateur" + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
-            j.From = New MailAddress("noreply@player.example")
-            j.To.Add(to5)
-            j.Subject = "playlist signalé"
-            j.Body = msg
-            Smtp_Server.Port = "587"
-            Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
-            Smtp_Server.EnableSsl = True
-            Smtp_Server.Send(j)
+            Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
+                j.From = New MailAddress("noreply@player.example")
+                j.To.Add(to5)
+                j.Subject = "playlist signalé"
+                j.Body = msg
+                Smtp_Server.Port = "587"
+                Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
+                Smtp_Server.EnableSsl = True
+                Smtp_Server.Send(j)
+            End Using
             nom = ""
             catégorie = ""
             variable.payliststorelit = 0
             MsgBox("Le signalement a êtê transmis au staff", MsgBoxStyle.Information)
             Me.Close()
         Catch ex As Exception
-            Timer1.Start()
+            MsgBox("le signalement n'a pas pu être envoyé : " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -157,18 +157,18 @@ Public Class signalezplaylist
             Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
             Dim client As New WebClient
             Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
-            Dim j As New MailMessage
-            Dim Smtp_Server As New SmtpClient("mail48.lwspanel.com")
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + path1(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
-            j.From = New MailAddress("noreply@player.example")
-            j.To.Add(to5)
-            j.Subject = "playlist signalé"
-            j.Body = msg
-            Smtp_Server.Port = "587"
-            Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
-            Smtp_Server.EnableSsl = True
-            Smtp_Server.Send(j)
+            Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
+                j.From = New MailAddress("noreply@player.example")
+                j.To.Add(to5)
+                j.Subject = "playlist signalé"
+                j.Body = msg
+                Smtp_Server.Port = "587"
+                Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
+                Smtp_Server.EnableSsl = True
+                Smtp_Server.Send(j)
+            End Using
             mail3()
         Catch ex As Exception
             Timer2.Start()
@@ -181,21 +181,21 @@ Public Class signalezplaylist
             Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
             Dim client As New WebClient
             Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
-            Dim j As New MailMessage
-            Dim Smtp_Server As New SmtpClient("mail48.lwspanel.com")
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + path1(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
-            j.From = New MailAddress("noreply@player.example")
-            j.To.Add(to5)
-            j.Subject = "playlist signalé"
-            j.Body = msg
-            Smtp_Server.Port = "587"
-            Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
-            Smtp_Server.EnableSsl = True
-            Smtp_Server.Send(j)
+            Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
+                j.From = New MailAddress("noreply@player.example")
+                j.To.Add(to5)
+                j.Subject = "playlist signalé"
+                j.Body = msg
+                Smtp_Server.Port = "587"
+                Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
+                Smtp_Server.EnableSsl = True
+                Smtp_Server.Send(j)
+            End Using
             mail3()
         Catch ex As Exception
-            Timer2.Start()
+            MsgBox("le signalement n'a pas pu être envoyé : " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -216,7 +216,7 @@ Public Class signalezplaylist
             My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & path2(0) & "/mail.txt", variable.cozip + "mail.txt")
             mail4()
         Catch ex As Exception
-            Timer3.Start()
+            MsgBox("impossible de récupérer l'adresse mail : " & ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -238,18 +238,18 @@ Public Class signalezplaylist
 
             Dim client As New WebClient
             Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
-            Dim j As New MailMessage
-            Dim Smtp_Server As New SmtpClient("mail48.lwspanel.com")
             Dim to5 = sa.ToString
             Dim msg = "votre signalement sur La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + vbNewLine + "a bien êtê transmis au staff" + vbNewLine + vbNewLine + vbNewLine + "merci de ne pas repondre ceci est un message automatique 👍👍👍"
-            j.From = New MailAddress("noreply@player.example")
-            j.To.Add(to5)
-            j.Subject = "playlist signalé"
-            j.Body = msg
-            Smtp_Server.Port = "587"
-            Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
-            Smtp_Server.EnableSsl = True
-            Smtp_Server.Send(j)
+            Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
+                j.From = New MailAddress("noreply@player.example")
+                j.To.Add(to5)
+                j.Subject = "playlist signalé"
+                j.Body = msg
+                Smtp_Server.Port = "587"
+                Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
+                Smtp_Server.EnableSsl = True
+                Smtp_Server.Send(j)
+            End Using
             nom = ""
             catégorie = ""
             variable.payliststorelit = 0
@@ -285,18 +285,18 @@ Public Class signalezplaylist
         Try
             Dim client As New WebClient
             Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
-            Dim j As New MailMessage
-            Dim Smtp_Server As New SmtpClient("mail48.lwspanel.com")
             Dim to5 = sa.ToString
             Dim msg = "votre signalement sur La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + vbNewLine + "a bien êtê transmis au staff" + vbNewLine + vbNewLine + vbNewLine + "merci de ne pas repondre ceci est un message automatique 👍👍👍"
-            j.From = New MailAddress("noreply@player.example")
-            j.To.Add(to5)
-            j.Subject = "playlist signalé"
-            j.Body = msg
-            Smtp_Server.Port = "587"
-            Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
-            Smtp_Server.EnableSsl = True
-            Smtp_Server.Send(j)
+            Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
+                j.From = New MailAddress("noreply@player.example")
+                j.To.Add(to5)
+                j.Subject = "playlist signalé"
+                j.Body = msg
+                Smtp_Server.Port = "587"
+                Smtp_Server.Credentials = New Net.NetworkCredential("noreply@player.example", passmail)
+                Smtp_Server.EnableSsl = True
+                Smtp_Server.Send(j)
+            End Using
             nom = ""
             catégorie = ""
             variable.payliststorelit = 0
@@ -309,7 +309,7 @@ Public Class signalezplaylist
             MsgBox("Le signalement a êtê transmis au staff", MsgBoxStyle.Information)
             Me.Close()
         Catch ex As Exception
-            Timer4.Start()
+            MsgBox("le signalement n'a pas pu être envoyé : " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
