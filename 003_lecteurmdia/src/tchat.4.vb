@@ -238,22 +238,22 @@ Partial Public Class tchat
 
     Sub delamis12()
         Try
-            Dim email As New MailMessage()
-            Dim SmtpMail As New SmtpClient("mail48.lwspanel.com")
             Dim message As String
             message = "nouvelle conversaton a supprimer: " & delcoderecup
-            With email
-                .From = New MailAddress("noreply@player.example")
-                .To.Add("contact@player.example")
-                .Subject = "conversaton a supprimer"
-                .Body = message
-            End With
-            With SmtpMail
-                .Port = "587"
-                .Credentials = New NetworkCredential("noreply@player.example", "SMTP_PASSWORD_PLACEHOLDER")
-                .EnableSsl = True
-                .Send(email)
-            End With
+            Using email As New MailMessage(), SmtpMail As New SmtpClient("mail48.lwspanel.com")
+                With email
+                    .From = New MailAddress("noreply@player.example")
+                    .To.Add("contact@player.example")
+                    .Subject = "conversaton a supprimer"
+                    .Body = message
+                End With
+                With SmtpMail
+                    .Port = "587"
+                    .Credentials = New NetworkCredential("noreply@player.example", "SMTP_PASSWORD_PLACEHOLDER")
+                    .EnableSsl = True
+                    .Send(email)
+                End With
+            End Using
             delamis13()
         Catch ex As Exception
             Timer42.Start()
@@ -269,22 +269,22 @@ Partial Public Class tchat
     Private Sub Timer42_Tick(sender As System.Object, e As System.EventArgs) Handles Timer42.Tick
         Timer42.Stop()
         Try
-            Dim email As New MailMessage()
-            Dim SmtpMail As New SmtpClient("mail48.lwspanel.com")
             Dim message As String
             message = "nouvelle conversaton a supprimer: " & delcoderecup
-            With email
-                .From = New MailAddress("noreply@player.example")
-                .To.Add("contact@player.example")
-                .Subject = "conversaton a supprimer"
-                .Body = message
-            End With
-            With SmtpMail
-                .Port = "587"
-                .Credentials = New NetworkCredential("noreply@player.example", "SMTP_PASSWORD_PLACEHOLDER")
-                .EnableSsl = True
-                .Send(email)
-            End With
+            Using email As New MailMessage(), SmtpMail As New SmtpClient("mail48.lwspanel.com")
+                With email
+                    .From = New MailAddress("noreply@player.example")
+                    .To.Add("contact@player.example")
+                    .Subject = "conversaton a supprimer"
+                    .Body = message
+                End With
+                With SmtpMail
+                    .Port = "587"
+                    .Credentials = New NetworkCredential("noreply@player.example", "SMTP_PASSWORD_PLACEHOLDER")
+                    .EnableSsl = True
+                    .Send(email)
+                End With
+            End Using
             delamis13()
         Catch ex As Exception
             Timer42.Start()
