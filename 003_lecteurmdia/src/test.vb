@@ -15,7 +15,7 @@ Public Class test
 
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        MsgBox("ok")
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Critical) Else MsgBox("ok")
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
