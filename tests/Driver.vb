@@ -141,7 +141,13 @@ Module Driver
 
     Public Sub WaitFor(condition As Func(Of Boolean), what As String, Optional seconds As Integer = 30)
         Dim until = Date.Now.AddSeconds(seconds)
-        Do Until condition()
+        Do
+            ' As in WaitForm: a condition that reads Application.OpenForms throws when the UI
+            ' thread opens or closes a window meanwhile, and is read again on the next turn.
+            Try
+                If condition() Then Return
+            Catch ex As InvalidOperationException
+            End Try
             If Date.Now > until Then Throw New TimeoutException(what)
             Thread.Sleep(100)
         Loop
