@@ -50,18 +50,14 @@ Public Class Drive5
     Private Sub téléchargerfr_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles téléchargerfr.DownloadFileCompleted
         If e.Error IsNot Nothing OrElse Not IO.File.Exists(compte & Drive.ListBox1.SelectedItem) Then
             If IO.File.Exists(compte & Drive.ListBox1.SelectedItem) Then IO.File.Delete(compte & Drive.ListBox1.SelectedItem)
-            téléchargement = 0
-            MsgBox("le partage du fichier: " & Drive.ListBox1.SelectedItem & " a échoué", MsgBoxStyle.Exclamation)
-            Me.Close()
+            échec()
             Exit Sub
         End If
         Dim lenght As New IO.FileInfo(compte & Drive.ListBox1.SelectedItem)
         Select Case lenght.Length
             Case 0
                 IO.File.Delete(compte & Drive.ListBox1.SelectedItem)
-                téléchargement = 0
-                MsgBox("le partage du fichier: " & Drive.ListBox1.SelectedItem & " a échoué", MsgBoxStyle.Exclamation)
-                Me.Close()
+                échec()
             Case Else
                 ProgressBar1.Value = 0
                 Label1.Text = "0%"
@@ -105,10 +101,7 @@ Public Class Drive5
     End Sub
     Private Sub téléchargerfr2_UploadFileCompleted(sender As Object, e As UploadFileCompletedEventArgs) Handles téléchargerfr2.UploadFileCompleted
         If e.Error IsNot Nothing Then
-            If IO.File.Exists(compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem) Then IO.File.Delete(compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem)
-            téléchargement = 0
-            MsgBox("le partage du fichier: " & Drive.ListBox1.SelectedItem & " a échoué", MsgBoxStyle.Exclamation)
-            Me.Close()
+            échec()
             Exit Sub
         End If
         IO.File.Delete(compte + "(" & Drive.tcon & ")" & " " & Drive.ListBox1.SelectedItem)
@@ -128,6 +121,14 @@ Public Class Drive5
             Timer3.Start()
         End Try
 
+    End Sub
+
+    ' A failed share is told and the form closes; Drive5_Closing then stops the timers and deletes
+    ' the renamed copy.
+    Sub échec()
+        téléchargement = 0
+        MsgBox("le partage du fichier: " & Drive.ListBox1.SelectedItem & " a échoué", MsgBoxStyle.Exclamation)
+        Me.Close()
     End Sub
 
     Public Sub fini()
