@@ -284,6 +284,7 @@ Public Class favoris
                 Form1.PleinToolStripMenuItem.Enabled = True
                 Form1.NotifyIcon1.BalloonTipTitle = "lecteur média"
                 Form1.NotifyIcon1.BalloonTipText = "vous regarder: " & "" & Form1.AxWindowsMediaPlayer1.currentMedia.name
+                Form1.Text = "lecteur média: " & "" & Form1.AxWindowsMediaPlayer1.currentMedia.name
                 ' The timeout argument is in milliseconds; the system applies its own minimum
                 ' display time.
                 Form1.NotifyIcon1.ShowBalloonTip(1)
