@@ -34,18 +34,18 @@ Public Class Form186
             TextBox3.ForeColor = Color.White
 
             TextBox4.ForeColor = Color.White
-            ComboBox2.BackColor = Color.White
+            ComboBox2.ForeColor = Color.White
 
             PictureBox1.BackColor = Color.FromArgb(64, 64, 64)
             PictureBox2.BackColor = Color.FromArgb(64, 64, 64)
             PictureBox3.BackColor = Color.FromArgb(64, 64, 64)
             PictureBox4.BackColor = Color.FromArgb(64, 64, 64)
-            PictureBox2.Hide()
-            PictureBox3.Hide()
 
             Button1.BackColor = Color.FromArgb(64, 64, 64)
             Button1.ForeColor = Color.White
         End If
+        PictureBox2.Hide()
+        PictureBox3.Hide()
         Me.Text = "modification du compte: " & Form3.TextBox7.Text
         ComboBox1.SelectedItem = "@gmail.com"
         ComboBox2.SelectedItem = "@gmail.com"
@@ -141,6 +141,7 @@ Public Class Form186
             requete.Credentials = New Net.NetworkCredential("brirono", passftp)
             Dim reponse As Net.FtpWebResponse
             reponse = CType(requete.GetResponse, Net.FtpWebResponse)
+            reponse.Close()
             MsgBox("le modification on êtê enregisterer, vous pouvez maintant vous connecter", 64)
             Me.Close()
             Form185.Close()
@@ -158,11 +159,12 @@ Public Class Form186
             requete.Credentials = New Net.NetworkCredential("brirono", passftp)
             Dim reponse As Net.FtpWebResponse
             reponse = CType(requete.GetResponse, Net.FtpWebResponse)
+            reponse.Close()
             MsgBox("le modification on êtê enregisterer, vous pouvez maintant vous connecter", 64)
             Me.Close()
             Form185.Close()
         Catch ex As Exception
-            Timer3.Start()
+            MsgBox(ex.Message, 16)
         End Try
     End Sub
 
@@ -199,7 +201,7 @@ Public Class Form186
             File.Delete(cozip & "mail.txt")
             supprecode()
         Catch ex As Exception
-            Timer1.Start()
+            MsgBox(ex.Message, 16)
         End Try
     End Sub
 End Class
