@@ -105,7 +105,7 @@ Public Class passe
 
         Catch ex As Exception
 
-            Timer1.Start()
+            MsgBox("le mots de passe n'a pas pu être envoyé au serveur : " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class
