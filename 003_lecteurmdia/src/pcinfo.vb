@@ -25,6 +25,8 @@ Public Class pcinfo
         End If
         Dim lines() As String = IO.File.ReadAllLines(compteco)
         Dim name = lines(0)
+        Dim reader As System.IO.StreamReader = Nothing
+        Dim reponse As WebResponse = Nothing
 
         Try
             ListBox1.Items.Clear()
@@ -32,8 +34,8 @@ Public Class pcinfo
             Dim frimaware As FtpWebRequest = WebRequest.Create(ipserver & "/" & "Utilisateur" & "/" & name & "/pc/")
             frimaware.Credentials = New NetworkCredential("compteftp", passftp)
             frimaware.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As System.IO.StreamReader
-            reader = New System.IO.StreamReader(frimaware.GetResponse.GetResponseStream())
+            reponse = frimaware.GetResponse
+            reader = New System.IO.StreamReader(reponse.GetResponseStream())
             Dim FileName As String = reader.ReadLine
             Do While FileName IsNot Nothing
                 ' Only server names that stay inside cozip get a local folder.
@@ -60,6 +62,8 @@ Public Class pcinfo
 
             Next
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
+            If reponse IsNot Nothing Then reponse.Close()
             ' On any failure, Timer1 repeats this whole load every 1 ms and restarts itself until
             ' it succeeds.
             Timer1.Start()
@@ -80,7 +84,7 @@ Public Class pcinfo
                 ListBox1.Items.Add(My.Computer.Name & " (cet ordinateur)")
             End If
         Catch i As Exception
-            ListBox1.SelectedIndex = 0
+            If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
         End Try
     End Sub
 
@@ -122,6 +126,7 @@ Public Class pcinfo
 
     Private Sub InformationDuPcToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InformationDuPcToolStripMenuItem.Click
         ' This computer's entry carries the suffix, so the path uses My.Computer.Name instead.
+        Try
         If ListBox1.SelectedItem = My.Computer.Name & " (cet ordinateur)" Then
             Dim nostmosfericsGif As New WebClient
             Dim allcontent As String = nostmosfericsGif.DownloadString(ipsite & "/" & "utilisateur/" & nemid & "/pc/" & My.Computer.Name & "/info.txt")
@@ -131,6 +136,9 @@ Public Class pcinfo
             Dim allcontent As String = nostmosfericsGif.DownloadString(ipsite & "/" & "utilisateur/" & nemid & "/pc/" & ListBox1.SelectedItem & "/info.txt")
             MsgBox(allcontent.ToString, MsgBoxStyle.Information, "information de: " & ListBox1.SelectedItem)
         End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Sub up()
@@ -139,21 +147,23 @@ Public Class pcinfo
             My.Computer.Network.UploadFile(cozip & "co.txt", ipserver & "/" & "utilisateur/" & nemid & "/" & "pc/" & ListBox1.SelectedItem & "/" & "co.txt")
             Call et2()
         Catch ex As Exception
-            ' Retries every 1 ms until the upload succeeds.
+            ' Retries once after 1 ms; Timer2 tells the user if that fails too.
             Timer2.Start()
         End Try
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
+        Dim reader As System.IO.StreamReader = Nothing
+        Dim reponse As WebResponse = Nothing
         Try
             ListBox1.Items.Clear()
             'connexion a ftp
             Dim frimaware As FtpWebRequest = WebRequest.Create(ipserver & "/" & "Utilisateur" & "/" & nemid & "/pc/")
             frimaware.Credentials = New NetworkCredential("compteftp", passftp)
             frimaware.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As System.IO.StreamReader
-            reader = New System.IO.StreamReader(frimaware.GetResponse.GetResponseStream())
+            reponse = frimaware.GetResponse
+            reader = New System.IO.StreamReader(reponse.GetResponseStream())
             Dim FileName As String = reader.ReadLine
             Do While FileName IsNot Nothing
                 If EstDansCozip(FileName) Then
@@ -175,6 +185,8 @@ Public Class pcinfo
 
             Next
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
+            If reponse IsNot Nothing Then reponse.Close()
             Timer1.Start()
         End Try
 
@@ -191,7 +203,7 @@ Public Class pcinfo
                 ListBox1.Items.Add(My.Computer.Name & " (cet ordinateur)")
             End If
         Catch i As Exception
-            ListBox1.SelectedIndex = 0
+            If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
         End Try
     End Sub
 
@@ -202,7 +214,8 @@ Public Class pcinfo
             My.Computer.Network.UploadFile(cozip & "co.txt", ipserver & "/" & "utilisateur/" & nemid & "/" & "pc/" & ListBox1.SelectedItem & "/" & "co.txt")
             Call et2()
         Catch ex As Exception
-            Timer2.Start()
+            Me.Enabled = True
+            MsgBox("la déconnexion du pc: " & ListBox1.SelectedItem & " a échoué: " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class
