@@ -5,9 +5,17 @@ Partial Public Class playliststore
 
     Private Sub Timer16_Tick(sender As Object, e As EventArgs) Handles Timer16.Tick
         Timer16.Stop()
-        Dim compte() As String = File.ReadAllLines(compteco)
-        Dim client As New Net.WebClient
-        Dim test2 As String = client.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & ListBox8.SelectedItem & "/info5.txt")
+        Dim compte() As String
+        Dim test2 As String = ""
+        Try
+            compte = File.ReadAllLines(compteco)
+            Dim client As New Net.WebClient
+            test2 = client.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & ListBox8.SelectedItem & "/info5.txt")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Me.Enabled = True
+            Return
+        End Try
         If test2 = "" Then
             Timer16.Start()
         Else
@@ -16,11 +24,12 @@ Partial Public Class playliststore
                 request.Method = Net.WebRequestMethods.Ftp.DeleteFile
                 request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
                 Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+                response.Close()
                 delplaylist7()
 
             Catch ex As Exception
-                MsgBox(ex.ToString)
-                Timer16.Start()
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Me.Enabled = True
             End Try
 
         End If
@@ -30,7 +39,11 @@ Partial Public Class playliststore
     Sub delplaylist6()
         Dim compte() As String = File.ReadAllLines(compteco)
         Dim client As New Net.WebClient
-        Dim test2 As String = client.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & ListBox8.SelectedItem & "/info5.txt")
+        Dim test2 As String = ""
+        Try
+            test2 = client.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & ListBox8.SelectedItem & "/info5.txt")
+        Catch ex As Exception
+        End Try
         If test2 = "" Then
             Timer16.Start()
         Else
@@ -39,6 +52,7 @@ Partial Public Class playliststore
                 request.Method = Net.WebRequestMethods.Ftp.DeleteFile
                 request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
                 Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+                response.Close()
                 delplaylist7()
 
             Catch ex As Exception
@@ -57,9 +71,11 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.RemoveDirectory
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist8()
         Catch ex As Exception
-            Timer17.Start()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Me.Enabled = True
         End Try
     End Sub
 
@@ -69,6 +85,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.RemoveDirectory
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist8()
         Catch ex As Exception
             Timer17.Start()
@@ -82,6 +99,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist9()
         Catch ex As Exception
             Timer18.Start()
@@ -94,6 +112,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist9()
         Catch ex As Exception
             Timer18.Start()
@@ -107,6 +126,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist10()
         Catch ex As Exception
             Timer19.Start()
@@ -119,6 +139,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist10()
         Catch ex As Exception
             Timer19.Start()
@@ -133,6 +154,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist12()
         Catch ex As Exception
             Timer20.Start()
@@ -146,6 +168,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist12()
         Catch ex As Exception
             Timer20.Start()
@@ -161,6 +184,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.RemoveDirectory
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             Me.Enabled = True
             MsgBox("la playlist: " & ListBox8.SelectedItem & " a bien êtê supprimer", MsgBoxStyle.Information)
             ftpcompte()
@@ -176,6 +200,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.RemoveDirectory
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             Me.Enabled = True
             MsgBox("la playlist: " & ListBox8.SelectedItem & " a bien êtê supprimer", MsgBoxStyle.Information)
             ftpcompte()
@@ -191,6 +216,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist13()
         Catch ex As Exception
             Timer22.Start()
@@ -203,6 +229,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist13()
         Catch ex As Exception
             Timer22.Start()
@@ -214,6 +241,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist11()
         Catch ex As Exception
             Timer23.Start()
@@ -226,6 +254,7 @@ Partial Public Class playliststore
             request.Method = Net.WebRequestMethods.Ftp.DeleteFile
             request.Credentials = New Net.NetworkCredential("ftpuser", passftp)
             Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse, Net.FtpWebResponse)
+            response.Close()
             delplaylist11()
         Catch ex As Exception
             Timer23.Start()
@@ -303,8 +332,11 @@ Partial Public Class playliststore
                 MsgBox("vous n'est pas connecter a internet", MsgBoxStyle.Critical)
                 Me.Close()
             End If
-        Catch ex As Exception
+        Catch ex As Net.NetworkInformation.PingException
             MsgBox("vous n'est pas connecter a internet", MsgBoxStyle.Critical)
+            Me.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Me.Close()
         End Try
 
