@@ -116,9 +116,10 @@ Partial Public Class playliststore
                 If time <> 1 Then
                 Else
                     MsgBox("le serveur de lecteur média est indisponnible !!!", MsgBoxStyle.Critical, "server")
-                    ' Close does not leave this Sub, so the local listing and the FTP loading
-                    ' below still run after it.
+                    ' Close does not leave this Sub, so Load returns right after it and skips
+                    ' the local listing and the FTP loading below.
                     Me.Close()
+                    Return
                 End If
 
             Else
@@ -132,6 +133,7 @@ Partial Public Class playliststore
 
                 End Try
                 Me.Close()
+                Return
             End If
         Catch ex As Exception
             MsgBox("vous n'être pas connecter a internet", MsgBoxStyle.Information)
@@ -143,6 +145,7 @@ Partial Public Class playliststore
 
             End Try
             Me.Close()
+            Return
         End Try
 
 
@@ -189,7 +192,7 @@ Partial Public Class playliststore
 
             FTPReq.Credentials = New NetworkCredential("brirono", variable.passftp)
             FTPReq.Method = Net.WebRequestMethods.Ftp.ListDirectory
-            Dim StrReader As New StreamReader(FTPReq.GetResponse().GetResponseStream())
+            Using Resp As Net.WebResponse = FTPReq.GetResponse(), StrReader As New StreamReader(Resp.GetResponseStream())
             Dim FirstLine As String = StrReader.ReadLine
 
             ' Each line of the ListDirectory reply is one entry name, added in the order the
@@ -198,7 +201,7 @@ Partial Public Class playliststore
                 ListBox1.Items.Add(FirstLine)
                 FirstLine = StrReader.ReadLine
             End While
-            StrReader.Close()
+            End Using
             ' Label1 is shown only when the category folder has no entries.
             If ListBox1.Items.Count = 0 Then
                 Label1.Show()
@@ -225,14 +228,14 @@ Partial Public Class playliststore
 
             FTPReq.Credentials = New NetworkCredential("brirono", variable.passftp)
             FTPReq.Method = Net.WebRequestMethods.Ftp.ListDirectory
-            Dim StrReader As New StreamReader(FTPReq.GetResponse().GetResponseStream())
+            Using Resp As Net.WebResponse = FTPReq.GetResponse(), StrReader As New StreamReader(Resp.GetResponseStream())
             Dim FirstLine As String = StrReader.ReadLine
 
             While Not FirstLine Is Nothing
                 ListBox1.Items.Add(FirstLine)
                 FirstLine = StrReader.ReadLine
             End While
-            StrReader.Close()
+            End Using
             If ListBox1.Items.Count = 0 Then
                 Label1.Show()
             Else
@@ -261,14 +264,14 @@ Partial Public Class playliststore
 
             FTPReq.Credentials = New NetworkCredential("brirono", variable.passftp)
             FTPReq.Method = Net.WebRequestMethods.Ftp.ListDirectory
-            Dim StrReader As New StreamReader(FTPReq.GetResponse().GetResponseStream())
+            Using Resp As Net.WebResponse = FTPReq.GetResponse(), StrReader As New StreamReader(Resp.GetResponseStream())
             Dim FirstLine As String = StrReader.ReadLine
 
             While Not FirstLine Is Nothing
                 ListBox2.Items.Add(FirstLine)
                 FirstLine = StrReader.ReadLine
             End While
-            StrReader.Close()
+            End Using
             If ListBox2.Items.Count = 0 Then
                 Label2.Show()
             Else
