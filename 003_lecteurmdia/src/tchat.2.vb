@@ -93,6 +93,7 @@ Partial Public Class tchat
             request.Credentials = New NetworkCredential("ftpuser", passftp)
 
             Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+            response.Close()
             addmessage9()
         Catch ex As Exception
             Timer19.Start()
@@ -109,6 +110,7 @@ Partial Public Class tchat
             request.Credentials = New NetworkCredential("ftpuser", passftp)
 
             Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+            response.Close()
             addmessage10()
         Catch ex As Exception
             Timer20.Start()
@@ -192,6 +194,7 @@ Partial Public Class tchat
             request.Credentials = New NetworkCredential("ftpuser", passftp)
 
             Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+            response.Close()
             addmessage9()
         Catch ex As Exception
             Timer19.Start()
@@ -209,6 +212,7 @@ Partial Public Class tchat
             request.Credentials = New NetworkCredential("ftpuser", passftp)
 
             Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+            response.Close()
             addmessage10()
         Catch ex As Exception
             Timer20.Start()
@@ -328,9 +332,10 @@ Partial Public Class tchat
         Else
             Try
                 Label5.Text = coderecup
-                Dim client As New System.Net.WebClient
-                Dim reponse As String = client.DownloadString(ipsite & "message/" & coderecup & "/message.txt")
-                TextBox1.Text = reponse.ToString
+                Using client As New System.Net.WebClient
+                    Dim reponse As String = client.DownloadString(ipsite & "message/" & coderecup & "/message.txt")
+                    TextBox1.Text = reponse.ToString
+                End Using
                 Timer26.Start()
             Catch ex As Exception
                 Timer26.Start()
@@ -345,14 +350,15 @@ Partial Public Class tchat
 
         Try
 
-            Dim client As New System.Net.WebClient
-            Dim reponsefindis As String = client.DownloadString(ipsite & "message/" & coderecup & "/" & ListBox1.SelectedItem & "/" & ListBox1.SelectedItem & ".txt")
-            If reponsefindis = 1 Then
-                Label6.Text = ListBox1.SelectedItem & " est entrain d'écrire..."
+            Using client As New System.Net.WebClient
+                Dim reponsefindis As String = client.DownloadString(ipsite & "message/" & coderecup & "/" & ListBox1.SelectedItem & "/" & ListBox1.SelectedItem & ".txt")
+                If reponsefindis = 1 Then
+                    Label6.Text = ListBox1.SelectedItem & " est entrain d'écrire..."
 
-            Else
-                Label6.Text = ""
-            End If
+                Else
+                    Label6.Text = ""
+                End If
+            End Using
             Timer27.Start()
         Catch ex As Exception
             Timer27.Start()
