@@ -223,6 +223,7 @@ Partial Public Class tchat
             browseRequest.Method = "DELE"
             browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
             Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
+            browseResponse.Close()
             delamis3()
         Catch ex As Exception
             Timer32.Start()
@@ -236,6 +237,7 @@ Partial Public Class tchat
             browseRequest.Method = "DELE"
             browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
             Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
+            browseResponse.Close()
             delamis3()
         Catch ex As Exception
             Timer32.Start()
@@ -248,6 +250,7 @@ Partial Public Class tchat
             browseRequest.Method = "DELE"
             browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
             Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
+            browseResponse.Close()
             delamis4()
         Catch ex As Exception
             Timer33.Start()
@@ -262,6 +265,7 @@ Partial Public Class tchat
             browseRequest.Method = "DELE"
             browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
             Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
+            browseResponse.Close()
             delamis4()
         Catch ex As Exception
             Timer33.Start()
@@ -275,6 +279,7 @@ Partial Public Class tchat
             browseRequest.Method = "DELE"
             browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
             Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
+            browseResponse.Close()
             delamis5()
         Catch ex As Exception
             Timer34.Start()
@@ -288,6 +293,7 @@ Partial Public Class tchat
             browseRequest.Method = "DELE"
             browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
             Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
+            browseResponse.Close()
             delamis5()
         Catch ex As Exception
             Timer34.Start()
