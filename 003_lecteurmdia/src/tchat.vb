@@ -89,21 +89,24 @@ Partial Public Class tchat
             ftpRequest.Credentials = New NetworkCredential("ftpclient", passftp)
 
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
-            Dim filenames As String
-            filenames = reader.ReadLine
+            Using response As WebResponse = ftpRequest.GetResponse()
+                Using reader As StreamReader = New StreamReader(response.GetResponseStream())
+                    Dim filenames As String
+                    filenames = reader.ReadLine
 
-            Do Until filenames Is Nothing
-                ' Only names that resolve inside cozip are mirrored locally.
-                If DansDossierLocal(filenames) Then
-                    Directory.CreateDirectory(cozip + "" + filenames + "")
-                End If
-                filenames = reader.ReadLine
-            Loop
-            reader.Close()
+                    Do Until filenames Is Nothing
+                        ' Only names that resolve inside cozip are mirrored locally.
+                        If DansDossierLocal(filenames) Then
+                            Directory.CreateDirectory(cozip + "" + filenames + "")
+                        End If
+                        filenames = reader.ReadLine
+                    Loop
+                    reader.Close()
+                End Using
+            End Using
 
             ' The local folders only mirror which entries exist in the server's user folder. If
-            ' "amis" is present, the server tree already exists and only the lists are refreshed;
+            ' "amis" is present, any missing subfolder under it is created, then the lists are refreshed;
             ' otherwise the server folders are created first.
             If Directory.Exists(cozip + "amis") Then
                 ' Directory.Delete without recursion throws on a non-empty folder; that exception
@@ -117,7 +120,7 @@ Partial Public Class tchat
                 ' ftp() refills ListBox3 through ftp2 before the count below is read. If either
                 ' listing fails, ListBox3 is still empty at this point, and this pass shows no
                 ' balloon.
-                ftp()
+                completerDossiersAmis()
                 ' start stays 0 until a pass finds at least one request, so the first non-empty
                 ' count always raises the balloon. After that, only growth beyond amislist does.
                 If ListBox3.Items.Count > 0 And start = 0 Then
@@ -209,6 +212,35 @@ Partial Public Class tchat
         End Try
     End Function
 
+    ''' <summary>
+    ''' Lists the server's "amis" folder and continues the creation chain from the first missing
+    ''' subfolder; when all are present, only the lists are refreshed. Listing errors propagate.
+    ''' </summary>
+    Private Sub completerDossiersAmis()
+        Dim ftpRequest As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/amis/")
+        ftpRequest.Credentials = New NetworkCredential("ftpclient", passftp)
+        ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
+        Dim noms As New List(Of String)
+        Using response As WebResponse = ftpRequest.GetResponse()
+            Using reader As StreamReader = New StreamReader(response.GetResponseStream())
+                Dim filenames As String = reader.ReadLine
+                Do Until filenames Is Nothing
+                    noms.Add(filenames)
+                    filenames = reader.ReadLine
+                Loop
+            End Using
+        End Using
+        If Not noms.Contains("mes amis") Then
+            addamis2()
+        ElseIf Not noms.Contains("demandes d'amis") Then
+            addamis3()
+        ElseIf Not noms.Contains("demandes d'amis en attentes") Then
+            addamis4()
+        Else
+            ftp()
+        End If
+    End Sub
+
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Stopped first so each failure gives one tick; the Catch restarts it, so the step repeats
         ' at the timer's interval until it succeeds.
@@ -219,17 +251,20 @@ Partial Public Class tchat
             ftpRequest.Credentials = New NetworkCredential("ftpclient", passftp)
 
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
-            Dim filenames As String
-            filenames = reader.ReadLine
+            Using response As WebResponse = ftpRequest.GetResponse()
+                Using reader As StreamReader = New StreamReader(response.GetResponseStream())
+                    Dim filenames As String
+                    filenames = reader.ReadLine
 
-            Do Until filenames Is Nothing
-                If DansDossierLocal(filenames) Then
-                    Directory.CreateDirectory(cozip + "" + filenames + "")
-                End If
-                filenames = reader.ReadLine
-            Loop
-            reader.Close()
+                    Do Until filenames Is Nothing
+                        If DansDossierLocal(filenames) Then
+                            Directory.CreateDirectory(cozip + "" + filenames + "")
+                        End If
+                        filenames = reader.ReadLine
+                    Loop
+                    reader.Close()
+                End Using
+            End Using
 
             If Directory.Exists(cozip + "amis") Then
                 Dim subdirectoryEntries() As String = Directory.GetDirectories(cozip)
@@ -238,7 +273,7 @@ Partial Public Class tchat
                     Directory.Delete(cozip + "" + d.Name + "")
                 Next
 
-                ftp()
+                completerDossiersAmis()
                 If ListBox3.Items.Count > 0 And start = 0 Then
                     Form1.NotifyIcon1.BalloonTipTitle = "tchat en ligne"
                     Form1.NotifyIcon1.BalloonTipText = "vous avez: " & ListBox3.Items.Count & " nouvelle demmandes d'amis"
@@ -417,7 +452,7 @@ Partial Public Class tchat
             ftpRequest.Credentials = New NetworkCredential("ftpclient", passftp)
 
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
             Dim filenames As String
             filenames = reader.ReadLine
 
@@ -428,7 +463,7 @@ Partial Public Class tchat
                 ListBox2.Items.Add(filenames)
                 filenames = reader.ReadLine
             Loop
-            reader.Close()
+            End Using
             ' Label1 and Label2 take the place of the empty friend list.
             If ListBox1.Items.Count = 0 Then
                 Label1.Show()
@@ -451,15 +486,17 @@ Partial Public Class tchat
     End Sub
 
     Private Sub Timer6_Tick(sender As Object, e As EventArgs) Handles Timer6.Tick
-        ' A retry does not clear the lists again; it adds to whatever ftp() left in them.
+        ' A retry clears the friend lists again before refilling them.
         Timer6.Stop()
+        ListBox1.Items.Clear()
+        ListBox2.Items.Clear()
         Try
             Dim ftpRequest As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/amis/mes amis/")
 
             ftpRequest.Credentials = New NetworkCredential("ftpclient", passftp)
 
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
             Dim filenames As String
             filenames = reader.ReadLine
 
@@ -468,7 +505,7 @@ Partial Public Class tchat
                 ListBox2.Items.Add(filenames)
                 filenames = reader.ReadLine
             Loop
-            reader.Close()
+            End Using
             If ListBox1.Items.Count = 0 Then
                 Label1.Show()
                 Label2.Show()
@@ -493,7 +530,7 @@ Partial Public Class tchat
             ftpRequest.Credentials = New NetworkCredential("ftpclient", passftp)
 
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
             Dim filenames As String
             filenames = reader.ReadLine
 
@@ -502,7 +539,7 @@ Partial Public Class tchat
 
                 filenames = reader.ReadLine
             Loop
-            reader.Close()
+            End Using
             ' Label3 stands in for the request list when it is empty.
             If ListBox3.Items.Count = 0 Then
                 Label3.Show()
@@ -520,13 +557,14 @@ Partial Public Class tchat
 
     Private Sub Timer7_Tick(sender As Object, e As EventArgs) Handles Timer7.Tick
         Timer7.Stop()
+        ListBox3.Items.Clear()
         Try
             Dim ftpRequest As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/amis/demandes d'amis/")
 
             ftpRequest.Credentials = New NetworkCredential("ftpclient", passftp)
 
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
             Dim filenames As String
             filenames = reader.ReadLine
 
@@ -535,7 +573,7 @@ Partial Public Class tchat
 
                 filenames = reader.ReadLine
             Loop
-            reader.Close()
+            End Using
             If ListBox3.Items.Count = 0 Then
                 Label3.Show()
 
