@@ -18,8 +18,9 @@ Public Class UninstallerTests
     End Function
 
     ' Runs the choice, then waits for the Desktop copy to remove the install folder.
-    Private Shared Function Uninstall(m As Machine, choice As String) As String
+    Private Shared Function Uninstall(m As Machine, choice As String, Optional menuGone As Boolean = False) As String
         Dim install = Installed(m)
+        If menuGone Then Directory.Delete(Path.Combine(m.Home, ".local/share/applications/lecteur média"), True)
         Dim log = m.Run(Path.Combine(install, "désinstallateur lecteur média.exe"), "UninstallerTests.Choose" & choice)
         Dim until = Date.Now.AddSeconds(30)
         Do While Directory.Exists(install) AndAlso Date.Now < until
@@ -43,6 +44,14 @@ Public Class UninstallerTests
             Dim log = Uninstall(m, "Program")
             Assert.Contains("button: Supprimer: lecteur média", log)
             Assert.True(File.Exists(Path.Combine(m.Data, "théme.txt")))
+        End Using
+    End Sub
+
+    ' The user already removed the Start-menu folder: the rest of the uninstall still runs.
+    <Fact>
+    Public Sub A_missing_start_menu_folder_does_not_stop_the_uninstall()
+        Using m As New Machine()
+            Uninstall(m, "Program", menuGone:=True)
         End Using
     End Sub
 

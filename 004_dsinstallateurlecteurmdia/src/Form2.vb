@@ -91,15 +91,19 @@ Public Class Form2
     ''' </summary>
     Sub delmenu()
         Dim dossierRacine As String = My.Computer.FileSystem.SpecialDirectories.Programs
-        Dim telechar() As String = Directory.GetFiles(dossierRacine + "\lecteur média")
-        For Each fichier As String In telechar
-            Dim monInfoFichier As New FileInfo(fichier)
-            If monInfoFichier.Name = "désinstallateur lecteur média.exe" Then
-            Else
-                File.Delete(fichier)
-            End If
-        Next
-        Directory.Delete(dossierRacine + "\lecteur média")
+        Try
+            Dim telechar() As String = Directory.GetFiles(dossierRacine + "\lecteur média")
+            For Each fichier As String In telechar
+                Dim monInfoFichier As New FileInfo(fichier)
+                If monInfoFichier.Name = "désinstallateur lecteur média.exe" Then
+                Else
+                    File.Delete(fichier)
+                End If
+            Next
+            Directory.Delete(dossierRacine + "\lecteur média")
+        Catch ex As Exception
+
+        End Try
 
         delkey2()
     End Sub
