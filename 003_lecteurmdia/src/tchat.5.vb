@@ -12,13 +12,13 @@ Partial Public Class tchat
             Dim ftpRequest As FtpWebRequest = FtpWebRequest.Create(ipserver & "/utilisateur/" & utilisateurnom & "/amis/demandes d'amis en attentes/")
             ftpRequest.Credentials = New NetworkCredential("ftpclient", passftp)
             ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpRequest.GetResponse().GetResponseStream())
             Dim filenames As String = reader.ReadLine
             Do Until filenames Is Nothing
                 ListBox4.Items.Add(filenames)
                 filenames = reader.ReadLine
             Loop
-            reader.Close()
+            End Using
             ' Label4 prend la place de la liste vide.
             If ListBox4.Items.Count = 0 Then
                 Label4.Show()
@@ -32,6 +32,7 @@ Partial Public Class tchat
 
     Private Sub Timer8_Tick(sender As Object, e As EventArgs) Handles Timer8.Tick
         Timer8.Stop()
+        ListBox4.Items.Clear()
         ftp3()
     End Sub
 #End Region
