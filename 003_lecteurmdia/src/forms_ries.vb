@@ -105,6 +105,7 @@ Public Class formséries
             ComboBox2.Items.Add(ligne2)
             ligne2 = ftpAPI2.ReadLine()
         Loop
+        ftpAPI2.Close()
         ' The season folder also holds ep.txt and the archive <season>.zip. Removing them leaves
         ' only episode folders, whose names go into the playback URLs. Remove ignores items that
         ' are absent.
@@ -193,6 +194,7 @@ Public Class formséries
             ComboBox2.Items.Add(ligne2)
             ligne2 = ftpAPI2.ReadLine()
         Loop
+        ftpAPI2.Close()
         ComboBox2.Items.Remove("ep.txt")
         ComboBox2.Items.Remove(ComboBox1.SelectedItem & ".zip")
 
@@ -305,6 +307,7 @@ Public Class formséries
                 ' Here the ComboBox2 item is the episode folder name and is also part of the file
                 ' name.
                 Form1.AxWindowsMediaPlayer1.URL = url & "/saison/" & ComboBox1.SelectedItem & "/" & ComboBox2.SelectedItem & "/" & nom & " " & ComboBox1.SelectedItem & " " & ComboBox2.SelectedItem & ".m4v"
+                Form1.NotifyIcon1.ShowBalloonTip(1)
                 Me.Close()
                 séries.Close()
 
@@ -313,8 +316,6 @@ Public Class formséries
             If ComboBox2.SelectedItem = "Tout les épisodes" Then
                 Form1.NotifyIcon1.BalloonTipTitle = "lecteur média"
                 Form1.NotifyIcon1.BalloonTipText = "vous regarder: " & nom & " " & ComboBox1.SelectedItem
-                ' Afficher la tooltip notify
-                Form1.NotifyIcon1.ShowBalloonTip(1)
 
                 Form1.GunaAdvenceButton1.Show()
 
