@@ -290,6 +290,22 @@ Public Class PlaylistsTests
         End Using
     End Sub
 
+    ' A Drive that refuses the archive: the user is told, the staging copy goes and the form closes.
+    <Fact>
+    Public Sub A_refused_drive_upload_is_told_and_lets_the_form_close()
+        Directory.Move(Server & "Utilisateur/testeur/Dirve", Server & "Dirve ailleurs")
+        Try
+            Using m = WithPlaylist(account:=True)
+                Dim log = m.Run("lecteur média.exe", "PlaylistsTests.ExportToDrive")
+                Assert.Contains("msgbox: l'envoi sur votre drive de la playlist: Ma liste a échoué", log)
+                Assert.Contains("export closed: True", log)
+                Assert.Empty(Directory.GetFiles(m.PlayerData, "*.zip"))
+            End Using
+        Finally
+            Directory.Move(Server & "Dirve ailleurs", Server & "Utilisateur/testeur/Dirve")
+        End Try
+    End Sub
+
     Public Shared Sub ExportToDrive()
         Dim f = PlaylistWindow()
         Click(f, "ExporterUnePlaylistToolStripMenuItem")
@@ -297,6 +313,8 @@ Public Class PlaylistsTests
         SetItem(x, "ComboBox1", "Ma liste")
         Answer(DialogResult.Yes)
         Answer()
+        WaitFor(Function() OnUi(Of Boolean)(f, Function() Not Application.OpenForms.Cast(Of Form).Contains(x)), "export still open")
+        Log("export closed: True")
     End Sub
 
     ' The store as a user without an account sees it: the six categories and the local

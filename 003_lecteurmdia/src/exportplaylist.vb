@@ -147,8 +147,7 @@ Public Class exportplaylist
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         ' nom.txt holds the playlist name and is written inside the playlist folder before
-        ' zipping, so the archive carries it. It is deleted again in RunWorkerCompleted if the
-        ' zipping succeeded.
+        ' zipping, so the archive carries it. It is deleted again in RunWorkerCompleted.
         Dim WriteFile As StreamWriter = New StreamWriter(dosplaylist + tc + "\nom.txt")
         WriteFile.WriteLine(tc)
         WriteFile.Close()
@@ -162,6 +161,7 @@ Public Class exportplaylist
         If e.Error IsNot Nothing Then
             dl = 0
             drive = 0
+            File.Delete(dosplaylist & ComboBox1.SelectedItem & "\nom.txt")
             MsgBox("l'exportation de la playlist: " & ComboBox1.SelectedItem & " a échoué" & vbNewLine & e.Error.Message, MsgBoxStyle.Exclamation)
             Me.Close()
             Exit Sub
@@ -203,8 +203,18 @@ Public Class exportplaylist
         Dim enregdrive As String = ipserver & "utilisateur/" & txtcom(0).ToString & "/Dirve/" & My.Computer.Name & " - exportation playlist - " & tc & ".zip"
         Dim fichier As String = FolderBrowserDialog1.SelectedPath + "\ " + My.Computer.Name + " - exportation playlist - " + tc + ".zip"
         ' UploadFile returns only after the transfer, so the local archive is deleted only after
-        ' it has been sent.
-        My.Computer.Network.UploadFile(fichier, enregdrive)
+        ' it has been sent, or after the upload failed.
+        Try
+            My.Computer.Network.UploadFile(fichier, enregdrive)
+        Catch ex As System.Exception
+            dl = 0
+            drive = 0
+            File.Delete(fichier)
+            FolderBrowserDialog1.SelectedPath = ""
+            MsgBox("l'envoi sur votre drive de la playlist: " & ComboBox1.SelectedItem & " a échoué" & vbNewLine & ex.Message, MsgBoxStyle.Exclamation)
+            Me.Close()
+            Exit Sub
+        End Try
         ' dl must be reset before Me.Close, or the Closing handler cancels the close.
         dl = 0
         drive = 0
