@@ -211,6 +211,7 @@ Public Class MiscTests
         Using m = NewPlayer()
             m.Put("programme/lecteur média/dev.txt", "1")
             m.Put("programme/lecteur média/film/mon film.txt", "vu")
+            m.Put("programme/lecteur média/test.LM", "archive d'un essai précédent")
             Dim log = m.Run("lecteur média.exe", "MiscTests.DevTest")
             Assert.Contains("test menu: True", log)
             Assert.Contains("msgbox: ok", log)
