@@ -338,7 +338,7 @@ Partial Public Class playliststore
                     str = rd.ReadLine
                 Loop
             End Using
-            If Directory.Exists(compte & "\playlist\") Then
+            If Directory.Exists(cozip & "\playlist\") Then
                 For Each foldername As String In Directory.GetDirectories(cozip)
                     Dim folder As New DirectoryInfo(foldername)
                     Directory.Delete(cozip & folder.Name)
@@ -447,6 +447,7 @@ Partial Public Class playliststore
                 uploadRequest.Method = WebRequestMethods.Ftp.DeleteFile
                 uploadRequest.Credentials = New NetworkCredential("brirono", passftp)
                 uploadResponse = uploadRequest.GetResponse()
+                uploadResponse.Close()
                 delplaylist5()
             Catch ex As Exception
                 ' Every failed attempt shows the exception text and then schedules another one.
@@ -463,7 +464,14 @@ Partial Public Class playliststore
         Dim infos() As String
         infos = File.ReadAllLines(compteco)
         Dim client As New WebClient()
-        Dim content As String = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/info3.txt")
+        Dim content As String = ""
+        Try
+            content = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/info3.txt")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Me.Enabled = True
+            Return
+        End Try
         If (content = "") Then
             Timer14.Start()
         Else
@@ -474,10 +482,11 @@ Partial Public Class playliststore
                 uploadRequest.Method = WebRequestMethods.Ftp.DeleteFile
                 uploadRequest.Credentials = New NetworkCredential("brirono", passftp)
                 uploadResponse = uploadRequest.GetResponse()
+                uploadResponse.Close()
                 delplaylist5()
             Catch ex As Exception
-                MsgBox(ex.ToString)
-                Timer14.Start()
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Me.Enabled = True
             End Try
         End If
     End Sub
@@ -488,7 +497,14 @@ Partial Public Class playliststore
         Dim infos() As String
         infos = File.ReadAllLines(compteco)
         Dim client As New WebClient()
-        Dim content As String = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/info4.txt")
+        Dim content As String = ""
+        Try
+            content = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/info4.txt")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Me.Enabled = True
+            Return
+        End Try
         If (content = "") Then
             Timer15.Start()
         Else
@@ -499,6 +515,7 @@ Partial Public Class playliststore
                 uploadRequest.Method = WebRequestMethods.Ftp.DeleteFile
                 uploadRequest.Credentials = New NetworkCredential("brirono", passftp)
                 uploadResponse = uploadRequest.GetResponse()
+                uploadResponse.Close()
                 delplaylist6()
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -515,7 +532,11 @@ Partial Public Class playliststore
         Dim infos() As String
         infos = File.ReadAllLines(compteco)
         Dim client As New WebClient()
-        Dim content As String = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/info4.txt")
+        Dim content As String = ""
+        Try
+            content = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/info4.txt")
+        Catch ex As Exception
+        End Try
         If (content = "") Then
             Timer15.Start()
         Else
@@ -526,6 +547,7 @@ Partial Public Class playliststore
                 uploadRequest.Method = WebRequestMethods.Ftp.DeleteFile
                 uploadRequest.Credentials = New NetworkCredential("brirono", passftp)
                 uploadResponse = uploadRequest.GetResponse()
+                uploadResponse.Close()
                 delplaylist6()
             Catch ex As Exception
                 MsgBox(ex.ToString)
