@@ -91,8 +91,10 @@ Public Class signalezplaylist
 
     Sub mail()
         Try
-            Dim client As New WebClient
-            Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
+            Dim passmail As String
+            Using client As New WebClient
+                passmail = client.DownloadString("http://files.example/app/passmail.txt")
+            End Using
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par un utilisateur" + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -118,8 +120,10 @@ Public Class signalezplaylist
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
         Try
-            Dim client As New WebClient
-            Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
+            Dim passmail As String
+            Using client As New WebClient
+                passmail = client.DownloadString("http://files.example/app/passmail.txt")
+            End Using
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par un utilisateur" + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -155,8 +159,10 @@ Public Class signalezplaylist
     Sub mail2()
         Try
             Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
-            Dim client As New WebClient
-            Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
+            Dim passmail As String
+            Using client As New WebClient
+                passmail = client.DownloadString("http://files.example/app/passmail.txt")
+            End Using
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + path1(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -179,8 +185,10 @@ Public Class signalezplaylist
         Timer2.Stop()
         Try
             Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
-            Dim client As New WebClient
-            Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
+            Dim passmail As String
+            Using client As New WebClient
+                passmail = client.DownloadString("http://files.example/app/passmail.txt")
+            End Using
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + path1(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -236,8 +244,10 @@ Public Class signalezplaylist
         maillecteur = sa.ToString
         Try
 
-            Dim client As New WebClient
-            Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
+            Dim passmail As String
+            Using client As New WebClient
+                passmail = client.DownloadString("http://files.example/app/passmail.txt")
+            End Using
             Dim to5 = sa.ToString
             Dim msg = "votre signalement sur La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + vbNewLine + "a bien êtê transmis au staff" + vbNewLine + vbNewLine + vbNewLine + "merci de ne pas repondre ceci est un message automatique 👍👍👍"
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -253,12 +263,16 @@ Public Class signalezplaylist
             nom = ""
             catégorie = ""
             variable.payliststorelit = 0
-            Dim filePaths As String() = IO.Directory.GetFiles(variable.cozip)
+            Try
+                Dim filePaths As String() = IO.Directory.GetFiles(variable.cozip)
 
-            For Each filePath As String In filePaths
-                Dim fileInfo As New System.IO.FileInfo(filePath)
-                IO.File.Delete(variable.cozip + fileInfo.Name)
-            Next
+                For Each filePath As String In filePaths
+                    Dim fileInfo As New System.IO.FileInfo(filePath)
+                    IO.File.Delete(variable.cozip + fileInfo.Name)
+                Next
+            Catch
+                ' The mail has already gone; a leftover temporary file must not send it again.
+            End Try
             MsgBox("Le signalement a êtê transmis au staff", MsgBoxStyle.Information)
             Me.Close()
         Catch ex As Exception
@@ -283,8 +297,10 @@ Public Class signalezplaylist
         Dim sa As String = System.Text.Encoding.UTF8.GetString(decrypted)
         maillecteur = sa.ToString
         Try
-            Dim client As New WebClient
-            Dim passmail As String = client.DownloadString("http://files.example/app/passmail.txt")
+            Dim passmail As String
+            Using client As New WebClient
+                passmail = client.DownloadString("http://files.example/app/passmail.txt")
+            End Using
             Dim to5 = sa.ToString
             Dim msg = "votre signalement sur La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + vbNewLine + "a bien êtê transmis au staff" + vbNewLine + vbNewLine + vbNewLine + "merci de ne pas repondre ceci est un message automatique 👍👍👍"
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -300,12 +316,16 @@ Public Class signalezplaylist
             nom = ""
             catégorie = ""
             variable.payliststorelit = 0
-            Dim filePaths As String() = IO.Directory.GetFiles(variable.cozip)
+            Try
+                Dim filePaths As String() = IO.Directory.GetFiles(variable.cozip)
 
-            For Each filePath As String In filePaths
-                Dim fileInfo As New System.IO.FileInfo(filePath)
-                IO.File.Delete(variable.cozip + fileInfo.Name)
-            Next
+                For Each filePath As String In filePaths
+                    Dim fileInfo As New System.IO.FileInfo(filePath)
+                    IO.File.Delete(variable.cozip + fileInfo.Name)
+                Next
+            Catch
+                ' The mail has already gone; a leftover temporary file must not send it again.
+            End Try
             MsgBox("Le signalement a êtê transmis au staff", MsgBoxStyle.Information)
             Me.Close()
         Catch ex As Exception
