@@ -25,6 +25,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis6()
         Catch ex2 As Exception
             Timer35.Start()
@@ -41,6 +42,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis6()
         Catch ex2 As Exception
             Timer35.Start()
@@ -57,6 +59,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis7()
         Catch ex2 As Exception
             Timer36.Start()
@@ -73,6 +76,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis7()
         Catch ex2 As Exception
             Timer36.Start()
@@ -90,6 +94,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis8()
         Catch ex2 As Exception
             Timer37.Start()
@@ -105,6 +110,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis8()
         Catch ex2 As Exception
             Timer37.Start()
@@ -121,6 +127,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis9()
         Catch ex2 As Exception
             Timer38.Start()
@@ -137,6 +144,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis9()
         Catch ex2 As Exception
             Timer38.Start()
@@ -151,6 +159,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis10()
         Catch ex2 As Exception
             Timer39.Start()
@@ -167,6 +176,10 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
+            delamis10()
+        Catch ex2 As WebException When TypeOf ex2.Response Is FtpWebResponse AndAlso DirectCast(ex2.Response, FtpWebResponse).StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable
+            MsgBox("impossible de supprimer le dossier: " & ex2.Message, MsgBoxStyle.Exclamation)
             delamis10()
         Catch ex2 As Exception
             Timer39.Start()
@@ -181,6 +194,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis11()
         Catch ex2 As Exception
             Timer40.Start()
@@ -197,6 +211,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis11()
         Catch ex2 As Exception
             Timer40.Start()
@@ -212,6 +227,7 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
             delamis12()
         Catch ex2 As Exception
             Timer41.Start()
@@ -227,6 +243,10 @@ Partial Public Class tchat
             requete.Credentials = New Net.NetworkCredential("ftpuser", passftp)
 
             Dim ftpReponse = DirectCast(requete.GetResponse, System.Net.FtpWebResponse)
+            ftpReponse.Close()
+            delamis12()
+        Catch ex2 As WebException When TypeOf ex2.Response Is FtpWebResponse AndAlso DirectCast(ex2.Response, FtpWebResponse).StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable
+            MsgBox("impossible de supprimer le dossier: " & ex2.Message, MsgBoxStyle.Exclamation)
             delamis12()
         Catch ex2 As Exception
             Timer41.Start()
@@ -285,6 +305,9 @@ Partial Public Class tchat
                     .Send(email)
                 End With
             End Using
+            delamis13()
+        Catch ex As SmtpException When CInt(ex.StatusCode) >= 500
+            MsgBox("le mail au staff n'a pas pu être envoyé: " & ex.Message, MsgBoxStyle.Exclamation)
             delamis13()
         Catch ex As Exception
             Timer42.Start()
