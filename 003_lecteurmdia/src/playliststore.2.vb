@@ -54,13 +54,13 @@ Partial Public Class playliststore
             ' ListDirectory returns bare entry names, one per line, which become the folder names
             ' used in the download URLs.
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox2.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
 
             ' An empty listing shows Label2 instead of an empty list. Any later listing with
             ' entries hides it again.
@@ -86,13 +86,13 @@ Partial Public Class playliststore
             Dim ftpWebRequest As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/jazz/")
             ftpWebRequest.Credentials = New NetworkCredential("storeuser", passftp)
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox3.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
             If ListBox3.Items.Count = 0 Then
                 Label3.Show()
             Else : Label3.Hide()
@@ -112,13 +112,13 @@ Partial Public Class playliststore
             Dim ftpWebRequest As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/jazz/")
             ftpWebRequest.Credentials = New NetworkCredential("storeuser", passftp)
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox3.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
             If ListBox3.Items.Count = 0 Then
                 Label3.Show()
             Else : Label3.Hide()
@@ -139,13 +139,13 @@ Partial Public Class playliststore
             Dim ftpWebRequest As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/rap/")
             ftpWebRequest.Credentials = New NetworkCredential("storeuser", passftp)
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox4.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
             If ListBox4.Items.Count = 0 Then
                 Label4.Show()
             Else : Label4.Hide()
@@ -163,13 +163,13 @@ Partial Public Class playliststore
             Dim ftpWebRequest As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/rap/")
             ftpWebRequest.Credentials = New NetworkCredential("storeuser", passftp)
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox4.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
             If ListBox4.Items.Count = 0 Then
                 Label4.Show()
             Else : Label4.Hide()
@@ -190,13 +190,13 @@ Partial Public Class playliststore
             Dim ftpWebRequest As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/youtube/")
             ftpWebRequest.Credentials = New NetworkCredential("storeuser", passftp)
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox5.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
             If ListBox5.Items.Count = 0 Then
                 Label5.Show()
             Else : Label5.Hide()
@@ -214,13 +214,13 @@ Partial Public Class playliststore
             Dim ftpWebRequest As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/youtube/")
             ftpWebRequest.Credentials = New NetworkCredential("storeuser", passftp)
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox5.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
             If ListBox5.Items.Count = 0 Then
                 Label5.Show()
             Else : Label5.Hide()
@@ -477,13 +477,13 @@ Partial Public Class playliststore
             Dim ftpWebRequest As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/libre de droit/")
             ftpWebRequest.Credentials = New NetworkCredential("storeuser", passftp)
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox6.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
             If ListBox6.Items.Count = 0 Then
                 Label6.Show()
             Else : Label6.Hide()
@@ -500,13 +500,13 @@ Partial Public Class playliststore
             Dim ftpWebRequest As FtpWebRequest = WebRequest.Create(ipserver & "/playlist/libre de droit/")
             ftpWebRequest.Credentials = New NetworkCredential("storeuser", passftp)
             ftpWebRequest.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
+            Using reader As StreamReader = New StreamReader(ftpWebRequest.GetResponse().GetResponseStream())
             Dim line As String = reader.ReadLine()
             While Not line Is Nothing
                 ListBox6.Items.Add(line)
                 line = reader.ReadLine()
             End While
-            reader.Close()
+            End Using
             If ListBox6.Items.Count = 0 Then
                 Label6.Show()
             Else : Label6.Hide()
