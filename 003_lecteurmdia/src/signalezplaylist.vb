@@ -89,12 +89,16 @@ Public Class signalezplaylist
 
     End Sub
 
+    ' The mail account's password, read from the server before each send.
+    Private Function lirepassmail() As String
+        Using client As New WebClient
+            Return client.DownloadString("http://files.example/app/passmail.txt")
+        End Using
+    End Function
+
     Sub mail()
         Try
-            Dim passmail As String
-            Using client As New WebClient
-                passmail = client.DownloadString("http://files.example/app/passmail.txt")
-            End Using
+            Dim passmail As String = lirepassmail()
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par un utilisateur" + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -120,10 +124,7 @@ Public Class signalezplaylist
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
         Try
-            Dim passmail As String
-            Using client As New WebClient
-                passmail = client.DownloadString("http://files.example/app/passmail.txt")
-            End Using
+            Dim passmail As String = lirepassmail()
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par un utilisateur" + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -159,10 +160,7 @@ Public Class signalezplaylist
     Sub mail2()
         Try
             Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
-            Dim passmail As String
-            Using client As New WebClient
-                passmail = client.DownloadString("http://files.example/app/passmail.txt")
-            End Using
+            Dim passmail As String = lirepassmail()
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + path1(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -185,10 +183,7 @@ Public Class signalezplaylist
         Timer2.Stop()
         Try
             Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
-            Dim passmail As String
-            Using client As New WebClient
-                passmail = client.DownloadString("http://files.example/app/passmail.txt")
-            End Using
+            Dim passmail As String = lirepassmail()
             Dim to5 = "contact@player.example"
             Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + path1(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -244,10 +239,7 @@ Public Class signalezplaylist
         maillecteur = sa.ToString
         Try
 
-            Dim passmail As String
-            Using client As New WebClient
-                passmail = client.DownloadString("http://files.example/app/passmail.txt")
-            End Using
+            Dim passmail As String = lirepassmail()
             Dim to5 = sa.ToString
             Dim msg = "votre signalement sur La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + vbNewLine + "a bien êtê transmis au staff" + vbNewLine + vbNewLine + vbNewLine + "merci de ne pas repondre ceci est un message automatique 👍👍👍"
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
@@ -297,10 +289,7 @@ Public Class signalezplaylist
         Dim sa As String = System.Text.Encoding.UTF8.GetString(decrypted)
         maillecteur = sa.ToString
         Try
-            Dim passmail As String
-            Using client As New WebClient
-                passmail = client.DownloadString("http://files.example/app/passmail.txt")
-            End Using
+            Dim passmail As String = lirepassmail()
             Dim to5 = sa.ToString
             Dim msg = "votre signalement sur La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + vbNewLine + "a bien êtê transmis au staff" + vbNewLine + vbNewLine + vbNewLine + "merci de ne pas repondre ceci est un message automatique 👍👍👍"
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
