@@ -440,7 +440,7 @@ Partial Public Class Form1
             ' Resetting the shared counter here means the next fullscreen session starts counting
             ' from 0.
             Timer1.Stop()
-            ProgressBar1.Value = CInt(0)
+            ProgressBar1.Value = 0
         End If
     End Sub
     ''' <summary>
@@ -453,7 +453,7 @@ Partial Public Class Form1
         If ProgressBar1.Value = 100 Then
             Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
             Timer1.Stop()
-            ProgressBar1.Value = CInt(0)
+            ProgressBar1.Value = 0
             Timer1.Start()
         End If
     End Sub
@@ -467,7 +467,7 @@ Partial Public Class Form1
             ' Timer2 never increments ProgressBar1 but still resets it. Whichever timer notices
             ' the exit from fullscreen first leaves the counter at 0.
             Timer2.Stop()
-            ProgressBar1.Value = CInt(0)
+            ProgressBar1.Value = 0
         End If
     End Sub
     ''' <summary>
@@ -501,7 +501,7 @@ Partial Public Class Form1
 
         Else
             Timer3.Stop()
-            ProgressBar1.Value = CInt(0)
+            ProgressBar1.Value = 0
         End If
     End Sub
     ''' <summary>
@@ -583,7 +583,7 @@ Partial Public Class Form1
     Sub langfr2()
         AxWindowsMediaPlayer1.currentPlaylist.clear()
         Timer7.Stop()
-        GunaMetroTrackBar1.Value = CInt(1)
+        GunaMetroTrackBar1.Value = 1
         langfr3()
 
     End Sub

@@ -10,9 +10,9 @@ Public Class Form192
         If lire(0) = 2 Then
             Me.BackColor = Color.FromArgb(64, 64, 64)
             Label1.BackColor = Color.FromArgb(64, 64, 64)
-            Me.ComboBox1.BackColor = CType(Color.FromArgb(64, 64, 64), Color)
+            Me.ComboBox1.BackColor = Color.FromArgb(64, 64, 64)
             Label1.ForeColor = Color.White
-            Me.ComboBox1.ForeColor = CType(Color.White, Color)
+            Me.ComboBox1.ForeColor = Color.White
         End If
         For Each fichiers As String In System.IO.Directory.GetDirectories(dosplaylist)
             Dim f As New System.IO.DirectoryInfo(fichiers)

@@ -3,11 +3,11 @@ Public Class Form80
         Dim settings = IO.File.ReadAllLines(théme)
         ' A first line of 2 in the theme file selects the dark grey (64, 64, 64) look.
         If settings(0) = 2 Then
-            Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-            Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+            Me.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
+            Button1.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
             Button1.ForeColor = Color.White
             Label1.ForeColor = Color.White
-            ComboBox1.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+            ComboBox1.BackColor = System.Drawing.Color.FromArgb(64, 64, 64)
             ComboBox1.ForeColor = Color.White
         Else
 
