@@ -2,7 +2,7 @@ Partial Class Form1
     Inherits System.Windows.Forms.Form
 
     'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
-    '(le constructeur et Dispose sont dans Form1.2.vb, components dans Form1.vb).
+    '(le constructeur et Dispose sont dans Form1.Constructeur.vb, components dans Form1.vb).
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

@@ -22,7 +22,7 @@ Partial Class Form16
     'Requise par le Concepteur Windows Form
     Private components As System.ComponentModel.IContainer
 
-    'PictureBox1..8, Button3 et ListBox2 sont déclarés dans Form16.4.vb.
+    'PictureBox1..8, Button3 et ListBox2 sont déclarés dans Form16.Affiches.vb.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
