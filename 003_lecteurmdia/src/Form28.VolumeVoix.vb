@@ -200,9 +200,9 @@ Partial Public Class Form28
     End Sub
 
     ''' <summary>
-    ''' Delay entries ToolStripMenuItem2 to ToolStripMenuItem101 set offsets 1 to 100. The offset is
+    ''' Volume entries ToolStripMenuItem2 to ToolStripMenuItem101 set volumes 1 to 100. The volume is
     ''' the item number minus 1, so ToolStripMenuItem2 gives 1, ToolStripMenuItem51 gives 50 and
-    ''' ToolStripMenuItem101 gives 100. No delay entry sets 0.
+    ''' ToolStripMenuItem101 gives 100. No volume entry sets 0.
     ''' </summary>
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
         'RetardDecala
@@ -267,9 +267,9 @@ Partial Public Class Form28
     End Sub
 
     ''' <summary>
-    ''' From here the menu numbering runs one ahead of the offset, as in all delay handlers, so
+    ''' From here the menu numbering runs one ahead of the volume, as in all volume handlers, so
     ''' ToolStripMenuItem12 gives 11. The speed entries start at ToolStripMenuItem102, so a new
-    ''' delay entry must not take a number from 102 upward.
+    ''' volume entry must not take a number from 102 upward.
     ''' </summary>
     Private Sub ToolStripMenuItem12_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem12.Click
         'RetardDecala
@@ -506,7 +506,7 @@ Partial Public Class Form28
     End Sub
 
     ''' <summary>
-    ''' ToolStripMenuItem51 sets 50, the midpoint of the 1 to 100 delay range.
+    ''' ToolStripMenuItem51 sets 50, the midpoint of the 1 to 100 volume range.
     ''' </summary>
     Private Sub ToolStripMenuItem51_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem51.Click
         'RetardDecala
@@ -782,7 +782,7 @@ Partial Public Class Form28
         Label1.Text = TrackBar1.Value
     End Sub
     ''' <summary>
-    ''' 100 is the highest delay any menu entry sets, so TrackBar1.Maximum must be 100 or more. The
+    ''' 100 is the highest volume any menu entry sets, so TrackBar1.Maximum must be 100 or more. The
     ''' next number, ToolStripMenuItem102, belongs to the speed menu.
     ''' </summary>
     Private Sub ToolStripMenuItem101_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem101.Click
