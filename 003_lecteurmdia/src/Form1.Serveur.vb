@@ -616,12 +616,10 @@ Partial Public Class Form1
             Dim rr As New WebClient
             Dim r As String = rr.DownloadString("http://files.example/app/server%20temps.txt")
 
-            ' MsgBox style 16 shows the critical icon, 4 gives Yes/No buttons, and 64 the
-            ' information icon. Both maintenance and any download failure offer the offline series
-            ' in Form181.
+            ' Both maintenance and any download failure offer the offline series in Form181.
             If r = 1 Then
-                MsgBox("le serveur de lecteur média est indisponnible !!!", 16 + 0, "server")
-                Dim res As MsgBoxResult = MsgBox("voulez-vous ouvrir les séries hors connection ?", 4, "séries streaming")
+                MsgBox("le serveur de lecteur média est indisponnible !!!", MsgBoxStyle.Critical, "server")
+                Dim res As MsgBoxResult = MsgBox("voulez-vous ouvrir les séries hors connection ?", MsgBoxStyle.YesNo, "séries streaming")
                 If res = MsgBoxResult.Yes Then
                     Form181.ShowDialog()
                 Else
@@ -632,8 +630,8 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
-            MsgBox("vous n'est pas connecter a internet !!!", 64)
-            Dim res As MsgBoxResult = MsgBox("voulez-vous ouvrir les séries hors connection ?", 4, "séries streaming")
+            MsgBox("vous n'est pas connecter a internet !!!", MsgBoxStyle.Information)
+            Dim res As MsgBoxResult = MsgBox("voulez-vous ouvrir les séries hors connection ?", MsgBoxStyle.YesNo, "séries streaming")
             If res = MsgBoxResult.Yes Then
                 Form181.ShowDialog()
             Else

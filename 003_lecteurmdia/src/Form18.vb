@@ -14,14 +14,14 @@ Public Class Form18
                 connecte = True
                 langfr2()
             Else
-                MsgBox("Vous êtes actuellement pas connecté à Internet", 64 + 0, "Hors connexion")
+                MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
                 Me.Close()
             End If
         Catch ex As Exception When Not connecte
-            MsgBox("Vous êtes actuellement pas connecté à Internet", 64 + 0, "Hors connexion")
+            MsgBox("Vous êtes actuellement pas connecté à Internet", MsgBoxStyle.Information, "Hors connexion")
             Me.Close()
         Catch ex As Exception
-            MsgBox(ex.Message, 16 + 0)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -30,7 +30,7 @@ Public Class Form18
         Dim infoanglais = File.ReadAllLines(chemincompteco)
         If infoanglais(0) = 1 Then
             If cbb.Text = "" Or cbq.Text = "" Or tbexplication.Text = "" Then
-                MsgBox("vous devait remplir tous les casses", 16 + 0)
+                MsgBox("vous devait remplir tous les casses", MsgBoxStyle.Critical)
 
                 Exit Sub
             End If
@@ -61,7 +61,7 @@ Public Class Form18
                     smtp.EnableSsl = True
                     smtp.Send(email)
                 End Using
-                MsgBox("le message a été envoyé", 64 + 0)
+                MsgBox("le message a été envoyé", MsgBoxStyle.Information)
                 tbnom.Text = ""
                 tbprenom.Text = ""
                 tbmail.Text = ""
@@ -74,7 +74,7 @@ Public Class Form18
             End Try
         Else
             If tbnom.Text = "" Or tbprenom.Text = "" Or tbmail.Text = "" Or cbb.Text = "" Or cbq.Text = "" Or tbexplication.Text = "" Then
-                MsgBox("vous devait remplir tous les casses", 16 + 0)
+                MsgBox("vous devait remplir tous les casses", MsgBoxStyle.Critical)
 
                 Exit Sub
             End If
@@ -106,7 +106,7 @@ Public Class Form18
                     smtp.EnableSsl = True
                     smtp.Send(email)
                 End Using
-                MsgBox("le message a été envoyé", 64 + 0)
+                MsgBox("le message a été envoyé", MsgBoxStyle.Information)
                 tbnom.Text = ""
                 tbprenom.Text = ""
                 tbmail.Text = ""
@@ -124,7 +124,7 @@ Public Class Form18
         Timer1.Stop()
         Try
             If tbnom.Text = "" Or tbprenom.Text = "" Or tbmail.Text = "" Or cbb.Text = "" Or cbq.Text = "" Or tbexplication.Text = "" Then
-                MsgBox("vous devait remplir tous les casses", 16 + 0)
+                MsgBox("vous devait remplir tous les casses", MsgBoxStyle.Critical)
 
                 Exit Sub
             End If
@@ -149,7 +149,7 @@ Public Class Form18
                 smtp.EnableSsl = True
                 smtp.Send(email)
             End Using
-            MsgBox("le message a été envoyé", 64 + 0)
+            MsgBox("le message a été envoyé", MsgBoxStyle.Information)
             tbnom.Text = ""
             tbprenom.Text = ""
             tbmail.Text = ""
@@ -158,7 +158,7 @@ Public Class Form18
             tbexplication.Text = ""
             Me.Close()
         Catch ex As Exception
-            MsgBox("le message n'a pas pu être envoyé" + vbCrLf + ex.Message, 16 + 0)
+            MsgBox("le message n'a pas pu être envoyé" + vbCrLf + ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -253,7 +253,7 @@ Public Class Form18
             My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & tbnom.Text & "/mail.txt", variable.cozip & "mail.txt")
             dlcozip2()
         Catch ex As Exception
-            MsgBox("impossible de récupérer l'adresse mail du compte" + vbCrLf + ex.Message, 48 + 0)
+            MsgBox("impossible de récupérer l'adresse mail du compte" + vbCrLf + ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -286,7 +286,7 @@ Public Class Form18
                 smtp.EnableSsl = True
                 smtp.Send(email)
             End Using
-            MsgBox("le message a été envoyé", 64 + 0)
+            MsgBox("le message a été envoyé", MsgBoxStyle.Information)
             tbnom.Text = ""
             tbprenom.Text = ""
             tbmail.Text = ""
@@ -295,7 +295,7 @@ Public Class Form18
             tbexplication.Text = ""
             Me.Close()
         Catch ex As Exception
-            MsgBox("le message n'a pas pu être envoyé" + vbCrLf + ex.Message, 16 + 0)
+            MsgBox("le message n'a pas pu être envoyé" + vbCrLf + ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         End Try
     End Sub

@@ -60,35 +60,35 @@ Public Class Form186
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim x As MsgBoxResult = MsgBox("être vous sur de vouloir enregistrer ? attention une fois validé le code: " & Form185.ComboBox1.SelectedItem & " sera supprimer ", 4)
+        Dim x As MsgBoxResult = MsgBox("être vous sur de vouloir enregistrer ? attention une fois validé le code: " & Form185.ComboBox1.SelectedItem & " sera supprimer ", MsgBoxStyle.YesNo)
         If x = vbYes Then
             vérifi()
         Else
-            MsgBox("acction annulez", 64)
+            MsgBox("acction annulez", MsgBoxStyle.Information)
             Me.Close()
             Form185.Close()
         End If
     End Sub
     Sub vérifi()
         If TextBox1.Text = "" Then
-            MsgBox("merci d'entrer un mots de passe", 16)
+            MsgBox("merci d'entrer un mots de passe", MsgBoxStyle.Critical)
         ElseIf TextBox2.Text = "" Then
-            MsgBox("merci confirmer mots de passe", 16)
+            MsgBox("merci confirmer mots de passe", MsgBoxStyle.Critical)
         ElseIf TextBox3.Text = "" Then
-            MsgBox("merci d'entrer une address mail", 16)
+            MsgBox("merci d'entrer une address mail", MsgBoxStyle.Critical)
         ElseIf TextBox4.Text = "" Then
-            MsgBox("merci confirmer l'address mail", 16)
+            MsgBox("merci confirmer l'address mail", MsgBoxStyle.Critical)
         ElseIf TextBox3.Text.Contains("@") Or TextBox4.Text.Contains("@") Then
-            MsgBox("merci d'entre le début de l'address mail", 16)
+            MsgBox("merci d'entre le début de l'address mail", MsgBoxStyle.Critical)
         Else
             If TextBox1.Text = TextBox2.Text Then
                 If TextBox3.Text & ComboBox1.SelectedItem = TextBox4.Text & ComboBox2.SelectedItem Then
                     dlcozip()
                 Else
-                    MsgBox("les address mail ne correspondent pas", 16)
+                    MsgBox("les address mail ne correspondent pas", MsgBoxStyle.Critical)
                 End If
             Else
-                MsgBox("les mots de passe ne correspondent pas", 16)
+                MsgBox("les mots de passe ne correspondent pas", MsgBoxStyle.Critical)
             End If
         End If
     End Sub
@@ -142,7 +142,7 @@ Public Class Form186
             Dim reponse As Net.FtpWebResponse
             reponse = CType(requete.GetResponse, Net.FtpWebResponse)
             reponse.Close()
-            MsgBox("le modification on êtê enregisterer, vous pouvez maintant vous connecter", 64)
+            MsgBox("le modification on êtê enregisterer, vous pouvez maintant vous connecter", MsgBoxStyle.Information)
             Me.Close()
             Form185.Close()
         Catch ex As Exception
@@ -160,11 +160,11 @@ Public Class Form186
             Dim reponse As Net.FtpWebResponse
             reponse = CType(requete.GetResponse, Net.FtpWebResponse)
             reponse.Close()
-            MsgBox("le modification on êtê enregisterer, vous pouvez maintant vous connecter", 64)
+            MsgBox("le modification on êtê enregisterer, vous pouvez maintant vous connecter", MsgBoxStyle.Information)
             Me.Close()
             Form185.Close()
         Catch ex As Exception
-            MsgBox(ex.Message, 16)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -201,7 +201,7 @@ Public Class Form186
             File.Delete(cozip & "mail.txt")
             supprecode()
         Catch ex As Exception
-            MsgBox(ex.Message, 16)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class
