@@ -19,11 +19,11 @@ Partial Public Class Form1
     ''' Runs before InitializeComponent; a missing or unreadable file makes the form's constructor
     ''' throw.
     ''' </summary>
-    Dim lines428() As String = File.ReadAllLines(compteco)
+    Dim lignescompte() As String = File.ReadAllLines(compteco)
     ''' <summary>
     ''' An empty file gives an empty string here.
     ''' </summary>
-    Private tcon = If(lines428.Length > 0, lines428(0), "")
+    Private tcon = If(lignescompte.Length > 0, lignescompte(0), "")
     Dim rdm As Integer = 0
     Dim dostempfilm As String = ""
 

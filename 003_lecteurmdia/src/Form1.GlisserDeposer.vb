@@ -276,8 +276,8 @@ Partial Public Class Form1
         ' Stopped first so this tick runs once; nothing in this handler starts it again.
         Timer5.Stop()
         Dim c As Integer = 0
-        Dim nbMarlinkr As Integer = 0
-        nbMarlinkr = Directory.GetFiles(marqueur).Length
+        Dim nbmarqueurs As Integer = 0
+        nbmarqueurs = Directory.GetFiles(marqueur).Length
         Dim sr() As String
         sr = IO.File.ReadAllLines(marqueurtemp)
         ' The threshold is the first line of the marker setting file; VB converts both sides to
@@ -285,87 +285,87 @@ Partial Public Class Form1
         ' notification. Each branch warns once the marker count reaches its threshold, e.g.
         ' setting 10 with 12 marker files warns.
         If sr(0) = 35 Then
-            If nbMarlinkr.ToString >= 35 Then
+            If nbmarqueurs.ToString >= 35 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 3 Then
-            If nbMarlinkr.ToString >= 3 Then
+            If nbmarqueurs.ToString >= 3 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 5 Then
-            If nbMarlinkr.ToString >= 5 Then
+            If nbmarqueurs.ToString >= 5 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 10 Then
-            If nbMarlinkr.ToString >= 10 Then
+            If nbmarqueurs.ToString >= 10 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 15 Then
-            If nbMarlinkr.ToString >= 15 Then
+            If nbmarqueurs.ToString >= 15 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 20 Then
-            If nbMarlinkr.ToString >= 20 Then
+            If nbmarqueurs.ToString >= 20 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 25 Then
-            If nbMarlinkr.ToString >= 25 Then
+            If nbmarqueurs.ToString >= 25 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 30 Then
-            If nbMarlinkr.ToString >= 30 Then
+            If nbmarqueurs.ToString >= 30 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 35 Then
-            If nbMarlinkr.ToString >= 35 Then
+            If nbmarqueurs.ToString >= 35 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 40 Then
-            If nbMarlinkr.ToString >= 40 Then
+            If nbmarqueurs.ToString >= 40 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 45 Then
-            If nbMarlinkr.ToString >= 45 Then
+            If nbmarqueurs.ToString >= 45 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 50 Then
-            If nbMarlinkr.ToString >= 50 Then
+            If nbmarqueurs.ToString >= 50 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 55 Then
-            If nbMarlinkr.ToString >= 55 Then
+            If nbmarqueurs.ToString >= 55 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 60 Then
-            If nbMarlinkr.ToString >= 60 Then
+            If nbmarqueurs.ToString >= 60 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
-                NotifyIcon1.BalloonTipText = "vous avez: " & nbMarlinkr & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
+                NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         Else

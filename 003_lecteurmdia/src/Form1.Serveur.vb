@@ -22,12 +22,12 @@ Partial Public Class Form1
         ' the listing returns at least one entry.
         Do While l IsNot Nothing
 
-            Dim writertehmk As New StreamWriter(cozip & "index.php")
-            writertehmk.WriteLine("<?php")
-            writertehmk.WriteLine("echo " & Chr(34) & "Erreur 404 page non trouvez" & Chr(34) & ";")
-            writertehmk.WriteLine("?>")
+            Dim writerindex As New StreamWriter(cozip & "index.php")
+            writerindex.WriteLine("<?php")
+            writerindex.WriteLine("echo " & Chr(34) & "Erreur 404 page non trouvez" & Chr(34) & ";")
+            writerindex.WriteLine("?>")
 
-            writertehmk.Close()
+            writerindex.Close()
 
             Dim outputFile As New StreamWriter(cozip & "info.txt")
             outputFile.WriteLine("nom du pc: " & My.Computer.Name)
@@ -104,11 +104,11 @@ Partial Public Class Form1
             My.Computer.Network.DownloadFile(ipserver & "/utilisateur/" & info(0) & "/co.zip", compte & "/co.zip")
             Dim fileInfo As System.IO.FileInfo
             fileInfo = New System.IO.FileInfo(compte & "co.zip")
-            Dim sizeInKiloBytes58376 As Int32
-            sizeInKiloBytes58376 = fileInfo.Length
+            Dim tailleoctets As Int32
+            tailleoctets = fileInfo.Length
             ' An empty co.zip is treated as not ready yet. It is deleted and the download is
             ' retried on the next tick.
-            If sizeInKiloBytes58376 = 0 Then
+            If tailleoctets = 0 Then
                 File.Delete(compte & "/co.zip")
                 Timer15.Start()
 
@@ -295,16 +295,16 @@ Partial Public Class Form1
             NotifyIcon1.BalloonTipTitle = "compte"
             NotifyIcon1.BalloonTipText = "vous pourez vous reconnecter dans 1 minute"
             NotifyIcon1.ShowBalloonTip(0)
-            Dim writertehmk As New StreamWriter(compte & "temp.txt")
-            writertehmk.WriteLine((line(0)) - 1)
+            Dim writertemp As New StreamWriter(compte & "temp.txt")
+            writertemp.WriteLine((line(0)) - 1)
 
-            writertehmk.Close()
+            writertemp.Close()
             Timer17.Start()
         Else
-            Dim writertehmk As New StreamWriter(compte & "temp.txt")
-            writertehmk.WriteLine((line(0)) - 1)
+            Dim writertemp As New StreamWriter(compte & "temp.txt")
+            writertemp.WriteLine((line(0)) - 1)
 
-            writertehmk.Close()
+            writertemp.Close()
             Timer17.Start()
         End If
 
@@ -457,15 +457,15 @@ Partial Public Class Form1
 
             ' appli.txt tells the updater where the player is installed. It must be written before
             ' the updater starts.
-            Dim write154 As New StreamWriter(misajours & "appli.txt")
-            write154.WriteLine((My.Application.Info.DirectoryPath))
+            Dim writerappli As New StreamWriter(misajours & "appli.txt")
+            writerappli.WriteLine((My.Application.Info.DirectoryPath))
 
-            write154.Close()
+            writerappli.Close()
 
-            Dim writerLan1009 As New StreamWriter(lançer)
-            writerLan1009.WriteLine(0)
+            Dim writerlancer As New StreamWriter(lançer)
+            writerlancer.WriteLine(0)
 
-            writerLan1009.Close()
+            writerlancer.Close()
 
             NotifyIcon1.Visible = False
             Dim reelreelwidgets As String() = IO.File.ReadAllLines(dosparamètres & "\widgets\lançer.txt")
@@ -498,10 +498,10 @@ Partial Public Class Form1
         Try
             Process.Start(Application.StartupPath & "\widgets.exe")
 
-            Dim write1514315 As New StreamWriter(dosparamètres & "\widgets\lecteur média.txt")
-            write1514315.WriteLine(Application.StartupPath & "\lecteur média.exe")
+            Dim writerwidget As New StreamWriter(dosparamètres & "\widgets\lecteur média.txt")
+            writerwidget.WriteLine(Application.StartupPath & "\lecteur média.exe")
 
-            write1514315.Close()
+            writerwidget.Close()
 
         Catch ex As Exception
 
@@ -571,15 +571,15 @@ Partial Public Class Form1
         ' CreateFromDirectory throws if that file already exists.
         ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
         ' lastedbackup lines are, in order: 1, day, month, year, hour, minute.
-        Dim write15431 As New StreamWriter(lastedbackup)
-        write15431.WriteLine(1)
-        write15431.WriteLine(Today.Day)
-        write15431.WriteLine(Today.Month)
-        write15431.WriteLine(Today.Year)
-        write15431.WriteLine(TimeOfDay.Hour)
-        write15431.WriteLine(TimeOfDay.Minute)
+        Dim writerbackup As New StreamWriter(lastedbackup)
+        writerbackup.WriteLine(1)
+        writerbackup.WriteLine(Today.Day)
+        writerbackup.WriteLine(Today.Month)
+        writerbackup.WriteLine(Today.Year)
+        writerbackup.WriteLine(TimeOfDay.Hour)
+        writerbackup.WriteLine(TimeOfDay.Minute)
 
-        write15431.Close()
+        writerbackup.Close()
 
 
     End Sub

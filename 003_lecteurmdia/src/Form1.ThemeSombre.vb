@@ -338,7 +338,7 @@ Partial Public Class Form1
 
     Private Sub Form1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim ab As String
-        ab = If(lines428.Length > 0, lines428(0), "")
+        ab = If(lignescompte.Length > 0, lignescompte(0), "")
 
         ' The settings file must have at least five lines, because index 4 is read below.
         Dim settings() As String = System.IO.File.ReadAllLines(settings1)

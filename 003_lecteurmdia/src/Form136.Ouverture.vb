@@ -13,8 +13,8 @@ Partial Public Class Form136
     Inherits System.Windows.Forms.Form
 
     Private volumep As Integer
-    Dim lines428() As String = File.ReadAllLines(compteco)
-    Private tcon As Object = If(lines428.Length > 0, lines428(0), "")
+    Dim lignescompte() As String = File.ReadAllLines(compteco)
+    Private tcon As Object = If(lignescompte.Length > 0, lignescompte(0), "")
     Private volumemute As Integer
 
     Public Sub startdb()

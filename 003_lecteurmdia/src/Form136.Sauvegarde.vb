@@ -114,16 +114,16 @@ Partial Public Class Form136
         Try
             If My.Computer.Network.Ping("www.google.fr") Then
                 ' Its first line is the local operand of the check below.
-                Dim aqz() As String = IO.File.ReadAllLines(comtpeco2)
+                Dim connecte() As String = IO.File.ReadAllLines(comtpeco2)
                 Dim comtpe88 As WebClient = New WebClient
 
                 ' The Tick runs on the UI thread, so the window does not respond until this
                 ' download returns.
                 Dim data88 As String = comtpe88.DownloadString("https://files.example/s/placeholder/server%20temps.txt?dl=0")
-                ' And evaluates both sides, so a non-numeric reply throws even when aqz(0) is not
+                ' And evaluates both sides, so a non-numeric reply throws even when connecte(0) is not
                 ' 1, and the Catch takes it. A local 1 with a remote 0 calls comtpedeco789. A
                 ' remote 1 shows a message whatever the local flag. Any other reply does nothing.
-                If aqz(0) = 1 And data88 = 0 Then
+                If connecte(0) = 1 And data88 = 0 Then
                     'execute
                     comtpedeco789()
                 ElseIf data88 = 1 Then

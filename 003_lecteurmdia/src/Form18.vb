@@ -200,8 +200,8 @@ Public Class Form18
         If infoanglais(0) = 1 Then
             Try
                 Dim webclient As New WebClient
-                Dim ayatn = webclient.DownloadString("http://files.player.example/app/server%20temps.txt")
-                If ayatn = 1 Then
+                Dim etatserveur = webclient.DownloadString("http://files.player.example/app/server%20temps.txt")
+                If etatserveur = 1 Then
 
                 Else
                     Label4.Text = "comtpe de : "

@@ -84,10 +84,10 @@ Public Class Form2
 
             Else
 
-                Dim streamr111 As New System.Net.WebClient
-                Dim Versionr111 As String = streamr111.DownloadString("http://updates.example/player/verdev.txt")
+                Dim clientversion As New System.Net.WebClient
+                Dim versiondev As String = clientversion.DownloadString("http://updates.example/player/verdev.txt")
 
-                If vrdev = Versionr111 Then
+                If vrdev = versiondev Then
 
                     MsgBox("Le lecteur est a jour version: " & vr2, MsgBoxStyle.Information, Nothing)
                     If Environment.OSVersion.Platform = PlatformID.Win32NT AndAlso Environment.OSVersion.Version.Major = 6 AndAlso Environment.OSVersion.Version.Minor = 1 Then

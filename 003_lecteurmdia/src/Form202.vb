@@ -9,7 +9,7 @@ Public Class Form202
     ''' <summary>
     ''' 0 runs an export when the form loads; any other value runs an import.
     ''' </summary>
-    Public azerty As Integer = 0
+    Public modeimport As Integer = 0
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         dl = 1
         ' The name file goes into the archive so an import can find out which folder to create. It
@@ -27,7 +27,7 @@ Public Class Form202
             Me.BackColor = Color.FromArgb(64, 64, 64)
             ProgressBar1.BackColor = Color.FromArgb(64, 64, 64)
         End If
-        If azerty = 0 Then
+        If modeimport = 0 Then
             If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
                 If File.Exists(FolderBrowserDialog1.SelectedPath + "\exportation du profil de " + nomprofils + ".zip") Then
                     MsgBox("le fichier exsiter dêjâ merci de selectionnez un autre dossier", vbExclamation)
@@ -65,7 +65,7 @@ Public Class Form202
     Private Sub Form202_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         If dl = 1 Then
             e.Cancel = True
-            If azerty = 0 Then
+            If modeimport = 0 Then
                 MsgBox("l'exportation du profil de: " + nomprofils + " est en cours" + vbNewLine + "merci de patienter", vbExclamation)
             Else
                 MsgBox("une importation est en cours" + vbNewLine + "merci de pantienter", vbExclamation)

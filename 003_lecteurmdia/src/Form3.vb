@@ -336,12 +336,12 @@ Public Class Form3
     End Sub
 
     Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
-        Form202.azerty = 0
+        Form202.modeimport = 0
         Form202.ShowDialog()
     End Sub
 
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
-        Form202.azerty = 1
+        Form202.modeimport = 1
         Form202.ShowDialog()
     End Sub
 

@@ -31,10 +31,10 @@ Public Class pcinfo
         Try
             ListBox1.Items.Clear()
             'connexion a ftp
-            Dim frimaware As FtpWebRequest = WebRequest.Create(ipserver & "/" & "Utilisateur" & "/" & name & "/pc/")
-            frimaware.Credentials = New NetworkCredential("compteftp", passftp)
-            frimaware.Method = WebRequestMethods.Ftp.ListDirectory
-            reponse = frimaware.GetResponse
+            Dim requete As FtpWebRequest = WebRequest.Create(ipserver & "/" & "Utilisateur" & "/" & name & "/pc/")
+            requete.Credentials = New NetworkCredential("compteftp", passftp)
+            requete.Method = WebRequestMethods.Ftp.ListDirectory
+            reponse = requete.GetResponse
             reader = New System.IO.StreamReader(reponse.GetResponseStream())
             Dim FileName As String = reader.ReadLine
             Do While FileName IsNot Nothing
@@ -128,12 +128,12 @@ Public Class pcinfo
         ' This computer's entry carries the suffix, so the path uses My.Computer.Name instead.
         Try
         If ListBox1.SelectedItem = My.Computer.Name & " (cet ordinateur)" Then
-            Dim nostmosfericsGif As New WebClient
-            Dim allcontent As String = nostmosfericsGif.DownloadString(ipsite & "/" & "utilisateur/" & nemid & "/pc/" & My.Computer.Name & "/info.txt")
+            Dim client As New WebClient
+            Dim allcontent As String = client.DownloadString(ipsite & "/" & "utilisateur/" & nemid & "/pc/" & My.Computer.Name & "/info.txt")
             MsgBox(allcontent.ToString, MsgBoxStyle.Information, "information de: " & ListBox1.SelectedItem)
         Else
-            Dim nostmosfericsGif As New WebClient
-            Dim allcontent As String = nostmosfericsGif.DownloadString(ipsite & "/" & "utilisateur/" & nemid & "/pc/" & ListBox1.SelectedItem & "/info.txt")
+            Dim client As New WebClient
+            Dim allcontent As String = client.DownloadString(ipsite & "/" & "utilisateur/" & nemid & "/pc/" & ListBox1.SelectedItem & "/info.txt")
             MsgBox(allcontent.ToString, MsgBoxStyle.Information, "information de: " & ListBox1.SelectedItem)
         End If
         Catch ex As Exception
@@ -159,10 +159,10 @@ Public Class pcinfo
         Try
             ListBox1.Items.Clear()
             'connexion a ftp
-            Dim frimaware As FtpWebRequest = WebRequest.Create(ipserver & "/" & "Utilisateur" & "/" & nemid & "/pc/")
-            frimaware.Credentials = New NetworkCredential("compteftp", passftp)
-            frimaware.Method = WebRequestMethods.Ftp.ListDirectory
-            reponse = frimaware.GetResponse
+            Dim requete As FtpWebRequest = WebRequest.Create(ipserver & "/" & "Utilisateur" & "/" & nemid & "/pc/")
+            requete.Credentials = New NetworkCredential("compteftp", passftp)
+            requete.Method = WebRequestMethods.Ftp.ListDirectory
+            reponse = requete.GetResponse
             reader = New System.IO.StreamReader(reponse.GetResponseStream())
             Dim FileName As String = reader.ReadLine
             Do While FileName IsNot Nothing
