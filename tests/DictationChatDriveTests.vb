@@ -1,5 +1,6 @@
-' 003, "lecteur média.exe": the dictation (Form21, Form80, Form150, Form151), each job run from
-' the player's start; logged in, to the seeded account testeur.
+' 003, "lecteur média.exe": the dictation (Form21, Form80, Form150, Form151), the Drive (Drive,
+' drive7, Drive2) and the chat (tchat, Form195), each job run from the player's start; logged in
+' to the seeded account testeur, except the first two dictation tests, which run without an account.
 Public Class DictationChatDriveTests
     Const Server = "/tmp/stubserver/data"
 
@@ -19,11 +20,11 @@ Public Class DictationChatDriveTests
     End Function
 
     Private Shared Function Items(f As Form, name As String) As String
-        Return OnUi(Of String)(f, Function() String.Join(",", CType(CType(Ctl(f, name), Object).Items, IEnumerable).Cast(Of Object)))
+        Return OnUi(Of String)(f, Function() String.Join(",", CType(Ctl(f, name).Items, IEnumerable).Cast(Of Object)))
     End Function
 
     Private Shared Sub Pick(f As Form, name As String, item As String)
-        OnUi(f, Sub() CType(Ctl(f, name), Object).SelectedItem = item)
+        OnUi(f, Sub() Ctl(f, name).SelectedItem = item)
     End Sub
 
     ' ---- dictation ----

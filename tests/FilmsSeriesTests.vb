@@ -12,7 +12,7 @@ Public Class FilmsSeriesTests
     End Sub
 
     Private Shared Function Items(f As Control, name As String) As String
-        Return OnUi(Of String)(f, Function() String.Join("|", CType(CObj(Ctl(f, name)).Items, IEnumerable).Cast(Of Object)))
+        Return OnUi(Of String)(f, Function() String.Join("|", CType(Ctl(f, name).Items, IEnumerable).Cast(Of Object)))
     End Function
 
     ' The film streaming window once open from the main window's menu.
@@ -76,7 +76,7 @@ Public Class FilmsSeriesTests
 
     Private Shared Function Playing() As String
         Dim main = Application.OpenForms("Form1")
-        Return OnUi(Of String)(main, Function() CObj(Ctl(main, "AxWindowsMediaPlayer1")).URL & " at " & CObj(Ctl(main, "AxWindowsMediaPlayer1")).Ctlcontrols.currentPosition & " text=" & Ctl(main, "TextBox1").Text)
+        Return OnUi(Of String)(main, Function() Ctl(main, "AxWindowsMediaPlayer1").URL & " at " & Ctl(main, "AxWindowsMediaPlayer1").Ctlcontrols.currentPosition & " text=" & Ctl(main, "TextBox1").Text)
     End Function
 
     <Fact>
@@ -132,7 +132,7 @@ Public Class FilmsSeriesTests
         WaitFor(Function() OnUi(Of Boolean)(f, Function() Ctl(f, "PictureBox3").Visible), "no delete icon")
         Dim copy = Path.Combine(folder, "Le voyage d'essai", "Le voyage d'essai.mkv")
         Log("downloaded " & ending & ": " & File.Exists(copy) & " film.txt=" & File.ReadAllText(Path.Combine(folder, "Le voyage d'essai", "film.txt")).Trim() & " list=" & File.ReadAllText(Path.Combine(folder, "film.txt")).Trim().Replace(vbLf, "|"))
-        OnUi(f, Sub() CObj(Ctl(f, "PictureBox3")).GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(f, "PictureBox3"), {EventArgs.Empty}))
+        OnUi(f, Sub() Ctl(f, "PictureBox3").GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(f, "PictureBox3"), {EventArgs.Empty}))
         Log("deleted: " & File.Exists(copy) & " film.txt=" & File.ReadAllText(Path.Combine(folder, "Le voyage d'essai", "film.txt")).Trim() & " list=" & File.ReadAllText(Path.Combine(folder, "film.txt")).Trim().Replace(vbLf, "|") & " icon=" & OnUi(Of Boolean)(f, Function() Ctl(f, "PictureBox2").Visible))
     End Sub
 

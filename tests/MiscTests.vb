@@ -120,7 +120,7 @@ Public Class MiscTests
     Public Sub Ebooks_show_each_book_read_from_the_server_then_quit_through_the_exit_screen()
         Using m = NewPlayer()
             Dim log = m.Run("lecteur média.exe", "MiscTests.Ebooks")
-            Assert.Contains("main hidden: False", log)
+            Assert.Contains("main visible: False", log)
             Assert.Contains("book: Perceval ou le conte du Graal | Perceval ou le conte du Graal", log)
             Assert.Contains("book: Le mystère du cercle rouge | Le mystère du cercle rouge", log)
             Assert.Contains("book: Les enquêtes du commissaire Jérôme | Les enquêtes du commissaire Jérôme", log)
@@ -134,7 +134,7 @@ Public Class MiscTests
         Dim main = MainWindow()
         OnUi(main, Sub() Ctl(main, "LançerEbookToolStripMenuItem").PerformClick())
         Dim books = WaitForm("e_books")
-        Log("main hidden: " & OnUi(Of Boolean)(main, Function() main.Visible))
+        Log("main visible: " & OnUi(Of Boolean)(main, Function() main.Visible))
         For Each book In {"1 perceval_ou_le_conte_du_graal", "2 le_mystere_du_cercle_rouge", "3 Les_enquêtes_du_commissaire_Jérôme"}
             ClickBox(books, "PictureBox" & book(0))
             Dim f = WaitForm(book.Substring(2))
@@ -249,7 +249,7 @@ Public Class MiscTests
 
     Public Shared Sub UpdateOnClose()
         Dim main = MainWindow()
-        ' The tray icon that Form72 shows once an update is downloaded: clicked, "install now?" No.
+        ' The tray icon that Form162 shows once an update is downloaded: clicked, "install now?" No.
         Dim icon = Ctl(main, "NotifyIcon3")
         Dim onClick = GetType(NotifyIcon).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance)
         main.BeginInvoke(New Action(Sub() onClick.Invoke(icon, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})))

@@ -318,7 +318,8 @@ Public Class PlaylistsTests
     End Sub
 
     ' The store as a user without an account sees it: the six categories and the local
-    ' playlists, no "online" tab; the parental control's store switch hides its menu item.
+    ' playlists, no "vos playlist en ligne" tab (TabPage9); the parental control's store switch
+    ' hides its menu item.
     <Fact>
     Public Sub The_store_lists_the_six_categories_unless_parental_control_hides_it()
         Using m = WithPlaylist()
