@@ -3,8 +3,8 @@ Public Class Form1
     Dim dl As Integer = 1
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim lignes() As String = IO.File.ReadAllLines(Application.StartupPath & "\appli.txt")
-        ' If the folder is missing, none of these paths get assigned, and the file reads below
-        ' fail.
+        ' If the folder is missing, these paths keep the defaults Module1 sets under
+        ' ApplicationData, and the file reads below use those.
         If Directory.Exists(lignes(0) & "/lecteur média/") = True Then
             repertoire = lignes(0) & "/lecteur média/"
             appli = repertoire & "/appli.txt"
@@ -16,8 +16,7 @@ Public Class Form1
             dosentère = misajours & "\version présédante\"
         End If
 
-        Dim themvar As String = repertoire & "\théme.txt"
-        Dim liggnes() As String = File.ReadAllLines(themvar)
+        Dim liggnes() As String = File.ReadAllLines(repertoire & "\théme.txt")
         ' The line is converted to a number for this comparison, so "2" and " 2" both match. Text
         ' that is not a number throws.
         If (liggnes(0) = 2) Then

@@ -69,12 +69,10 @@ Public Class Form4
 
         writers.Close()
 
-        Dim chemin As String
-        chemin = Application.StartupPath & "\rememarage.exe" 'trouver le chemin du lecteur média
         Try
             ' End stops the whole process right after the launch attempt, whether or not the
             ' player starts.
-            Process.Start(chemin)
+            Process.Start(Application.StartupPath & "\rememarage.exe") 'trouver le chemin du lecteur média
             End
         Catch ex As Exception
             MsgBox("impossible de trouvez le lecteur", MsgBoxStyle.Exclamation)

@@ -104,10 +104,8 @@ Public Class Form5
         i = MsgBox("voulez vous lançer lecteur média ?", MsgBoxStyle.YesNo)
         ' On No the form stays open; dl is already 0, so it can be closed.
         If i = vbYes Then
-            Dim chemin As String
-            chemin = Application.StartupPath & "\rememarage.exe" 'trouver le chemin du lecteur média
             Try
-                Process.Start(chemin)
+                Process.Start(Application.StartupPath & "\rememarage.exe") 'trouver le chemin du lecteur média
                 End
             Catch ex As Exception
                 MsgBox("impossible de trouvez le lecteur", MsgBoxStyle.Exclamation)
