@@ -311,7 +311,7 @@ Public Class Form25
         Label3.Text = AxWindowsMediaPlayer1.settings.volume & "%"
 
 
-        If AxWindowsMediaPlayer1.playState = 3 Or AxWindowsMediaPlayer1.playState = 2 Then
+        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Or AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
             GunaTrackBar1.Maximum = AxWindowsMediaPlayer1.currentMedia.duration + 1
             GunaTrackBar1.Value = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
             Label1.Text = AxWindowsMediaPlayer1.Ctlcontrols.currentPositionString
@@ -1031,7 +1031,7 @@ Public Class Form25
     End Sub
 
     Private Sub GunaTrackBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles GunaTrackBar1.Scroll
-        If AxWindowsMediaPlayer1.playState = 3 Or AxWindowsMediaPlayer1.playState = 2 Then
+        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Or AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
             Timer1.Stop()
             AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = GunaTrackBar1.Value
             GunaTrackBar1.Maximum = AxWindowsMediaPlayer1.currentMedia.duration + 1
