@@ -363,9 +363,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub PictureBox7_Click(sender As Object, e As EventArgs) Handles PictureBox7.Click
-        ' 2 is wmppsPaused in WMPPlayState, so this button only resumes a paused player. Clicking
-        ' it while stopped or playing does nothing.
-        If AxWindowsMediaPlayer1.playState = 2 Then
+        ' This button only resumes a paused player. Clicking it while stopped or playing does nothing.
+        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
             play()
         Else
 
@@ -433,8 +432,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Fixed volume presets. Each ToolStripMenuItemN sets volume N−1, and ToolStripMenuItem101 sets
-    ''' 34. The control's volume scale runs from 0 to 100.
+    ''' Fixed volume presets. ToolStripMenuItem2 to ToolStripMenuItem34 set volume N−1,
+    ''' ToolStripMenuItem101 sets 34, and from ToolStripMenuItem35 on each item sets volume N.
+    ''' The control's volume scale runs from 0 to 100.
     ''' </summary>
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
         AxWindowsMediaPlayer1.settings.volume = 1
@@ -636,7 +636,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This item sits between the 33 and 35 presets and sets 34, breaking the N−1 naming pattern.
+    ''' This item sits between the 33 and 35 presets and sets 34; its number follows neither the
+    ''' N−1 pattern of items 2 to 34 nor the N pattern of items 35 on.
     ''' </summary>
     Private Sub ToolStripMenuItem101_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem101.Click
         AxWindowsMediaPlayer1.settings.volume = 34

@@ -89,7 +89,7 @@ Public Class Form12
 
     Sub pause()
         If AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPlaying Or AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsScanForward Then
-            ' Timer1 stops too, so the paused state is not taken for the end of the song.
+            ' Timer1 stops while paused; play() starts it again.
             Timer1.Stop()
             AxWindowsMediaPlayer1.Ctlcontrols.pause()
             PictureBox3.Hide()

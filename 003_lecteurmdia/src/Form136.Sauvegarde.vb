@@ -50,7 +50,7 @@ Partial Public Class Form136
         raccourci.ShowDialog()
     End Sub
     Private Sub BugEtModifycationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BugEtModifycationToolStripMenuItem.Click
-        ' Same connectivity check as the help dialog before opening Form18.
+        ' Same connectivity check as the update window (Form2) before opening Form18.
         If My.Computer.Network.Ping("google.fr") Then
             Form18.ShowDialog()
         Else

@@ -90,8 +90,7 @@ Partial Public Class Form16
             Dim info As FileInfo = New FileInfo(fichier)
             ' Joins the folder and the name with no separator, so dostempfilm must end with a
             ' backslash.
-            Dim strPath As String = dostempfilm + info.Name
-            File.Delete(strPath)
+            File.Delete(dostempfilm + info.Name)
         Next fichier
         ListBox2.Items.Clear()
         ' Load fills the local list again when the window opens next.
@@ -122,8 +121,7 @@ Partial Public Class Form16
         Dim web1 As New System.Net.WebClient
         ' The duration is read straight into a string with no temporary file, so it keeps the
         ' whole text, line breaks included.
-        Dim filmtemps As String = web1.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film1/time.txt")
-        Filmform.time = filmtemps
+        Filmform.time = web1.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film1/time.txt")
         ' Author and date follow the same download, read first line, delete steps as the name.
         Try
             My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film1/auteur.txt", dostempfilm + "auteur.txt")
@@ -139,7 +137,8 @@ Partial Public Class Form16
         ' ipsite is joined without a slash, so it must end with one. For example, page 2 gives
         ' ipsite & "Film/pages/page2/film1/".
         Filmform.urlfilm = ipsite & "Film/pages/page" & pagesacctuel & "/film1/"
-        ' ipserver is joined with a leading slash, so it must not end with one.
+        ' ipserver is joined with a leading slash, and its configured value (App.config, or the
+        ' default in variable.vb) already ends with one.
         Filmform.urllike = ipserver & "/Film/pages/page" & pagesacctuel & "/film1/"
         ' ShowDialog blocks until the detail window closes, so only one film's details are loaded
         ' at a time.
@@ -155,8 +154,7 @@ Partial Public Class Form16
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image2.jpg")
         If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web2 As New System.Net.WebClient
-        Dim filmtemps As String = web2.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film2/time.txt")
-        Filmform.time = filmtemps
+        Filmform.time = web2.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film2/time.txt")
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film2/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
         File.Delete(dostempfilm + "auteur.txt")
@@ -179,8 +177,7 @@ Partial Public Class Form16
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image3.jpg")
         If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web3 As New System.Net.WebClient
-        Dim filmtemps As String = web3.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film3/time.txt")
-        Filmform.time = filmtemps
+        Filmform.time = web3.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film3/time.txt")
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film3/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
         File.Delete(dostempfilm + "auteur.txt")
@@ -203,8 +200,7 @@ Partial Public Class Form16
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image4.jpg")
         If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web4 As New System.Net.WebClient
-        Dim filmtemps As String = web4.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film4/time.txt")
-        Filmform.time = filmtemps
+        Filmform.time = web4.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film4/time.txt")
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film4/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
         File.Delete(dostempfilm + "auteur.txt")
@@ -227,8 +223,7 @@ Partial Public Class Form16
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image5.jpg")
         If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web5 As New System.Net.WebClient
-        Dim filmtemps As String = web5.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film5/time.txt")
-        Filmform.time = filmtemps
+        Filmform.time = web5.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film5/time.txt")
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film5/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
         File.Delete(dostempfilm + "auteur.txt")
@@ -251,8 +246,7 @@ Partial Public Class Form16
         Filmform.PictureBox1.Image = Image.FromFile(dostempfilm + "image6.jpg")
         If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim web6 As New System.Net.WebClient
-        Dim filmtemps As String = web6.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film6/time.txt")
-        Filmform.time = filmtemps
+        Filmform.time = web6.DownloadString(ipsite & "Film/pages/page" & pagesacctuel & "/film6/time.txt")
         My.Computer.Network.DownloadFile(ipsite & "Film/pages/page" & pagesacctuel & "/film6/auteur.txt", dostempfilm + "auteur.txt")
         Dim lines2 As String() = File.ReadAllLines(dostempfilm + "auteur.txt")
         File.Delete(dostempfilm + "auteur.txt")

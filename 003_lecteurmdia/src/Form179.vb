@@ -4,10 +4,10 @@ Public Class Form179
     ''' </summary>
     Dim dl As Integer = 1
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        ' Written in the order RunWorkerCompleted reads it: flag 1 at index 0, then day, month,
-        ' year, hour, minute.
         System.IO.Compression.ZipFile.CreateFromDirectory(repertoireavis, mesbacup & "\" & "lecteur média backup du " & Today.Day & "-" & Today.Month & "-" & Today.Year & " a " & TimeOfDay.Hour & "h" & TimeOfDay.Minute & ".zip")
 
+        ' Written in the order RunWorkerCompleted reads it: flag 1 at index 0, then day, month,
+        ' year, hour, minute.
         Dim sw As New IO.StreamWriter(lastedbackup)
         sw.WriteLine(1)
         sw.WriteLine(Today.Day)

@@ -41,9 +41,9 @@ Public Class Form197
 
 
         ' Overwrites the profils file with just the chosen profile name.
-        Dim reader2 As New System.IO.StreamWriter(profils)
-        reader2.WriteLine(ComboBox1.SelectedItem)
-        reader2.Close()
+        Dim writer2 As New System.IO.StreamWriter(profils)
+        writer2.WriteLine(ComboBox1.SelectedItem)
+        writer2.Close()
 
         Me.Size = New Size(310, 226)
         Me.MaximumSize = New System.Drawing.Size(310, 226)
@@ -113,7 +113,7 @@ Public Class Form197
             Catch ex As Exception
 
             End Try
-            repertoire = dosprofils & ComboBox1.SelectedItem & "\".ToString
+            repertoire = dosprofils & ComboBox1.SelectedItem & "\"
 
 
             dossérie = repertoire + "\Séries\"
@@ -200,7 +200,8 @@ Public Class Form197
         If File.Exists(dosprofils + "/" & ComboBox1.SelectedItem & "\passe.txt") Then
 
             Me.Visible = False
-            ' The timer is not started on this path, so closea stays 1.
+            ' The timer is not started here. Form200 starts it once the password is right, and
+            ' its tick sets closea to 0.
             Form200.ShowDialog()
 
         Else

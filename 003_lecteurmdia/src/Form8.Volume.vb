@@ -9,8 +9,8 @@ Partial Public Class Form8
     ''' ToolStripMenuItem102 sets 100.
     ''' </summary>
     Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click
-        ' 6 is the lowest preset, so any level under 6 can only be reached by stepping down with
-        ' the lower button.
+        ' ToolStripMenuItem3 to 7 (Form8.Chargement.vb) cover levels 1 to 5; this file holds the
+        ' presets for 6 to 100.
         AxWindowsMediaPlayer1.settings.volume = 6
         ' The label reads settings.volume back instead of repeating the constant, so it shows what
         ' the player holds after the assignment. Keep this text format the same in every handler
@@ -591,18 +591,15 @@ Partial Public Class Form8
     ''' icon. For example, at 7 a click gives 6 and the label reads "volume: 6%".
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' ToString turns the level into text, and assigning that text to an Integer converts it
-        ' back. This depends on implicit conversion being allowed. The resulting value equals the
-        ' current level.
-        volumep = AxWindowsMediaPlayer1.settings.volume.ToString
+        volumep = AxWindowsMediaPlayer1.settings.volume
         volumep -= 1
 
         ' The new level is written before the label is rebuilt, so the label shows the lowered
         ' value.
         AxWindowsMediaPlayer1.settings.volume = volumep
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
-        ' Lowering can show the icon but never hides it. Of the handlers shown, only the raise
-        ' button hides it again.
+        ' Lowering can show the icon but never hides it. The raise button, PictureBox5_Click
+        ' (Form8.Lecture.vb) and the form load (Form8.Chargement.vb) hide it again.
         If (AxWindowsMediaPlayer1.settings.volume = 0) Then
             PictureBox5.Show()
         End If
@@ -613,9 +610,7 @@ Partial Public Class Form8
     ''' at 40 a click gives 41 and the label reads "volume: 41%".
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        ' This is the same text-to-Integer round trip as in the lower button, so the value is the
-        ' current level.
-        volumep = AxWindowsMediaPlayer1.settings.volume.ToString
+        volumep = AxWindowsMediaPlayer1.settings.volume
         volumep += 1
 
         AxWindowsMediaPlayer1.settings.volume = volumep

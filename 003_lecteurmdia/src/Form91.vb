@@ -62,16 +62,12 @@ Public Class Form91
             MsgBox("aucun Favoris a êtê trouvez", MsgBoxStyle.Exclamation)
         Else
             Dim list As Object
-            Dim list1 As Object
             list = ListBox1.SelectedItem
-            list1 = Favoris1 & list & "\flux.txt"
-            Dim lol As Object
-            lol = Favoris1 & list
-            ' The media file is deleted before its folder because Directory.Delete without the
+            ' flux.txt is deleted before its folder because Directory.Delete without the
             ' recursive flag throws on a non-empty folder. Any other file left in the favourite's
             ' folder therefore makes this call fail.
-            IO.File.Delete(list1)
-            IO.Directory.Delete(lol)
+            IO.File.Delete(Favoris1 & list & "\flux.txt")
+            IO.Directory.Delete(Favoris1 & list)
             ' SelectedItem is read before the list is cleared, while it still holds the deleted
             ' name.
             MsgBox("le Favoris: " & ListBox1.SelectedItem & " a bien êtê supprimer", MsgBoxStyle.Information)
@@ -96,14 +92,10 @@ Public Class Form91
         Else
 
             Dim list As Object
-            Dim list1 As Object
             list = ListBox1.SelectedItem
-            list1 = Favoris1 & list & "\flux.txt"
 
-            Dim lol As Object
-            lol = Favoris1 & list
-            IO.File.Delete(list1)
-            IO.Directory.Delete(lol)
+            IO.File.Delete(Favoris1 & list & "\flux.txt")
+            IO.Directory.Delete(Favoris1 & list)
 
 
             MsgBox("le Favoris: " & ListBox1.SelectedItem & " a bien êtê supprimer", MsgBoxStyle.Information)
@@ -133,13 +125,9 @@ Public Class Form91
             MsgBox("aucun Favoris a êtê trouvez", MsgBoxStyle.Exclamation)
         Else
             Dim list As Object
-            Dim list1 As Object
             list = ListBox1.SelectedItem
-            list1 = Favoris1 & list & "\flux.txt"
-            Dim lol As Object
-            lol = Favoris1 & list
-            IO.File.Delete(list1)
-            IO.Directory.Delete(lol)
+            IO.File.Delete(Favoris1 & list & "\flux.txt")
+            IO.Directory.Delete(Favoris1 & list)
             MsgBox("le Favoris: " & ListBox1.SelectedItem & " a bien êtê supprimer", MsgBoxStyle.Information)
             ListBox1.Items.Clear()
             For Each nom As String In System.IO.Directory.GetDirectories(Favoris1)

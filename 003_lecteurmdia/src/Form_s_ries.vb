@@ -26,9 +26,9 @@ Public Class séries
     Dim dostempfilm As String = ""
 
     ''' <summary>
-    ''' Opens the offline series window as a modal dialog. The handler is wired to Button4.
+    ''' Opens the offline series window as a modal dialog.
     ''' </summary>
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Form181.ShowDialog()
     End Sub
     Private Sub séries_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -352,7 +352,7 @@ Public Class séries
     End Sub
 
     ''' <summary>
-    ''' Opens formparrainagefilm as a modal dialog, which blocks this window until it closes.
+    ''' Opens Form189 (ajouter une Série) as a modal dialog, which blocks this window until it closes.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Form189.ShowDialog()

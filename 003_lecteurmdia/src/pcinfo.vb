@@ -48,8 +48,7 @@ Public Class pcinfo
 
             ' FileName is Nothing once the loop ends, so this path is cozip itself and every
             ' subfolder of cozip is listed.
-            Dim path As String = cozip & FileName
-            For Each dir As String In System.IO.Directory.GetDirectories(path)
+            For Each dir As String In System.IO.Directory.GetDirectories(cozip & FileName)
                 Dim di_A As New System.IO.DirectoryInfo(dir)
                 ListBox1.Items.Add(di_A.Name)
                 ListBox1.Items.Remove("index.php")
@@ -108,7 +107,7 @@ Public Class pcinfo
         ElseIf ListBox1.SelectedItem = My.Computer.Name & " (cet ordinateur)" Then
             MsgBox("imposible de deconnecter le pc actuel", MsgBoxStyle.Exclamation)
         Else
-            ' Stays disabled until et2 runs after a successful upload.
+            ' Stays disabled until the upload succeeds (et2) or its one retry in Timer2 fails.
             Me.Enabled = False
             ' The flag file holds "0" and is uploaded into the chosen computer's folder on the
             ' server.
@@ -130,11 +129,11 @@ Public Class pcinfo
         If ListBox1.SelectedItem = My.Computer.Name & " (cet ordinateur)" Then
             Dim client As New WebClient
             Dim allcontent As String = client.DownloadString(ipsite & "/" & "utilisateur/" & nemid & "/pc/" & My.Computer.Name & "/info.txt")
-            MsgBox(allcontent.ToString, MsgBoxStyle.Information, "information de: " & ListBox1.SelectedItem)
+            MsgBox(allcontent, MsgBoxStyle.Information, "information de: " & ListBox1.SelectedItem)
         Else
             Dim client As New WebClient
             Dim allcontent As String = client.DownloadString(ipsite & "/" & "utilisateur/" & nemid & "/pc/" & ListBox1.SelectedItem & "/info.txt")
-            MsgBox(allcontent.ToString, MsgBoxStyle.Information, "information de: " & ListBox1.SelectedItem)
+            MsgBox(allcontent, MsgBoxStyle.Information, "information de: " & ListBox1.SelectedItem)
         End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
@@ -173,8 +172,7 @@ Public Class pcinfo
             Loop
             reader.Close()
 
-            Dim path As String = cozip & FileName
-            For Each dir As String In System.IO.Directory.GetDirectories(path)
+            For Each dir As String In System.IO.Directory.GetDirectories(cozip & FileName)
                 Dim di_A As New System.IO.DirectoryInfo(dir)
                 ListBox1.Items.Add(di_A.Name)
                 ListBox1.Items.Remove("index.php")

@@ -162,7 +162,8 @@ Partial Public Class playliststore
 
 
         ' A first line of 0 drops TabPage9 and starts the online category chain. Any other numeric
-        ' value calls co() instead, and the chain does not run.
+        ' value calls co() instead, which leads through co2 to ftpcompte, and ftpcompte then calls
+        ' ftp() and starts the same chain.
         Dim mesgens() As String = System.IO.File.ReadAllLines(variable.comtpeco2)
 
         If mesgens(0) = 0 Then
