@@ -77,8 +77,8 @@ Public Class Drive3
     Private WithEvents téléchargerfr As System.Net.WebClient
     Private Sub téléchargerfr_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles téléchargerfr.DownloadProgressChanged
         ' Example: 5,242,880 bytes / 1024 / 1024 shows as 5.00 MB.
-        Label9.Text = String.Format("{0} MB / {1} MB", (CDec(e.BytesReceived) / CDec(1024) / CDec(1024)).ToString("0.00"), (CDec(e.TotalBytesToReceive) / CDec(1024) / CDec(1024)).ToString("0.00"))
-        Me.Text = Drive.ListBox1.SelectedItem & ": " & " " & e.ProgressPercentage & "%" & " " & String.Format("{0} MB / {1} MB", (CDec(e.BytesReceived) / CDec(1024) / CDec(1024)).ToString("0.00"), (CDec(e.TotalBytesToReceive) / CDec(1024) / CDec(1024)).ToString("0.00"))
+        Label9.Text = String.Format("{0} MB / {1} MB", (CDec(e.BytesReceived) / 1024 / 1024).ToString("0.00"), (CDec(e.TotalBytesToReceive) / 1024 / 1024).ToString("0.00"))
+        Me.Text = Drive.ListBox1.SelectedItem & ": " & " " & e.ProgressPercentage & "%" & " " & String.Format("{0} MB / {1} MB", (CDec(e.BytesReceived) / 1024 / 1024).ToString("0.00"), (CDec(e.TotalBytesToReceive) / 1024 / 1024).ToString("0.00"))
         GunaProgressBar1.Value = e.ProgressPercentage
         Label1.Text = e.ProgressPercentage & "%"
         ' dl10, dl50 and dl90 read pourcent, so it must be set before they run.

@@ -59,14 +59,14 @@ Public Class Drive4
     Private Sub téléchargerfr_UploadProgressChanged(sender As Object, e As System.Net.UploadProgressChangedEventArgs) Handles téléchargerfr.UploadProgressChanged
         ' Bytes / 1024 / 1024 gives MB, e.g. 5,242,880 bytes shows as "5.00".
         Label9.Text = String.Format("{0} MB / {1} MB",
-               (((CDec(e.BytesSent) / 1024) / 1024).ToString("0.00")).ToString,
-         (((CDec(e.TotalBytesToSend) / 1024) / 1024).ToString("0.00")).ToString)
+               (((CDec(e.BytesSent) / 1024) / 1024).ToString("0.00")),
+         (((CDec(e.TotalBytesToSend) / 1024) / 1024).ToString("0.00")))
         Me.GunaProgressBar1.Value = e.ProgressPercentage
         ' Must be stored before up10/up30 run, since they read it for the balloon text.
         poucent = e.ProgressPercentage
         Me.Text = Drive.OpenFileDialog1.SafeFileName & ":  " & e.ProgressPercentage & "% " & String.Format("{0} MB / {1} MB",
-               (((CDec(e.BytesSent) / 1024) / 1024).ToString("0.00")).ToString,
-         (((CDec(e.TotalBytesToSend) / 1024) / 1024).ToString("0.00")).ToString)
+               (((CDec(e.BytesSent) / 1024) / 1024).ToString("0.00")),
+         (((CDec(e.TotalBytesToSend) / 1024) / 1024).ToString("0.00")))
         Label1.Text = e.ProgressPercentage & "%"
         'Affiche et mets à jour l'icon pour le suivie
         If e.ProgressPercentage = 10 Then

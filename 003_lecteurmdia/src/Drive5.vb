@@ -77,11 +77,11 @@ Public Class Drive5
     Private Sub téléchargerfr_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles téléchargerfr.DownloadProgressChanged
 
         Label9.Text = String.Format("{0} MB / {1} MB",
-(CDec(CDec(e.BytesReceived) / 1024) / 1024).ToString("0.00"),
-(CDec(CDec(e.TotalBytesToReceive) / 1024) / 1024).ToString("0.00"))
+(CDec(e.BytesReceived) / 1024 / 1024).ToString("0.00"),
+(CDec(e.TotalBytesToReceive) / 1024 / 1024).ToString("0.00"))
         Me.Text = "téléchargement: " & Drive.ListBox1.SelectedItem & " " & Label1.Text & " " & String.Format("{0} MB / {1} MB",
-(CDec(CDec(e.BytesReceived) / 1024) / 1024).ToString("0.00"),
-(CDec(CDec(e.TotalBytesToReceive) / 1024) / 1024).ToString("0.00"))
+(CDec(e.BytesReceived) / 1024 / 1024).ToString("0.00"),
+(CDec(e.TotalBytesToReceive) / 1024 / 1024).ToString("0.00"))
         ProgressBar1.Value = e.ProgressPercentage
         Label1.Text = e.ProgressPercentage & "%"
 
@@ -90,11 +90,11 @@ Public Class Drive5
     Private Sub téléchargerfr2_UploadProgressChanged(sender As Object, e As System.Net.UploadProgressChangedEventArgs) Handles téléchargerfr2.UploadProgressChanged
 
         Label9.Text = String.Format("{0} MB / {1} MB",
-(CDec(CDec(e.BytesSent) / 1024) / 1024).ToString("0.00"),
-(CDec(CDec(e.TotalBytesToSend) / 1024) / 1024).ToString("0.00"))
+(CDec(e.BytesSent) / 1024 / 1024).ToString("0.00"),
+(CDec(e.TotalBytesToSend) / 1024 / 1024).ToString("0.00"))
         Me.Text = "tranférer a: " & Drive2.ComboBox1.SelectedItem & " " & Label1.Text & " " & String.Format("{0} MB / {1} MB",
-(CDec(CDec(e.BytesSent) / 1024) / 1024).ToString("0.00"),
-(CDec(CDec(e.TotalBytesToSend) / 1024) / 1024).ToString("0.00"))
+(CDec(e.BytesSent) / 1024 / 1024).ToString("0.00"),
+(CDec(e.TotalBytesToSend) / 1024 / 1024).ToString("0.00"))
         ProgressBar1.Value = e.ProgressPercentage
         Label1.Text = e.ProgressPercentage & "%"
 

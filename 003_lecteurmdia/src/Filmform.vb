@@ -401,9 +401,8 @@ Public Class Filmform
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim t As String = nom
         ' marqueur is used as a prefix, with no separator added before the title.
-        Dim cheminfichier As String = marqueur & t & ".txt"
+        Dim cheminfichier As String = marqueur & nom & ".txt"
         If File.Exists(cheminfichier) Then
             ' If a marker file exists for this title, formmarqueur opens instead of playback
             ' starting.
@@ -525,8 +524,7 @@ Public Class Filmform
         Timer1.Stop()
         Dim client As New WebClient()
         Try
-            Dim result As String = Await client.DownloadStringTaskAsync(urlfilm & "/like.txt")
-            Label10.Text = result
+            Label10.Text = Await client.DownloadStringTaskAsync(urlfilm & "/like.txt")
         Catch ex As Exception
         End Try
         client.Dispose()

@@ -62,9 +62,7 @@ Partial Public Class Form1
         PictureBox2.AllowDrop = True
         PictureBox1.AllowDrop = True
         ListBox1.Hide()
-        Dim fileReader As String
-        fileReader = historique
-        Dim sr As New StreamReader(fileReader)
+        Dim sr As New StreamReader(historique)
 
         ' Peek returns -1 at the end of the file, so every history line is loaded, including empty
         ' ones.

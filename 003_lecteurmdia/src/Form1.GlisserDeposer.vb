@@ -285,85 +285,85 @@ Partial Public Class Form1
         ' notification. Each branch warns once the marker count reaches its threshold, e.g.
         ' setting 10 with 12 marker files warns.
         If sr(0) = 35 Then
-            If nbmarqueurs.ToString >= 35 Then
+            If nbmarqueurs >= 35 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 3 Then
-            If nbmarqueurs.ToString >= 3 Then
+            If nbmarqueurs >= 3 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 5 Then
-            If nbmarqueurs.ToString >= 5 Then
+            If nbmarqueurs >= 5 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 10 Then
-            If nbmarqueurs.ToString >= 10 Then
+            If nbmarqueurs >= 10 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 15 Then
-            If nbmarqueurs.ToString >= 15 Then
+            If nbmarqueurs >= 15 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 20 Then
-            If nbmarqueurs.ToString >= 20 Then
+            If nbmarqueurs >= 20 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 25 Then
-            If nbmarqueurs.ToString >= 25 Then
+            If nbmarqueurs >= 25 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 30 Then
-            If nbmarqueurs.ToString >= 30 Then
+            If nbmarqueurs >= 30 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 35 Then
-            If nbmarqueurs.ToString >= 35 Then
+            If nbmarqueurs >= 35 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 40 Then
-            If nbmarqueurs.ToString >= 40 Then
+            If nbmarqueurs >= 40 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 45 Then
-            If nbmarqueurs.ToString >= 45 Then
+            If nbmarqueurs >= 45 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 50 Then
-            If nbmarqueurs.ToString >= 50 Then
+            If nbmarqueurs >= 50 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 55 Then
-            If nbmarqueurs.ToString >= 55 Then
+            If nbmarqueurs >= 55 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)
             End If
         ElseIf sr(0) = 60 Then
-            If nbmarqueurs.ToString >= 60 Then
+            If nbmarqueurs >= 60 Then
                 NotifyIcon1.BalloonTipTitle = "marqueur"
                 NotifyIcon1.BalloonTipText = "vous avez: " & nbmarqueurs & " marqueur" & ControlChars.NewLine & "pensez a les supprimer"
                 NotifyIcon1.ShowBalloonTip(0)

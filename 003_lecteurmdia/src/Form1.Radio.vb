@@ -344,15 +344,12 @@ Partial Public Class Form1
 
             ' Any station not named above is configured on disk rather than in code. Adding one
             ' needs only a folder, named after the combo item, that holds a flux.txt.
-            Dim ds As String
-            Dim Un, r As Object
+            Dim r As Object
 
             ' The path is built by plain concatenation, so variable.radio must end with a path
             ' separator. With "C:\radios\" and the item "Jazz", the file read is
             ' C:\radios\Jazz\flux.txt.
-            ds = variable.radio
-            Un = ComboBox1.SelectedItem
-            r = ds & Un & "\flux.txt"
+            r = variable.radio & ComboBox1.SelectedItem & "\flux.txt"
             ' A missing file throws here, and an empty file makes ks(0) throw. Only the first line
             ' is used as the stream URL, and any further lines are ignored.
             Try

@@ -501,14 +501,10 @@ Partial Public Class Form1
 
             ' Any selection not matched above, including no selection, lands here. A Nothing
             ' SelectedItem never equals a station name, and here it adds nothing to the path.
-            Dim ch As String
-            ch = radio
-            Dim choix As Object
-            choix = ComboBox1.SelectedItem
             ' The path is the radio folder, then the selected name, then "\flux.txt", so radio
             ' must end with a separator. For example, radio "C:\radios\" and item "Jazz" give
             ' "C:\radios\Jazz\flux.txt".
-            Dim st = ch & choix & "\flux.txt"
+            Dim st = radio & ComboBox1.SelectedItem & "\flux.txt"
             Dim lires() As String
             Try
                 lires = System.IO.File.ReadAllLines(st)

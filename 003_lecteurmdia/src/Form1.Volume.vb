@@ -285,7 +285,7 @@ Partial Public Class Form1
         PictureBox8.Hide()
     End Sub
 
-    Private Sub ToolStripMenuIt90_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem90.Click
+    Private Sub ToolStripMenuItem90_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem90.Click
         AxWindowsMediaPlayer1.settings.volume = 90
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
         PictureBox8.Hide()
@@ -361,13 +361,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub OuvrirLeLecteurCDToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OuvrirLeLecteurCDToolStripMenuItem.Click
-        Dim retour1 As String
-        Dim retour2 As String
-        retour1 = "set cdaudio door open"
-        retour2 = "0"
         ' The first argument is an MCI command string asking the cdaudio device to open its tray;
         ' the remaining arguments are passed as "0".
-        CtrlCdrom(retour1, retour2, "0", "0")
+        CtrlCdrom("set cdaudio door open", "0", "0", "0")
     End Sub
 
     ''' <summary>
@@ -378,9 +374,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        ' The volume goes through ToString and back into an Integer by implicit conversion. For
-        ' example, 50 becomes "50", then 50, then 51 after the increment.
-        volumep = AxWindowsMediaPlayer1.settings.volume.ToString()
+        volumep = AxWindowsMediaPlayer1.settings.volume
         volumep += 1
         AxWindowsMediaPlayer1.settings.volume = volumep
         ' The label re-reads the player's setting instead of volumep, so it shows the level the
@@ -390,7 +384,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        volumep = AxWindowsMediaPlayer1.settings.volume.ToString()
+        volumep = AxWindowsMediaPlayer1.settings.volume
         volumep -= 1
         AxWindowsMediaPlayer1.settings.volume = volumep
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"

@@ -56,7 +56,7 @@ Partial Public Class Form1
         ElseIf e.KeyData = Keys.F3 Then
             ' Reads the player's current volume so repeated presses step from the real value, not
             ' from an older copy in volumep.
-            volumep = AxWindowsMediaPlayer1.settings.volume.ToString
+            volumep = AxWindowsMediaPlayer1.settings.volume
             volumep -= 1
             AxWindowsMediaPlayer1.settings.volume = volumep
             ' The label reads the volume back from the player after setting it, so it shows the
@@ -69,14 +69,14 @@ Partial Public Class Form1
 
             End If
         ElseIf e.KeyData = Keys.F4 Then
-            volumep = AxWindowsMediaPlayer1.settings.volume.ToString
+            volumep = AxWindowsMediaPlayer1.settings.volume
             volumep += 1
             AxWindowsMediaPlayer1.settings.volume = volumep
             Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
             PictureBox8.Hide()
 
         ElseIf e.KeyData = (Keys.Shift Or Keys.F3) Then
-            volumep = AxWindowsMediaPlayer1.settings.volume.ToString
+            volumep = AxWindowsMediaPlayer1.settings.volume
             volumep += 1
             AxWindowsMediaPlayer1.settings.volume = volumep
             Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"

@@ -104,8 +104,8 @@ Partial Public Class Form136
                 ' That is why each branch below deletes the downloaded file once it has been read.
                 My.Computer.Network.DownloadFile(variable.ipserver & "/utilisateur/" & tcon & "/setting.txt", variable.settingcompte)
 
-                Dim resolvedName As FileInfo = New FileInfo(variable.settingcompte)
-                Dim n As Integer = CInt(resolvedName.Length)
+                Dim infofichier As FileInfo = New FileInfo(variable.settingcompte)
+                Dim n As Integer = CInt(infofichier.Length)
 
 
                 ' An empty download is treated as not yet available and retried on the next Timer8
@@ -123,8 +123,8 @@ Partial Public Class Form136
                         File.Delete(variable.historique)
                         My.Computer.Network.DownloadFile(variable.ipserver & "/utilisateur/" & tcon & "/historique.txt", variable.historique)
 
-                        Dim resolvedName1 As FileInfo = New FileInfo(variable.historique)
-                        Dim n1 As Integer = CInt(resolvedName1.Length)
+                        Dim infofichier1 As FileInfo = New FileInfo(variable.historique)
+                        Dim n1 As Integer = CInt(infofichier1.Length)
 
 
                         If n1 = 0 Then
@@ -149,8 +149,8 @@ Partial Public Class Form136
             My.Computer.Network.DownloadFile(variable.ipserver & "/utilisateur/" & tcon & "/" & My.Computer.Name & ".txt", variable.compte & My.Computer.Name & ".txt")
 
 
-            Dim resolvedName As FileInfo = New FileInfo(variable.compte & My.Computer.Name & ".txt")
-            Dim n As Integer = CInt(resolvedName.Length)
+            Dim infofichier As FileInfo = New FileInfo(variable.compte & My.Computer.Name & ".txt")
+            Dim n As Integer = CInt(infofichier.Length)
 
 
             ' After an empty file or an error, polling moves to Timer9, which takes the account
@@ -182,8 +182,8 @@ Partial Public Class Form136
             My.Computer.Network.DownloadFile(variable.ipserver & "/utilisateur/" & compte & "/" & My.Computer.Name & ".txt", variable.compte & My.Computer.Name & ".txt")
 
 
-            Dim resolvedName As FileInfo = New FileInfo(variable.compte & My.Computer.Name & ".txt")
-            Dim n As Integer = CInt(resolvedName.Length)
+            Dim infofichier As FileInfo = New FileInfo(variable.compte & My.Computer.Name & ".txt")
+            Dim n As Integer = CInt(infofichier.Length)
 
 
             If n = 0 Then
@@ -213,8 +213,8 @@ Partial Public Class Form136
         Timer10.Stop()
         Try
             My.Computer.Network.DownloadFile(variable.ipserver & "/utilisateur/" & compte & "/infoco.txt", variable.compte & "infoco.txt")
-            Dim resolvedName As FileInfo = New FileInfo(variable.compte & "infoco.txt")
-            Dim n As Integer = CInt(resolvedName.Length)
+            Dim infofichier As FileInfo = New FileInfo(variable.compte & "infoco.txt")
+            Dim n As Integer = CInt(infofichier.Length)
 
 
             If n = 0 Then
@@ -501,8 +501,8 @@ Partial Public Class Form136
             My.Computer.Network.DownloadFile(variable.ipserver & "/utilisateur/" & lines(0) & "/co.zip", variable.compte & "/co.zip")
 
 
-            Dim resolvedName As FileInfo = New FileInfo(variable.compte & "co.zip")
-            Dim n As Integer = CInt(resolvedName.Length)
+            Dim infofichier As FileInfo = New FileInfo(variable.compte & "co.zip")
+            Dim n As Integer = CInt(infofichier.Length)
 
             If n = 0 Then
                 File.Delete(variable.compte & "co.zip")

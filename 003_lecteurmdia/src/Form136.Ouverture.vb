@@ -181,8 +181,8 @@ Partial Public Class Form136
             ' with the same file name and is deleted on every path that finishes normally.
             My.Computer.Network.DownloadFile(ipserver & "/utilisateur/" & tcon & "/" & My.Computer.Name & ".txt", compte + My.Computer.Name + ".txt")
             Dim fi As New System.IO.FileInfo(compte + My.Computer.Name + ".txt")
-            Dim line3 As Integer = fi.Length
-            If line3 = 0 Then
+            Dim taille As Integer = fi.Length
+            If taille = 0 Then
                 System.IO.File.Delete(compte + My.Computer.Name + ".txt")
                 Timer9.Start()
             Else
@@ -285,9 +285,9 @@ Partial Public Class Form136
         Dim verificationmisajour As New WebClient
         Dim ver12 As String = verificationmisajour.DownloadString("https://files.example/s/ver.txt?dl=0")
         If vr = ver12 Then
-        ElseIf versionplusrecente(ver12, CStr(vr)) And testdev2 = 1 Then
+        ElseIf versionplusrecente(ver12, vr) And testdev2 = 1 Then
             Form162.Show()
-        ElseIf versionplusrecente(ver12, CStr(vr)) Then
+        ElseIf versionplusrecente(ver12, vr) Then
             NotifyIcon2.Visible = True
             NotifyIcon2.BalloonTipTitle = "mis a jour"
             NotifyIcon2.BalloonTipText = "une mis a jour du lecteur est disponible"
@@ -441,7 +441,7 @@ Partial Public Class Form136
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        volumep = CInt(AxWindowsMediaPlayer1.settings.volume.ToString)
+        volumep = AxWindowsMediaPlayer1.settings.volume
         volumep += 1
         AxWindowsMediaPlayer1.settings.volume = volumep
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
@@ -449,7 +449,7 @@ Partial Public Class Form136
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        volumep = CInt(AxWindowsMediaPlayer1.settings.volume.ToString)
+        volumep = AxWindowsMediaPlayer1.settings.volume
         volumep -= 1
         AxWindowsMediaPlayer1.settings.volume = volumep
         Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"

@@ -21,8 +21,7 @@ Public Class Form14
                 End If
 
 
-                Dim mh As String = TextBox1.Text + vbCrLf + gh + vbCrLf + "OS: " + My.Computer.Info.OSFullName
-                Dim body As String = mh
+                Dim body As String = TextBox1.Text + vbCrLf + gh + vbCrLf + "OS: " + My.Computer.Info.OSFullName
 
                 Dim smtpAddress As String = "mail48.lwspanel.com"
                 Dim portNumber As Integer = "587"
@@ -63,8 +62,7 @@ Public Class Form14
                 MsgBox("vous devait d'entrer vôtre message", vbCritical)
             Else
 
-                Dim gh As String = TextBox1.Text
-                Dim body As String = gh
+                Dim body As String = TextBox1.Text
 
                 Dim smtpAddress As String = "mail48.lwspanel.com"
                 Dim portNumber As Integer = "587"

@@ -52,8 +52,7 @@ Public Class Form141
             Dim randomBytes(3) As Byte
             code.GetBytes(randomBytes)
             rd = CInt((BitConverter.ToUInt32(randomBytes, 0) Mod 999998UI) + 1UI)
-            Dim bouea As String = Strings.Right(rd.ToString, 6)
-            Label1.Text = "LM-" + bouea
+            Label1.Text = "LM-" + Strings.Right(rd.ToString, 6)
             mail()
         Catch ex As Exception
 
@@ -76,12 +75,11 @@ Public Class Form141
         Try
             Dim webClient3 As New System.Net.WebClient()
             Dim result3 As String = webClient3.DownloadString("http://files.app-mail.example/app/passmail.txt")
-            Dim bou As String = Label1.Text
 
-            Dim body As String = "le code de vérification est le: " + bou
+            Dim body As String = "le code de vérification est le: " + Label1.Text
 
             Dim smtpAddress As String = "mail48.lwspanel.com"
-            Dim portNumber As Integer = "587"
+            Dim portNumber As Integer = 587
             Dim emailFrom As String = "noreply@app-mail.example"
             Dim emailTo As String = result1
             Dim subject As String = "vérification de connection"
@@ -125,12 +123,11 @@ Public Class Form141
             Dim webClient3 As New System.Net.WebClient()
             Dim result3 As String = webClient3.DownloadString("http://files.app-mail.example/app/passmail.txt")
             webClient3.Dispose()
-            Dim bou As String = Label1.Text
 
-            Dim body As String = "le code de vérification est le: " + bou
+            Dim body As String = "le code de vérification est le: " + Label1.Text
 
             Dim smtpAddress As String = "mail48.lwspanel.com"
-            Dim portNumber As Integer = "587"
+            Dim portNumber As Integer = 587
             Dim emailFrom As String = "noreply@app-mail.example"
             Dim emailTo As String = result1
             Dim subject As String = "vérification de connection"

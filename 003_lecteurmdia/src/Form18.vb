@@ -26,9 +26,8 @@ Public Class Form18
 
     End Sub
     Sub langfr2()
-        Dim chemincompteco = variable.comtpeco2
-        Dim infoanglais = File.ReadAllLines(chemincompteco)
-        If infoanglais(0) = 1 Then
+        Dim infoconnecte = File.ReadAllLines(variable.comtpeco2)
+        If infoconnecte(0) = 1 Then
             If cbb.Text = "" Or cbq.Text = "" Or tbexplication.Text = "" Then
                 MsgBox("vous devait remplir tous les casses", MsgBoxStyle.Critical)
 
@@ -165,8 +164,7 @@ Public Class Form18
     Private Sub Form18_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         cbb.SelectedItem() = "bug"
         cbq.SelectedItem() = "le lecteur"
-        Dim cheminTheme = variable.théme
-        Dim theme = File.ReadAllLines(cheminTheme)
+        Dim theme = File.ReadAllLines(variable.théme)
         If theme(0) = 2.0 Then
             Me.BackColor() = Color.FromArgb(64, 64, 64)
             Label1.ForeColor() = Color.White
@@ -193,11 +191,9 @@ Public Class Form18
         Else
 
         End If
-        Dim chemincompteco = variable.comtpeco2
-        Dim infoanglais = File.ReadAllLines(chemincompteco)
-        Dim chemincompteco2 = variable.compteco
-        Dim infoanglais2 = File.ReadAllLines(chemincompteco2)
-        If infoanglais(0) = 1 Then
+        Dim infoconnecte = File.ReadAllLines(variable.comtpeco2)
+        Dim infocompte = File.ReadAllLines(variable.compteco)
+        If infoconnecte(0) = 1 Then
             Try
                 Dim webclient As New WebClient
                 Dim etatserveur = webclient.DownloadString("http://files.player.example/app/server%20temps.txt")
@@ -207,7 +203,7 @@ Public Class Form18
                     Label4.Text = "comtpe de : "
                     tbnom.ReadOnly = True
                     tbmail.ReadOnly = True
-                    tbnom.Text = infoanglais2(0)
+                    tbnom.Text = infocompte(0)
                     Label5.Hide()
                     tbprenom.Hide()
                     Call dlcozip()

@@ -57,8 +57,8 @@ Public Class Form183
         ' Each subfolder of the playlist root is one playlist, listed by its folder name.
         For Each d In Directory.GetDirectories(variable.dosplaylist)
 
-            Dim FileSizeMB = New DirectoryInfo(d)
-            ComboBox1.Items.Add(FileSizeMB.Name)
+            Dim dossier = New DirectoryInfo(d)
+            ComboBox1.Items.Add(dossier.Name)
 
         Next
 
@@ -87,8 +87,8 @@ Public Class Form183
         ' with a separator.
         For Each f In Directory.GetFiles(variable.dosplaylist & ComboBox1.SelectedItem)
 
-            Dim FileSizeMB = New FileInfo(f)
-            ListBox1.Items.Add(FileSizeMB.Name)
+            Dim infofichier = New FileInfo(f)
+            ListBox1.Items.Add(infofichier.Name)
 
         Next
 
@@ -111,8 +111,8 @@ Public Class Form183
 
                 ' Every file in the folder is deleted, not only the ones with an .mp3 extension.
                 For Each f In Directory.GetFiles(variable.dosplaylist & ComboBox1.SelectedItem)
-                    Dim FileSizeMB = New FileInfo(f)
-                    File.Delete(FileSizeMB.FullName)
+                    Dim infofichier = New FileInfo(f)
+                    File.Delete(infofichier.FullName)
 
                 Next
 
@@ -197,8 +197,8 @@ Public Class Form183
             MsgBox("les fichiers: " & fichier & "on bien êtê importer", vbInformation)
             ListBox1.Items.Clear()
             For Each d In Directory.GetFiles(variable.dosplaylist & ComboBox1.SelectedItem)
-                Dim FileSizeMB = New FileInfo(d)
-                ListBox1.Items.Add(FileSizeMB.Name)
+                Dim infofichier = New FileInfo(d)
+                ListBox1.Items.Add(infofichier.Name)
 
             Next
 
@@ -208,8 +208,8 @@ Public Class Form183
             MsgBox("le fichier: " & OpenFileDialog1.SafeFileName & " a bien êtê importer", vbInformation)
             ListBox1.Items.Clear()
             For Each d In Directory.GetFiles(variable.dosplaylist & ComboBox1.SelectedItem)
-                Dim FileSizeMB = New FileInfo(d)
-                ListBox1.Items.Add(FileSizeMB.Name)
+                Dim infofichier = New FileInfo(d)
+                ListBox1.Items.Add(infofichier.Name)
 
             Next
 

@@ -3,11 +3,9 @@ Imports System.IO
 Public Class Form184
 
     Private Sub Form184_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim theme As String
         Dim lien() = File.ReadAllLines(variable.théme)
-        theme = lien(0)
 
-        If theme = 2 Then
+        If lien(0) = 2 Then
 
 
             Me.BackColor = Color.FromArgb(64, 64, 64)
@@ -23,8 +21,7 @@ Public Class Form184
         ComboBox1.Items.Clear()
         For Each d In Directory.GetDirectories(variable.dosplaylist)
 
-            Dim FileSizeMB = New DirectoryInfo(d)
-            ComboBox1.Items.Add(FileSizeMB.Name)
+            ComboBox1.Items.Add(New DirectoryInfo(d).Name)
 
         Next
 

@@ -19,8 +19,7 @@ Public Class Form194
             Me.Text = ("information de: ") & playliststore.ListBox8.SelectedItem
             Dim compte As String() = IO.File.ReadAllLines(compteco)
             Dim webClient As Object = New WebClient
-            Dim webdata As String = webClient.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & playliststore.ListBox8.SelectedItem & "/info2.txt")
-            Label1.Text = webdata
+            Label1.Text = webClient.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & playliststore.ListBox8.SelectedItem & "/info2.txt")
         Catch ex As Exception
             Label1.Text = ex.Message
             If Not IO.File.Exists(compteco) Then
@@ -41,8 +40,7 @@ Public Class Form194
         Try
             Dim compte As String() = IO.File.ReadAllLines(compteco)
             Dim webClient As Object = New WebClient
-            Dim webdata As String = webClient.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & playliststore.ListBox8.SelectedItem & "/info2.txt")
-            Label1.Text = webdata
+            Label1.Text = webClient.DownloadString(ipsite & "/utilisateur/" & compte(0) & "/playlist/" & playliststore.ListBox8.SelectedItem & "/info2.txt")
         Catch ex As Exception
             Label1.Text = ex.Message
             If Not IO.File.Exists(compteco) Then

@@ -17,9 +17,9 @@ Public Class Form200
             resultatEncry = crypteur.TransformFinalBlock(en, 0, en.Length)
             Dim resultatB64 As String
             resultatB64 = Convert.ToBase64String(resultatEncry)
-            Dim ModeAutomatique() As String
-            ModeAutomatique = IO.File.ReadAllLines(dosprofils & "/" & nomprofils & "\passe.txt")
-            If resultatB64 = ModeAutomatique(0) Then
+            Dim lignespasse() As String
+            lignespasse = IO.File.ReadAllLines(dosprofils & "/" & nomprofils & "\passe.txt")
+            If resultatB64 = lignespasse(0) Then
                 Form197.Visible = True
                 Close()
                 Visible = False
@@ -58,9 +58,9 @@ Public Class Form200
                 resultatEncry = crypteur.TransformFinalBlock(en, 0, en.Length)
                 Dim resultatB64 As String
                 resultatB64 = Convert.ToBase64String(resultatEncry)
-                Dim ModeAutomatique() As String
-                ModeAutomatique = IO.File.ReadAllLines(dosprofils & "/" & nomprofils & "\passe.txt")
-                If resultatB64 = ModeAutomatique(0) Then
+                Dim lignespasse() As String
+                lignespasse = IO.File.ReadAllLines(dosprofils & "/" & nomprofils & "\passe.txt")
+                If resultatB64 = lignespasse(0) Then
                     Form197.Visible = True
                     Close()
                     Visible = False

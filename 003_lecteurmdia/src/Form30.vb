@@ -50,8 +50,7 @@ Public Class Form30
             IO.File.Copy(OpenFileDialog1.FileName, musique & "\temps\" & OpenFileDialog1.SafeFileName)
             ' Every ".mp3" in the name is removed, not just the extension. For example, "x.mp3
             ' remix.mp3" becomes "x remix".
-            Dim x As String = OpenFileDialog1.SafeFileName.Replace(".mp3", "")
-            nom = x
+            nom = OpenFileDialog1.SafeFileName.Replace(".mp3", "")
             Me.Text = "Mis en ligne: " & nom
             ' Setting these values fires the SelectedValueChanged handlers, which delete any
             ' copied video and hide the text boxes.

@@ -155,10 +155,10 @@ Public Class Form4
             objLecture.WriteLine(0)
             objLecture.Close()
         End If
-        Dim copievideo() As String = System.IO.File.ReadAllLines(repertoire & "théme.txt")
+        Dim lignestheme() As String = System.IO.File.ReadAllLines(repertoire & "théme.txt")
         ' The first line is compared as a number; "2" selects the dark theme. An empty file or a
         ' non-numeric line throws here, outside any Try.
-        If copievideo(0) = 2 Then
+        If lignestheme(0) = 2 Then
             Me.BackColor = Color.FromArgb(64, 64, 64)
             PictureBox1.BackColor = Color.FromArgb(64, 64, 64)
             PictureBox2.BackColor = Color.FromArgb(64, 64, 64)

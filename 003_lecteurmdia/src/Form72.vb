@@ -78,9 +78,9 @@ Public Class Form72
         Dim misapps As StreamWriter = New StreamWriter(misajours & "appli.txt")
         misapps.WriteLine(My.Application.Info.DirectoryPath)
         misapps.Close()
-        Dim lançerwidgets As StreamWriter = New StreamWriter(lançer)
-        lançerwidgets.WriteLine(0)
-        lançerwidgets.Close()
+        Dim lançerlecteur As StreamWriter = New StreamWriter(lançer)
+        lançerlecteur.WriteLine(0)
+        lançerlecteur.Close()
         Form1.NotifyIcon1.Visible = False
         File.Delete(misajours & "lecteur média update.exe")
         My.Computer.Network.DownloadFile("http://downloads.example/app/update.exe", misajours & "lecteur média update.exe")

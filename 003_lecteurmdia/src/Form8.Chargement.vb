@@ -513,7 +513,7 @@ suite:
         settingsLines = File.ReadAllLines(variable.settings2)
         ' A saved volume of 0 counts as not set. The player keeps the volume it already had, so a
         ' stored 0 never mutes on load. The comparison is numeric, so "0" and "0.0" both match.
-        If settingsLines(0) = CDbl(0) Then
+        If settingsLines(0) = 0 Then
         Else
             ' The text is converted implicitly to an Integer. For example, "35" gives 35 and
             ' "35.4" is rounded to 35. Non-numeric text throws InvalidCastException.
@@ -521,13 +521,13 @@ suite:
         End If
         ' Only a value equal to 1 turns always-on-top on. 0, 2 or any other number turns it off
         ' rather than leaving the current state.
-        If settingsLines(1) = CDbl(1) Then
+        If settingsLines(1) = 1 Then
             TopMost = True
         Else
             TopMost = False
         End If
         ' The same rule applies to the station list: 1 shows it and any other number hides it.
-        If settingsLines(2) = CDbl(1) Then
+        If settingsLines(2) = 1 Then
             ComboBox1.Show()
         Else
             ComboBox1.Hide()

@@ -244,11 +244,9 @@ Partial Public Class Form8
             VitesseToolStripMenuItem.Enabled = True
             AllerToolStripMenuItem.Enabled = True
         Else
-            Dim radio As String = variable.radio
-            Dim lignes As Object = ComboBox1.SelectedItem
             ' The folder prefix is joined to the item text with nothing in between, so it must end
             ' with a backslash. Example: "C:\radios\" and "Jazz" give "C:\radios\Jazz\flux.txt".
-            Dim chemin As Object = radio & lignes & "\flux.txt"
+            Dim chemin As Object = variable.radio & ComboBox1.SelectedItem & "\flux.txt"
             ' Only the first line of the station's file is used as the stream address. A missing
             ' file throws before anything is logged, and an empty file throws when the first line
             ' is read.

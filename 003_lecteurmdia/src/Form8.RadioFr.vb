@@ -290,9 +290,8 @@ Partial Public Class Form8
             ' separator. For example, radio "C:\radios\" and item "Europe 2" give
             ' "C:\radios\Europe 2\flux.txt". A missing folder or file makes ReadAllLines throw
             ' here.
-            Dim dossier As String = radio & ComboBox1.SelectedItem & "\flux.txt"
             Try
-                Dim MesLignes As String() = System.IO.File.ReadAllLines(dossier)
+                Dim MesLignes As String() = System.IO.File.ReadAllLines(radio & ComboBox1.SelectedItem & "\flux.txt")
 
                 ' Only the first line of flux.txt is used as the stream address. An empty file makes
                 ' this index fail.

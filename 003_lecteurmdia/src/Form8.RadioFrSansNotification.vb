@@ -253,10 +253,9 @@ Partial Public Class Form8
             ' Custom station: only "\flux.txt" is added, so radio must already end with a
             ' separator. For example, radio "radios\" and item "Ma radio" give "radios\Ma
             ' radio\flux.txt".
-            Dim Mondossier = radio & ComboBox1.SelectedItem & "\flux.txt"
             Try
                 ' A missing file throws here. The history list and file are then left unchanged.
-                Dim lignes As String() = System.IO.File.ReadAllLines(Mondossier)
+                Dim lignes As String() = System.IO.File.ReadAllLines(radio & ComboBox1.SelectedItem & "\flux.txt")
                 ' Only the first line is used as the stream address. An empty file throws here, before
                 ' any history entry is added.
                 AxWindowsMediaPlayer1.URL = lignes(0)

@@ -13,11 +13,10 @@ Public Class Form80
 
         End If
 
-        Dim dirName As String = discté
         Dim fName As String
 
         ' Only file names from the top folder are listed; the path is added back on deletion.
-        For Each fName In System.IO.Directory.GetFiles(dirName)
+        For Each fName In System.IO.Directory.GetFiles(discté)
             Dim fInfo As New System.IO.FileInfo(fName)  'on crée un objet FileInfo
 
             ComboBox1.Items.Add(fInfo.Name)
@@ -37,7 +36,7 @@ Public Class Form80
         Form21.PlayToolStripMenuItem.Enabled = True
         Form21.PausseToolStripMenuItem.Enabled = False
         ' discté is joined to the name with no separator, so it has to end with one.
-        Dim upload As Object = discté & ComboBox1.SelectedItem
+        Dim fichier As Object = discté & ComboBox1.SelectedItem
         ' Counted before deleting and including subfolders; 1 means the chosen file is the last
         ' one, so the lists are cleared without a rescan or message.
         Dim fileCount As Integer = System.IO.Directory.GetFiles(discté, "*.*", System.IO.SearchOption.AllDirectories).Length
@@ -46,16 +45,15 @@ Public Class Form80
             MsgBox("merci de selectionner une dictée", MsgBoxStyle.Exclamation)
         Else
             If fileCount = 1 Then
-                System.IO.File.Delete(upload)
+                System.IO.File.Delete(fichier)
                 ComboBox1.Items.Clear()
                 Form21.ComboBox1.Items.Clear()
             Else
-                System.IO.File.Delete(upload)
+                System.IO.File.Delete(fichier)
                 Form21.ComboBox1.Items.Clear()
-                Dim dirName As String = discté
                 Dim fName As String
 
-                For Each fName In System.IO.Directory.GetFiles(dirName)
+                For Each fName In System.IO.Directory.GetFiles(discté)
                     Dim fInfo As New System.IO.FileInfo(fName)  'on crée un objet FileInfo
 
                     Form21.ComboBox1.Items.Add(fInfo.Name)

@@ -69,8 +69,7 @@ Public Class drive6
         ' Binary megabytes: 5,242,880 bytes / 1024 / 1024 = 5.00 MB.
         Dim convert1 As Decimal = (CDec(e.BytesSent) / 1024L) / 1024L
         Dim convert2 As Decimal = (CDec(e.TotalBytesToSend) / 1024L) / 1024L
-        Dim Value_Show As String = String.Format("{0} MB / {1} MB", convert1.ToString("0.00"), convert2.ToString("0.00"))
-        Label9.Text = Value_Show & ""
+        Label9.Text = String.Format("{0} MB / {1} MB", convert1.ToString("0.00"), convert2.ToString("0.00"))
         GunaProgressBar1.Value = e.ProgressPercentage
 
         poucent = e.ProgressPercentage

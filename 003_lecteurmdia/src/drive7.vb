@@ -33,16 +33,16 @@ Public Class drive7
         Try
             ' Get the object used to communicate with the server.
             Dim request As FtpWebRequest = WebRequest.Create(ipserver & "/Utilisateur/" & Drive.tcon & "/dirve/" & TextBox1.Text)
-            Dim requestStream As Stream = Nothing
+            Dim responseStream As Stream = Nothing
 
             request.Credentials = New NetworkCredential("brirono", variable.passftp)
             request.Method = "MKD"
 
             Dim response As FtpWebResponse = CType(request.GetResponse(), FtpWebResponse)
 
-            requestStream = response.GetResponseStream()
+            responseStream = response.GetResponseStream()
 
-            requestStream.Close()
+            responseStream.Close()
             response.Close()
 
 

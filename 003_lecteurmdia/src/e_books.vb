@@ -27,10 +27,10 @@ Public Class e_books
     ''' quitting writes 0 to lançer, hides the tray icon and shows fermature.
     ''' </summary>
     Private Sub e_books_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
-        Dim servertwitcher() As String
-        servertwitcher = IO.File.ReadAllLines(settings1)
+        Dim lignesparametres() As String
+        lignesparametres = IO.File.ReadAllLines(settings1)
         ' Fewer than five lines in settings1 makes this index throw.
-        If servertwitcher(4) = 1 Then
+        If lignesparametres(4) = 1 Then
             Dim fermatureallume As IO.StreamWriter
             Dim Réponse As MsgBoxResult
             Réponse = MsgBox("voulez vous vraiment quitter ?", MsgBoxStyle.YesNo)

@@ -41,8 +41,8 @@ Public Class exportplaylist
     End Sub
 
     Private Sub ComboBox1_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedValueChanged
-        Dim txtNotif() As String = File.ReadAllLines(comtpeco2)
-        If txtNotif(0) = 1 Then
+        Dim txtconnecte() As String = File.ReadAllLines(comtpeco2)
+        If txtconnecte(0) = 1 Then
             Try
                 Dim client As New WebClient
                 Dim verifi2 As String = client.DownloadString("http://status-server.example/app/server%20temps.txt")
@@ -200,7 +200,7 @@ Public Class exportplaylist
         Me.Text = "Envoie sur votre drive"
         ' The remote name reuses the local archive name under the account taken from the first
         ' line of compteco.
-        Dim enregdrive As String = ipserver & "utilisateur/" & txtcom(0).ToString & "/Dirve/" & My.Computer.Name & " - exportation playlist - " & tc & ".zip"
+        Dim enregdrive As String = ipserver & "utilisateur/" & txtcom(0) & "/Dirve/" & My.Computer.Name & " - exportation playlist - " & tc & ".zip"
         Dim fichier As String = FolderBrowserDialog1.SelectedPath + "\ " + My.Computer.Name + " - exportation playlist - " + tc + ".zip"
         ' UploadFile returns only after the transfer, so the local archive is deleted only after
         ' it has been sent, or after the upload failed.

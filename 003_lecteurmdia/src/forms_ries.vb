@@ -164,9 +164,7 @@ Public Class formséries
         ' The counter is read from url but uploaded to urllike by the like handlers. Both must
         ' reach the same like.txt for the count to reflect changes.
         Try
-            Dim monstring As String = Await wc.DownloadStringTaskAsync(url & "/like.txt")
-
-            Label10.Text = monstring
+            Label10.Text = Await wc.DownloadStringTaskAsync(url & "/like.txt")
         Catch ex As Exception
         End Try
         wc.Dispose()

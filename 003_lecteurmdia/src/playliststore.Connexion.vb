@@ -402,9 +402,8 @@ Partial Public Class playliststore
             Dim infos() As String
             infos = File.ReadAllLines(compteco)
             Dim client As New WebClient()
-            Dim content As String = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/cheminplaylist.txt")
             ' Kept in delplaylistnom for later steps of the chain.
-            delplaylistnom = content
+            delplaylistnom = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/cheminplaylist.txt")
             delplaylist3()
         Catch ex As Exception
             Timer12.Start()
@@ -420,8 +419,7 @@ Partial Public Class playliststore
             Dim infos() As String
             infos = File.ReadAllLines(compteco)
             Dim client As New WebClient()
-            Dim content As String = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/cheminplaylist.txt")
-            delplaylistnom = content
+            delplaylistnom = client.DownloadString(ipsite & "/utilisateur/" & infos(0) & "/playlist/" & ListBox8.SelectedItem & "/cheminplaylist.txt")
             delplaylist3()
         Catch ex As Exception
             Timer12.Start()
@@ -441,13 +439,13 @@ Partial Public Class playliststore
             Timer14.Start()
         Else
             Try
-                Dim uploadRequest As FtpWebRequest
-                Dim uploadResponse As FtpWebResponse
-                uploadRequest = FtpWebRequest.Create(content)
-                uploadRequest.Method = WebRequestMethods.Ftp.DeleteFile
-                uploadRequest.Credentials = New NetworkCredential("brirono", passftp)
-                uploadResponse = uploadRequest.GetResponse()
-                uploadResponse.Close()
+                Dim deleteRequest As FtpWebRequest
+                Dim deleteResponse As FtpWebResponse
+                deleteRequest = FtpWebRequest.Create(content)
+                deleteRequest.Method = WebRequestMethods.Ftp.DeleteFile
+                deleteRequest.Credentials = New NetworkCredential("brirono", passftp)
+                deleteResponse = deleteRequest.GetResponse()
+                deleteResponse.Close()
                 delplaylist5()
             Catch ex As Exception
                 ' Every failed attempt shows the exception text and then schedules another one.
@@ -476,13 +474,13 @@ Partial Public Class playliststore
             Timer14.Start()
         Else
             Try
-                Dim uploadRequest As FtpWebRequest
-                Dim uploadResponse As FtpWebResponse
-                uploadRequest = FtpWebRequest.Create(content)
-                uploadRequest.Method = WebRequestMethods.Ftp.DeleteFile
-                uploadRequest.Credentials = New NetworkCredential("brirono", passftp)
-                uploadResponse = uploadRequest.GetResponse()
-                uploadResponse.Close()
+                Dim deleteRequest As FtpWebRequest
+                Dim deleteResponse As FtpWebResponse
+                deleteRequest = FtpWebRequest.Create(content)
+                deleteRequest.Method = WebRequestMethods.Ftp.DeleteFile
+                deleteRequest.Credentials = New NetworkCredential("brirono", passftp)
+                deleteResponse = deleteRequest.GetResponse()
+                deleteResponse.Close()
                 delplaylist5()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -509,13 +507,13 @@ Partial Public Class playliststore
             Timer15.Start()
         Else
             Try
-                Dim uploadRequest As FtpWebRequest
-                Dim uploadResponse As FtpWebResponse
-                uploadRequest = FtpWebRequest.Create(content)
-                uploadRequest.Method = WebRequestMethods.Ftp.DeleteFile
-                uploadRequest.Credentials = New NetworkCredential("brirono", passftp)
-                uploadResponse = uploadRequest.GetResponse()
-                uploadResponse.Close()
+                Dim deleteRequest As FtpWebRequest
+                Dim deleteResponse As FtpWebResponse
+                deleteRequest = FtpWebRequest.Create(content)
+                deleteRequest.Method = WebRequestMethods.Ftp.DeleteFile
+                deleteRequest.Credentials = New NetworkCredential("brirono", passftp)
+                deleteResponse = deleteRequest.GetResponse()
+                deleteResponse.Close()
                 delplaylist6()
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -541,13 +539,13 @@ Partial Public Class playliststore
             Timer15.Start()
         Else
             Try
-                Dim uploadRequest As FtpWebRequest
-                Dim uploadResponse As FtpWebResponse
-                uploadRequest = FtpWebRequest.Create(content)
-                uploadRequest.Method = WebRequestMethods.Ftp.DeleteFile
-                uploadRequest.Credentials = New NetworkCredential("brirono", passftp)
-                uploadResponse = uploadRequest.GetResponse()
-                uploadResponse.Close()
+                Dim deleteRequest As FtpWebRequest
+                Dim deleteResponse As FtpWebResponse
+                deleteRequest = FtpWebRequest.Create(content)
+                deleteRequest.Method = WebRequestMethods.Ftp.DeleteFile
+                deleteRequest.Credentials = New NetworkCredential("brirono", passftp)
+                deleteResponse = deleteRequest.GetResponse()
+                deleteResponse.Close()
                 delplaylist6()
             Catch ex As Exception
                 MsgBox(ex.ToString)

@@ -16,8 +16,8 @@ Public Class signalezplaylist
     Dim maillecteur As String = ""
 
     Private Sub signalezplaylist_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim path1() As String = IO.File.ReadAllLines(variable.théme)
-        If path1(0) = 2 Then
+        Dim lignestheme() As String = IO.File.ReadAllLines(variable.théme)
+        If lignestheme(0) = 2 Then
             Me.BackColor = Color.FromArgb(64, 64, 64)
             Label1.BackColor = Color.FromArgb(64, 64, 64)
             TextBox1.BackColor = Color.FromArgb(64, 64, 64)
@@ -148,8 +148,8 @@ Public Class signalezplaylist
     End Sub
 
     Sub mal1()
-        Dim path2() As String = IO.File.ReadAllLines(variable.comtpeco2)
-        If path2(0) = 0 Then
+        Dim lignesconnecte() As String = IO.File.ReadAllLines(variable.comtpeco2)
+        If lignesconnecte(0) = 0 Then
             mail()
         Else
             mail2()
@@ -159,10 +159,10 @@ Public Class signalezplaylist
 
     Sub mail2()
         Try
-            Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
+            Dim lignescompte() As String = IO.File.ReadAllLines(variable.compteco)
             Dim passmail As String = lirepassmail()
             Dim to5 = "contact@player.example"
-            Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + path1(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
+            Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + lignescompte(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
                 j.From = New MailAddress("noreply@player.example")
                 j.To.Add(to5)
@@ -182,10 +182,10 @@ Public Class signalezplaylist
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Timer2.Stop()
         Try
-            Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
+            Dim lignescompte() As String = IO.File.ReadAllLines(variable.compteco)
             Dim passmail As String = lirepassmail()
             Dim to5 = "contact@player.example"
-            Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + path1(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
+            Dim msg = "La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + "signaler par: " + lignescompte(0) + vbNewLine + vbNewLine + "explication du signalement: " + vbNewLine + vbNewLine + TextBox1.Text
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
                 j.From = New MailAddress("noreply@player.example")
                 j.To.Add(to5)
@@ -204,8 +204,8 @@ Public Class signalezplaylist
 
     Sub mail3()
         Try
-            Dim path1() As String = IO.File.ReadAllLines(variable.compteco)
-            My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & path1(0) & "/mail.txt", variable.cozip + "mail.txt")
+            Dim lignescompte() As String = IO.File.ReadAllLines(variable.compteco)
+            My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & lignescompte(0) & "/mail.txt", variable.cozip + "mail.txt")
             mail4()
         Catch ex As Exception
             Timer3.Start()
@@ -215,8 +215,8 @@ Public Class signalezplaylist
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         Timer3.Stop()
         Try
-            Dim path2() As String = IO.File.ReadAllLines(variable.compteco)
-            My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & path2(0) & "/mail.txt", variable.cozip + "mail.txt")
+            Dim lignescompte() As String = IO.File.ReadAllLines(variable.compteco)
+            My.Computer.Network.DownloadFile(variable.ipsite & "utilisateur/" & lignescompte(0) & "/mail.txt", variable.cozip + "mail.txt")
             mail4()
         Catch ex As Exception
             MsgBox("impossible de récupérer l'adresse mail : " & ex.Message, MsgBoxStyle.Exclamation)
@@ -226,8 +226,8 @@ Public Class signalezplaylist
 
     Sub mail4()
 
-        Dim path1() As String = IO.File.ReadAllLines(variable.cozip + "/mail.txt")
-        Dim str As String = path1(0)
+        Dim lignesmail() As String = IO.File.ReadAllLines(variable.cozip + "/mail.txt")
+        Dim str As String = lignesmail(0)
         Dim byt As Byte() = Convert.FromBase64String(str)
         Dim keyBytes() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
         Dim des As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -236,11 +236,11 @@ Public Class signalezplaylist
         Dim decryptor As System.Security.Cryptography.ICryptoTransform = des.CreateDecryptor
         Dim decrypted As Byte() = decryptor.TransformFinalBlock(byt, 0, byt.Length)
         Dim sa As String = System.Text.Encoding.UTF8.GetString(decrypted)
-        maillecteur = sa.ToString
+        maillecteur = sa
         Try
 
             Dim passmail As String = lirepassmail()
-            Dim to5 = sa.ToString
+            Dim to5 = sa
             Dim msg = "votre signalement sur La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + vbNewLine + "a bien êtê transmis au staff" + vbNewLine + vbNewLine + vbNewLine + "merci de ne pas repondre ceci est un message automatique 👍👍👍"
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
                 j.From = New MailAddress("noreply@player.example")
@@ -277,8 +277,8 @@ Public Class signalezplaylist
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         Timer4.Stop()
 
-        Dim path1() As String = IO.File.ReadAllLines(variable.cozip + "/mail.txt")
-        Dim str As String = path1(0)
+        Dim lignesmail() As String = IO.File.ReadAllLines(variable.cozip + "/mail.txt")
+        Dim str As String = lignesmail(0)
         Dim byt As Byte() = Convert.FromBase64String(str)
         Dim keyBytes() As Byte = System.Text.Encoding.UTF8.GetBytes("CHANGEME")
         Dim des As New System.Security.Cryptography.DESCryptoServiceProvider
@@ -287,10 +287,10 @@ Public Class signalezplaylist
         Dim decryptor As System.Security.Cryptography.ICryptoTransform = des.CreateDecryptor
         Dim decrypted As Byte() = decryptor.TransformFinalBlock(byt, 0, byt.Length)
         Dim sa As String = System.Text.Encoding.UTF8.GetString(decrypted)
-        maillecteur = sa.ToString
+        maillecteur = sa
         Try
             Dim passmail As String = lirepassmail()
-            Dim to5 = sa.ToString
+            Dim to5 = sa
             Dim msg = "votre signalement sur La playlist: " + nom + vbNewLine + "catégorie: " + catégorie + vbNewLine + vbNewLine + "a bien êtê transmis au staff" + vbNewLine + vbNewLine + vbNewLine + "merci de ne pas repondre ceci est un message automatique 👍👍👍"
             Using j As New MailMessage, Smtp_Server As New SmtpClient("mail48.lwspanel.com")
                 j.From = New MailAddress("noreply@player.example")

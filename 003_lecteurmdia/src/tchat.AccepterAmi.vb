@@ -300,7 +300,7 @@ Partial Public Class tchat
         Try
             My.Computer.Network.DownloadFile(ipsite & "/utilisateur/" & utilisateurnom & "/amis/mes amis/" & ListBox1.SelectedItem & "/code.txt", cozip & "code.txt")
             Dim lines() As String = IO.File.ReadAllLines(cozip & "code.txt")
-            coderecup = lines(0).ToString
+            coderecup = lines(0)
             File.Delete(cozip & "code.txt")
             recupcode2()
         Catch ex As Exception
@@ -313,7 +313,7 @@ Partial Public Class tchat
         Try
             My.Computer.Network.DownloadFile(ipsite & "/utilisateur/" & utilisateurnom & "/amis/mes amis/" & ListBox1.SelectedItem & "/code.txt", cozip & "code.txt")
             Dim lines() As String = IO.File.ReadAllLines(cozip & "code.txt")
-            coderecup = lines(0).ToString
+            coderecup = lines(0)
             File.Delete(cozip & "code.txt")
             recupcode2()
         Catch ex As Exception
@@ -333,8 +333,7 @@ Partial Public Class tchat
             Try
                 Label5.Text = coderecup
                 Using client As New System.Net.WebClient
-                    Dim reponse As String = client.DownloadString(ipsite & "message/" & coderecup & "/message.txt")
-                    TextBox1.Text = reponse.ToString
+                    TextBox1.Text = client.DownloadString(ipsite & "message/" & coderecup & "/message.txt")
                 End Using
                 Timer26.Start()
             Catch ex As Exception

@@ -107,8 +107,7 @@ Partial Public Class tchat
         Dim request As FtpWebRequest = WebRequest.Create(chemin)
         request.Credentials = New NetworkCredential("ftpuser", passftp)
         request.Method = methode
-        Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
-        response.Close()
+        request.GetResponse().Close()
     End Sub
 
     Private Sub Timer13_Tick(sender As Object, e As EventArgs) Handles Timer13.Tick

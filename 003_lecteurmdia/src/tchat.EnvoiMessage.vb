@@ -186,7 +186,7 @@ Partial Public Class tchat
             Try
                 My.Computer.Network.DownloadFile(ipsite & "utilisateur/" & utilisateurnom & "/amis/mes amis/" & ListBox2.SelectedItem & "/code.txt", cozip + "/code.txt")
                 Dim ligne As String() = File.ReadAllLines(cozip + "code.txt")
-                delcoderecup = ligne(0).ToString
+                delcoderecup = ligne(0)
                 File.Delete(cozip & "code.txt")
                 delamis()
             Catch ex As Exception
@@ -200,7 +200,7 @@ Partial Public Class tchat
         Try
             My.Computer.Network.DownloadFile(ipsite & "utilisateur/" & utilisateurnom & "/amis/mes amis/" & ListBox2.SelectedItem & "/code.txt", cozip + "/code.txt")
             Dim ligne As String() = File.ReadAllLines(cozip + "code.txt")
-            delcoderecup = ligne(0).ToString
+            delcoderecup = ligne(0)
             File.Delete(cozip & "code.txt")
             delamis()
         Catch ex As Exception
@@ -219,11 +219,11 @@ Partial Public Class tchat
 
     Sub delamis2()
         Try
-            Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/message.txt"), FtpWebRequest)
-            browseRequest.Method = "DELE"
-            browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
-            Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
-            browseResponse.Close()
+            Dim deleteRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/message.txt"), FtpWebRequest)
+            deleteRequest.Method = "DELE"
+            deleteRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
+            Dim deleteResponse As FtpWebResponse = CType(deleteRequest.GetResponse(), FtpWebResponse)
+            deleteResponse.Close()
             delamis3()
         Catch ex As Exception
             Timer32.Start()
@@ -233,11 +233,11 @@ Partial Public Class tchat
     Private Sub Timer32_Tick(sender As Object, e As EventArgs) Handles Timer32.Tick
         Timer32.Stop()
         Try
-            Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/message.txt"), FtpWebRequest)
-            browseRequest.Method = "DELE"
-            browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
-            Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
-            browseResponse.Close()
+            Dim deleteRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/message.txt"), FtpWebRequest)
+            deleteRequest.Method = "DELE"
+            deleteRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
+            Dim deleteResponse As FtpWebResponse = CType(deleteRequest.GetResponse(), FtpWebResponse)
+            deleteResponse.Close()
             delamis3()
         Catch ex As Exception
             Timer32.Start()
@@ -246,11 +246,11 @@ Partial Public Class tchat
 
     Sub delamis3()
         Try
-            Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & ListBox2.SelectedItem & "/" & ListBox2.SelectedItem & ".txt"), FtpWebRequest)
-            browseRequest.Method = "DELE"
-            browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
-            Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
-            browseResponse.Close()
+            Dim deleteRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & ListBox2.SelectedItem & "/" & ListBox2.SelectedItem & ".txt"), FtpWebRequest)
+            deleteRequest.Method = "DELE"
+            deleteRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
+            Dim deleteResponse As FtpWebResponse = CType(deleteRequest.GetResponse(), FtpWebResponse)
+            deleteResponse.Close()
             delamis4()
         Catch ex As Exception
             Timer33.Start()
@@ -261,11 +261,11 @@ Partial Public Class tchat
     Private Sub Timer33_Tick(sender As Object, e As EventArgs) Handles Timer33.Tick
         Timer33.Stop()
         Try
-            Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & ListBox2.SelectedItem & "/" & ListBox2.SelectedItem & ".txt"), FtpWebRequest)
-            browseRequest.Method = "DELE"
-            browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
-            Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
-            browseResponse.Close()
+            Dim deleteRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & ListBox2.SelectedItem & "/" & ListBox2.SelectedItem & ".txt"), FtpWebRequest)
+            deleteRequest.Method = "DELE"
+            deleteRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
+            Dim deleteResponse As FtpWebResponse = CType(deleteRequest.GetResponse(), FtpWebResponse)
+            deleteResponse.Close()
             delamis4()
         Catch ex As Exception
             Timer33.Start()
@@ -275,11 +275,11 @@ Partial Public Class tchat
 
     Sub delamis4()
         Try
-            Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & utilisateurnom & "/" & utilisateurnom & ".txt"), FtpWebRequest)
-            browseRequest.Method = "DELE"
-            browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
-            Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
-            browseResponse.Close()
+            Dim deleteRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & utilisateurnom & "/" & utilisateurnom & ".txt"), FtpWebRequest)
+            deleteRequest.Method = "DELE"
+            deleteRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
+            Dim deleteResponse As FtpWebResponse = CType(deleteRequest.GetResponse(), FtpWebResponse)
+            deleteResponse.Close()
             delamis5()
         Catch ex As Exception
             Timer34.Start()
@@ -289,11 +289,11 @@ Partial Public Class tchat
     Private Sub Timer34_Tick(sender As Object, e As EventArgs) Handles Timer34.Tick
         Timer34.Stop()
         Try
-            Dim browseRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & utilisateurnom & "/" & utilisateurnom & ".txt"), FtpWebRequest)
-            browseRequest.Method = "DELE"
-            browseRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
-            Dim browseResponse As FtpWebResponse = CType(browseRequest.GetResponse(), FtpWebResponse)
-            browseResponse.Close()
+            Dim deleteRequest As FtpWebRequest = CType(WebRequest.Create(ipserver & "message/" & delcoderecup & "/" & utilisateurnom & "/" & utilisateurnom & ".txt"), FtpWebRequest)
+            deleteRequest.Method = "DELE"
+            deleteRequest.Credentials = New NetworkCredential("utilisateurftp", passftp)
+            Dim deleteResponse As FtpWebResponse = CType(deleteRequest.GetResponse(), FtpWebResponse)
+            deleteResponse.Close()
             delamis5()
         Catch ex As Exception
             Timer34.Start()

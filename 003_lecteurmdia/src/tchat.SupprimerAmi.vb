@@ -258,14 +258,12 @@ Partial Public Class tchat
 
     Sub delamis12()
         Try
-            Dim message As String
-            message = "nouvelle conversaton a supprimer: " & delcoderecup
             Using email As New MailMessage(), SmtpMail As New SmtpClient("mail48.lwspanel.com")
                 With email
                     .From = New MailAddress("noreply@player.example")
                     .To.Add("contact@player.example")
                     .Subject = "conversaton a supprimer"
-                    .Body = message
+                    .Body = "nouvelle conversaton a supprimer: " & delcoderecup
                 End With
                 With SmtpMail
                     .Port = "587"
@@ -289,14 +287,12 @@ Partial Public Class tchat
     Private Sub Timer42_Tick(sender As System.Object, e As System.EventArgs) Handles Timer42.Tick
         Timer42.Stop()
         Try
-            Dim message As String
-            message = "nouvelle conversaton a supprimer: " & delcoderecup
             Using email As New MailMessage(), SmtpMail As New SmtpClient("mail48.lwspanel.com")
                 With email
                     .From = New MailAddress("noreply@player.example")
                     .To.Add("contact@player.example")
                     .Subject = "conversaton a supprimer"
-                    .Body = message
+                    .Body = "nouvelle conversaton a supprimer: " & delcoderecup
                 End With
                 With SmtpMail
                     .Port = "587"
