@@ -352,7 +352,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub VolumeMuteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VolumeMuteToolStripMenuItem.Click, Label1.Click
-        ' The level is saved before muting because aze6 forces the volume to 0 on every tick while
+        ' The level is saved before muting because affichervolume forces the volume to 0 on every tick while
         ' mute is on in fullscreen. volumemute is then the only record of the level to restore.
         If Not AxWindowsMediaPlayer1.settings.mute Then volumemute = AxWindowsMediaPlayer1.settings.volume
         AxWindowsMediaPlayer1.settings.mute = True
@@ -400,7 +400,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Clearing mute comes first; otherwise aze6 could zero the restored volume again on its next
+    ''' Clearing mute comes first; otherwise affichervolume could zero the restored volume again on its next
     ''' tick. If nothing has been muted since the form was created, volumemute is still 0, so this
     ''' restores 0%.
     ''' </summary>
@@ -429,7 +429,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         If AxWindowsMediaPlayer1.fullScreen = True Then
-            aze7()
+            compteurvolume()
         Else
             ' Resetting the shared counter here means the next fullscreen session starts counting
             ' from 0.
@@ -442,7 +442,7 @@ Partial Public Class Form1
     ''' example, a 50 ms interval gives one refresh about every 5 seconds. Stop/Start restarts the
     ''' interval from the moment of the reset.
     ''' </summary>
-    Sub aze7() 'son tout le temps
+    Sub compteurvolume() 'son tout le temps
         ProgressBar1.Increment(1)
         If ProgressBar1.Value = 100 Then
             Label1.Text = "volume: " & AxWindowsMediaPlayer1.settings.volume & "%"
@@ -455,7 +455,7 @@ Partial Public Class Form1
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         If AxWindowsMediaPlayer1.fullScreen = True Then
 
-            aze5()
+            etatlecture()
 
         Else
             ' Timer2 never increments ProgressBar1 but still resets it. Whichever timer notices
@@ -468,7 +468,7 @@ Partial Public Class Form1
     ''' Paused and stopped produce the same indicators. Other play states, such as buffering or
     ''' transitioning, leave the indicators and menu items as they were.
     ''' </summary>
-    Sub aze5() 'pause tout le temps
+    Sub etatlecture() 'pause tout le temps
         If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
             PictureBox7.Show()
             PlayToolStripMenuItem1.Enabled = True
@@ -491,7 +491,7 @@ Partial Public Class Form1
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         If AxWindowsMediaPlayer1.fullScreen = True Then
 
-            aze6()
+            affichervolume()
 
         Else
             Timer3.Stop()
@@ -502,7 +502,7 @@ Partial Public Class Form1
     ''' While muted, the volume setting is pinned at 0 on every tick, so the label reads 0% and
     ''' PictureBox8 stays visible as the unmute control.
     ''' </summary>
-    Sub aze6()
+    Sub affichervolume()
         If AxWindowsMediaPlayer1.settings.mute = True Then
             AxWindowsMediaPlayer1.settings.volume = 0
             PictureBox8.Show()

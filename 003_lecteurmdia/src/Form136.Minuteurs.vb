@@ -221,10 +221,10 @@ Partial Public Class Form136
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        ' While in full screen, each tick calls aze7. Leaving full screen stops this timer and
+        ' While in full screen, each tick calls compteurvolume. Leaving full screen stops this timer and
         ' empties the progress bar.
         If AxWindowsMediaPlayer1.fullScreen = True Then
-            aze7()
+            compteurvolume()
         Else
             Timer1.Stop()
             ' ProgressBar1 is shared with Timer2 and Timer3, so whichever of them stops resets it
@@ -234,9 +234,9 @@ Partial Public Class Form136
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer2.Tick
-        ' Same pattern as Timer1, calling aze5.
+        ' Same pattern as Timer1, calling etatlecture.
         If AxWindowsMediaPlayer1.fullScreen = True Then
-            aze5()
+            etatlecture()
         Else
             Timer2.Stop()
             ProgressBar1.Value = 0
@@ -244,9 +244,9 @@ Partial Public Class Form136
     End Sub
 
     Private Sub Timer3_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer3.Tick
-        ' Same pattern as Timer1, calling aze6.
+        ' Same pattern as Timer1, calling affichervolume.
         If AxWindowsMediaPlayer1.fullScreen = True Then
-            aze6()
+            affichervolume()
         Else
             Timer3.Stop()
             ProgressBar1.Value = 0

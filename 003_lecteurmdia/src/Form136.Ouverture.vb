@@ -208,7 +208,7 @@ Partial Public Class Form136
         If AxWindowsMediaPlayer1.settings.volume = 1 Then MsgBox("tt")
 
     End Sub
-    Public Sub aze6()
+    Public Sub affichervolume()
 
         ' While muted, the volume is forced to 0 and PictureBox8 is shown, so the label reads 0%.
         If AxWindowsMediaPlayer1.settings.mute Then
@@ -221,7 +221,7 @@ Partial Public Class Form136
         End If
 
     End Sub
-    Public Sub aze5()
+    Public Sub etatlecture()
         ' Paused and stopped both show PictureBox7 and hide PictureBox4. Buffering and other
         ' states leave the icons as they are.
         If AxWindowsMediaPlayer1.playState = WMPPlayState.wmppsPaused Then
@@ -235,7 +235,7 @@ Partial Public Class Form136
             PictureBox4.Hide()
         End If
     End Sub
-    Public Sub aze7()
+    Public Sub compteurvolume()
         ProgressBar1.Increment(1)
 
         ' The bar moves one step per call, so the label refreshes every 100th call. The reset to 0
