@@ -249,9 +249,17 @@ Partial Public Class Form8
             Dim chemin As Object = variable.radio & ComboBox1.SelectedItem & "\flux.txt"
             ' Only the first line of the station's file is used as the stream address. A missing
             ' file throws before anything is logged, and an empty file throws when the first line
-            ' is read.
-            Dim contenu As String() = IO.File.ReadAllLines(chemin)
-            AxWindowsMediaPlayer1.URL = contenu(0)
+            ' is read; the history file is then written back unchanged and closed.
+            Try
+                Dim contenu As String() = IO.File.ReadAllLines(chemin)
+                AxWindowsMediaPlayer1.URL = contenu(0)
+            Catch
+                For Each element In Form1.ListBox1.Items
+                    sr.WriteLine(element)
+                Next
+                sr.Close()
+                Throw
+            End Try
             ' The selected item is concatenated as an object, so its text form becomes the name in
             ' the history entry.
             Form1.ListBox1.Items.Add(ComboBox1.SelectedItem & " : " & Today & " : " & TimeOfDay)

@@ -221,9 +221,18 @@ Partial Public Class Form8
             Dim lignes() As String
             ' A station not listed above is a folder name under radio, joined with no separator
             ' added, so radio has to end in a backslash. Only the first line of flux.txt is used
-            ' as the URL, and an empty file makes lignes(0) throw.
-            lignes = File.ReadAllLines(radio & ComboBox1.SelectedItem & "\flux.txt")
-            AxWindowsMediaPlayer1.URL = lignes(0)
+            ' as the URL, and an empty file makes lignes(0) throw; the history file is then written
+            ' back unchanged and closed.
+            Try
+                lignes = File.ReadAllLines(radio & ComboBox1.SelectedItem & "\flux.txt")
+                AxWindowsMediaPlayer1.URL = lignes(0)
+            Catch
+                For Each item In Form1.ListBox1.Items
+                    sw.WriteLine(item)
+                Next
+                sw.Close()
+                Throw
+            End Try
             Form1.ListBox1.Items.Add(ComboBox1.SelectedItem & " : " & Today() & _
                                 " : " & TimeOfDay)
             For Each item In Form1.ListBox1.Items
