@@ -30,7 +30,7 @@ Public Class Drive4
 
         Catch ex As Exception
             ' Only a synchronous failure while starting the upload lands here. Timer1 (1 ms) then
-            ' retries the same upload.
+            ' retries the same upload once.
             Timer1.Start()
         End Try
 
@@ -112,8 +112,8 @@ Public Class Drive4
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
-        ' Stop first so the timer does not fire again during this attempt; it restarts only if the
-        ' attempt throws.
+        ' Stop first so the timer does not fire again during this attempt. This is the one retry:
+        ' if it throws too, the upload is reported as failed, as the completed handler does.
         Timer1.Stop
         Try
 
@@ -125,7 +125,9 @@ Public Class Drive4
                 téléchargerfr.UploadFileTaskAsync(variable.ipserver & "/" & "Utilisateur" & "/" & Drive.tcon & "/" & "Dirve" & Drive.TextBox1.Text & "/" & Drive.OpenFileDialog1.SafeFileName, Drive.OpenFileDialog1.FileName)
             End If
         Catch ex As Exception
-            Timer1.Start()
+            fermer = 0
+            MsgBox("l'importation de " & Drive.OpenFileDialog1.SafeFileName & " a échoué", MsgBoxStyle.Critical)
+            Me.Close()
         End Try
     End Sub
 End Class

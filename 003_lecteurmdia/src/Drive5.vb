@@ -257,7 +257,7 @@ Public Class Drive5
             End Select
 
         Catch ex As Exception
-            Timer3.Start()
+            échec()
         End Try
 
     End Sub

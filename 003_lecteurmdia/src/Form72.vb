@@ -127,7 +127,7 @@ Public Class Form72
             Process.Start(misajours & "lecteur média update.exe")
             End
         Catch ex As Exception
-            Timer1.Start()
+            MsgBox("le lancement de la mise à jour a échoué: " & ex.Message, vbExclamation)
         End Try
     End Sub
 End Class
