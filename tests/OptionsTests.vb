@@ -329,6 +329,10 @@ Public Class OptionsTests
         Choose(Ctl(export, "FolderBrowserDialog1"))
         Answer()
         AfterModal(export)
+        ' An earlier import that stopped midway left its temp folder.
+        Dim temp = Path.Combine(Application.StartupPath, "lecteur média", "profils", "temp")
+        Directory.CreateDirectory(temp)
+        IO.File.WriteAllText(Path.Combine(temp, "nom.txt"), "Chloe")
         Click(f, "Button14")
         Choose(Ctl(export, "OpenFileDialog1"), Path.Combine(home, "exportation du profil de Chloe.zip"))
         Answer()

@@ -73,6 +73,8 @@ Public Class Form202
         End If
     End Sub
     Private Sub BackgroundWorker2_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
+        ' A temp folder left by an import that stopped midway would make the extraction fail.
+        SupprimerDossierTemp()
         Directory.CreateDirectory(dosprofils + "\temp\")
         ' The whole archive is unpacked to temp only so that nom.txt can be read.
         ' BackgroundWorker3 extracts it again into the real folder.
