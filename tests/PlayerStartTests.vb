@@ -4,7 +4,7 @@ Public Class PlayerStartTests
     <Fact>
     Public Sub First_start_makes_the_profile_then_the_main_window_opens()
         Using m As New Machine()
-            m.Run("lecteur média.exe", "PlayerStartTests.FirstProfile")
+            Assert.Contains("msgbox: merci d'entrer un nom", m.Run("lecteur média.exe", "PlayerStartTests.FirstProfile"))
             Dim profile = Path.Combine(m.PlayerData, "profils", "Alice")
             Assert.True(File.Exists(Path.Combine(profile, "photo.png")))
             Assert.Equal("1", File.ReadAllLines(Path.Combine(profile, "default.txt"))(0))
@@ -57,6 +57,9 @@ Public Class PlayerStartTests
 
     Public Shared Sub FirstProfile()
         Dim f As Object = WaitForm("Form196")
+        OnUi(f, Sub() Ctl(f, "TextBox1").Text = "")
+        Click(f, "Button1")
+        Answer()
         OnUi(f, Sub() Ctl(f, "TextBox1").Text = "Alice")
         Click(f, "Button1")
         Threading.Thread.Sleep(10000)

@@ -106,18 +106,23 @@ Public Class Form196
 
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        ' Stopped first so ticks do not stack during a download; the Catch restarts it, retrying
-        ' without limit.
+        ' Stopped first so ticks do not stack during a download. This is the one retry: if it fails
+        ' too, the default photo stays and the user can pick one.
         Timer1.Stop()
         Try
             My.Computer.Network.DownloadFile((ipsite & "utilisateur/" & TextBox1.Text & "/photo.png"), cozip & "photo.png")
             GunaCirclePictureBox1.Image = image.FromFile(cozip & "photo.png")
         Catch ex As Exception
-            Timer1.Start()
         End Try
 
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ' An empty name would make the profiles folder itself the profile, and no profile could
+        ' be picked at the next start.
+        If TextBox1.Text.Trim() = "" Then
+            MsgBox("merci d'entrer un nom", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Dim dossier As String = dosprofils & "/" & TextBox1.Text & "/"
         Dim existait As Boolean = Directory.Exists(dossier)
         Try
