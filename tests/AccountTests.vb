@@ -142,10 +142,13 @@ Public Class AccountTests
             Using m = LoggedIn()
                 Dim log = m.Run("lecteur média.exe", "AccountTests.Pcs")
                 Assert.Contains("pcs: autre-pc-account|" & Environment.MachineName & " (cet ordinateur)", log)
+                Assert.Contains("msgbox: merci de selectioner un pc", log)
                 Assert.Contains("msgbox: nom du pc: autre-pc-account", log)
                 Assert.Contains("msgbox: imposible de deconnecter le pc actuel", log)
                 Assert.Contains("msgbox: le compte se le pc: autre-pc-account sera supprimer", log)
                 Assert.Equal("0", File.ReadAllText(other & "/co.txt").Trim())
+                ' This computer stays logged in.
+                Assert.Equal("testeur", File.ReadAllText(Path.Combine(m.PlayerData, "compte", "compte.txt")).Trim())
             End Using
         Finally
             Directory.Delete(other, True)
@@ -159,6 +162,9 @@ Public Class AccountTests
         Dim list = CType(Ctl(p, "ListBox1"), ListBox)
         WaitFor(Function() OnUi(Of Integer)(p, Function() list.Items.Count) >= 2, "no pcs")
         Log("pcs: " & OnUi(Of String)(p, Function() String.Join("|", list.Items.Cast(Of Object))))
+        ' Nothing is selected yet.
+        Click(p, "DéconecterLePcToolStripMenuItem")
+        Answer()
         OnUi(p, Sub() list.SelectedItem = "autre-pc-account")
         Click(p, "InformationDuPcToolStripMenuItem")
         Answer()
@@ -167,6 +173,24 @@ Public Class AccountTests
         Answer()
         OnUi(p, Sub() list.SelectedItem = "autre-pc-account")
         Click(p, "DéconecterLePcToolStripMenuItem")
+        Answer()
+        ' Main window's Timer9 checks every 10 s whether this computer was logged out.
+        Threading.Thread.Sleep(25000)
+    End Sub
+
+    ' With the server out of reach, the list is tried once more (Timer1), then the failure is shown.
+    <Fact>
+    Public Sub A_pc_list_the_server_cannot_give_is_reported_after_one_retry()
+        Using m = LoggedIn()
+            Assert.Contains("msgbox: le chargement des pc a échoué", m.Run("lecteur média.exe", "AccountTests.PcsUnreachable"))
+        End Using
+    End Sub
+
+    Public Shared Sub PcsUnreachable()
+        Dim f = AccountTab(Player.MainWindow())
+        f.GetType().Assembly.GetType("lecteur_média.variable").GetField("ipserver").SetValue(Nothing, "ftp://localhost:2")
+        Click(f, "Button9")
+        WaitForm("pcinfo")
         Answer()
     End Sub
 
@@ -206,6 +230,13 @@ Public Class AccountTests
         Dim r = WaitForm("Form185")
         Dim codes = CType(Ctl(r, "ComboBox1"), ComboBox)
         Log("codes: " & OnUi(Of String)(r, Function() String.Join("|", codes.Items.Cast(Of Object))))
+        OnUi(r, Sub() codes.SelectedItem = "code de récupération 1")
+        WaitFor(Function() OnUi(Of Boolean)(r, Function() CType(Ctl(r, "Button1"), Button).Visible), "no code box")
+        ' Closed before the code is typed, then opened again.
+        OnUi(r, Sub() r.Close())
+        AfterModal(r)
+        Click(f, "Button7")
+        r = WaitForm("Form185")
         OnUi(r, Sub() codes.SelectedItem = "code de récupération 1")
         WaitFor(Function() OnUi(Of Boolean)(r, Function() CType(Ctl(r, "Button1"), Button).Visible), "no code box")
         OnUi(r, Sub() Ctl(r, "TextBox1").Text = "482913")

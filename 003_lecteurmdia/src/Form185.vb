@@ -131,6 +131,8 @@ Public Class Form185
     Private Sub Form185_Closing(sender As Object, e As ComponentModel.CancelEventArgs) Handles Me.Closing
         TextBox1.Text = ""
         TextBox1.Hide()
+        ' A code file downloaded but not checked would make the next listing fail (CreateDirectory).
+        If ComboBox1.SelectedItem IsNot Nothing Then File.Delete(variable.cozip & ComboBox1.SelectedItem)
         ComboBox1.Items.Clear()
         Label1.Text = "selectionne un code ?"
     End Sub

@@ -63,8 +63,8 @@ Public Class pcinfo
         Catch ex As Exception
             If reader IsNot Nothing Then reader.Close()
             If reponse IsNot Nothing Then reponse.Close()
-            ' On any failure, Timer1 repeats this whole load every 1 ms and restarts itself until
-            ' it succeeds.
+            ' On any failure, Timer1 repeats this whole load once after 1 ms and tells the user
+            ' if that fails too.
             Timer1.Start()
         End Try
 
@@ -102,7 +102,7 @@ Public Class pcinfo
     End Function
 
     Private Sub DéconecterLePcToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DéconecterLePcToolStripMenuItem.Click
-        If ListBox1.SelectedItem = " " Then
+        If ListBox1.SelectedItem Is Nothing OrElse ListBox1.SelectedItem = " " Then
             MsgBox("merci de selectioner un pc", MsgBoxStyle.Information)
         ElseIf ListBox1.SelectedItem = My.Computer.Name & " (cet ordinateur)" Then
             MsgBox("imposible de deconnecter le pc actuel", MsgBoxStyle.Exclamation)
@@ -110,8 +110,8 @@ Public Class pcinfo
             ' Stays disabled until the upload succeeds (et2) or its one retry in Timer2 fails.
             Me.Enabled = False
             ' The flag file holds "0" and is uploaded into the chosen computer's folder on the
-            ' server.
-            Dim createtxt As New System.IO.StreamWriter(cozip & "co.txt")
+            ' server. It is written outside cozip, where a co.txt logs this computer out (deco45).
+            Dim createtxt As New System.IO.StreamWriter(IO.Path.GetTempPath() & "co.txt")
             createtxt.WriteLine("0")
             createtxt.Close()
             Call up()
@@ -143,7 +143,7 @@ Public Class pcinfo
     Sub up()
         Try
 
-            My.Computer.Network.UploadFile(cozip & "co.txt", ipserver & "/" & "utilisateur/" & nemid & "/" & "pc/" & ListBox1.SelectedItem & "/" & "co.txt")
+            My.Computer.Network.UploadFile(IO.Path.GetTempPath() & "co.txt", ipserver & "/" & "utilisateur/" & nemid & "/" & "pc/" & ListBox1.SelectedItem & "/" & "co.txt")
             Call et2()
         Catch ex As Exception
             ' Retries once after 1 ms; Timer2 tells the user if that fails too.
@@ -185,7 +185,7 @@ Public Class pcinfo
         Catch ex As Exception
             If reader IsNot Nothing Then reader.Close()
             If reponse IsNot Nothing Then reponse.Close()
-            Timer1.Start()
+            MsgBox("le chargement des pc a échoué: " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
 
@@ -209,7 +209,7 @@ Public Class pcinfo
         Timer2.Stop()
         Try
 
-            My.Computer.Network.UploadFile(cozip & "co.txt", ipserver & "/" & "utilisateur/" & nemid & "/" & "pc/" & ListBox1.SelectedItem & "/" & "co.txt")
+            My.Computer.Network.UploadFile(IO.Path.GetTempPath() & "co.txt", ipserver & "/" & "utilisateur/" & nemid & "/" & "pc/" & ListBox1.SelectedItem & "/" & "co.txt")
             Call et2()
         Catch ex As Exception
             Me.Enabled = True
