@@ -83,8 +83,8 @@ Public Class PlaylistsTests
         Using m = WithPlaylist()
             Dim log = m.Run("lecteur média.exe", "PlaylistsTests.OpenAndPlay")
             Assert.Contains("open: playlist: deux | deux.mp3 | wmppsPlaying", log)
-            ' historique.txt mirrors the main window's history list, the two songs added.
-            Assert.Matches("history: [2-9] True", log)
+            ' historique.txt mirrors the main window's history list, the song played added once.
+            Assert.Contains("history: deux.mp3 True", log)
             Assert.Contains("next: playlist: un | un.mp3 | wmppsPlaying", log)
             Assert.Contains("pause: playlist: un | un.mp3 | wmppsPaused", log)
             Assert.Contains("play: playlist: un | un.mp3 | wmppsPlaying", log)
@@ -101,7 +101,7 @@ Public Class PlaylistsTests
         Log("open: " & State(f))
         Dim main = Application.OpenForms("Form1")
         Dim history = File.ReadAllLines(Path.Combine(Application.StartupPath, "lecteur média", "historique.txt"))
-        Log("history: " & history.Length & " " & OnUi(Of Boolean)(main, Function() history.SequenceEqual(CType(Ctl(main, "ListBox1"), ListBox).Items.Cast(Of Object).Select(Function(x) x.ToString()))))
+        Log("history: " & String.Join(",", history.Where(Function(x) x.Contains(".mp3 : ")).Select(Function(x) x.Split(" "c)(0))) & " " & OnUi(Of Boolean)(main, Function() history.SequenceEqual(CType(Ctl(main, "ListBox1"), ListBox).Items.Cast(Of Object).Select(Function(x) x.ToString()))))
         Press(f, "PictureBox8")
         Log("next: " & State(f))
         Menu(f, "PauseToolStripMenuItem")

@@ -59,6 +59,8 @@ Public Class ouvrirplaylist
 
             Dim fichier = New FileInfo(mp3)
             Form12.ListBox1.Items.Add(fichier.Name)
+            ' The first song alone is played, logged and announced; the others are only listed.
+            If Form12.ListBox1.Items.Count > 1 Then Continue For
 
             Form12.index = 0
             Form12.AxWindowsMediaPlayer1.URL = Form12.mp3s(0)
@@ -70,7 +72,7 @@ Public Class ouvrirplaylist
             Form1.ListBox1.Items.Add(fichier.Name & " : " & Today & " : " & TimeOfDay)
 
 
-            ' The history file mirrors Form1's list, rewritten after each song is added.
+            ' The history file mirrors Form1's list, rewritten after the song is added.
             encon = New StreamWriter(Variable.historique)
             For Each chose In Form1.ListBox1.Items
                 encon.WriteLine(chose)
@@ -117,6 +119,8 @@ Public Class ouvrirplaylist
         For Each mp3 As String In Form12.mp3s
             Dim fichier = New FileInfo(mp3)
             Form12.ListBox1.Items.Add(fichier.Name)
+            ' The first song alone is played and logged; the others are only listed.
+            If Form12.ListBox1.Items.Count > 1 Then Continue For
 
 
             Form12.index = 0
@@ -126,7 +130,7 @@ Public Class ouvrirplaylist
             Form12.Text = "playlist: " & Form12.AxWindowsMediaPlayer1.currentMedia.name
 
             Form1.ListBox1.Items.Add(fichier.Name & " : " & Today & " : " & TimeOfDay)
-            ' The history file mirrors Form1's list, rewritten after each song is added.
+            ' The history file mirrors Form1's list, rewritten after the song is added.
             encon = New StreamWriter(Variable.historique)
             For Each chose In Form1.ListBox1.Items
                 encon.WriteLine(chose)
