@@ -345,21 +345,28 @@ Public Class AccountTests
 
     <Fact>
     Public Sub A_password_changed_elsewhere_logs_this_pc_out_and_restarts_the_player()
-        ' a file of this test in this PC's folder tells that the log-out removed the folder
+        ' a file of this test in this PC's folder tells that the log-out removed the folder; with
+        ' no folder on the server to remove, the log-out ends all the same
         Dim mark = PcFolder() & "/account-test.txt"
-        Directory.CreateDirectory(PcFolder())
-        File.WriteAllText(mark, "")
-        Using m = LoggedIn()
-            m.Put("programme/lecteur média/compte/passtemps.txt", "ancien mots de passe")
-            Dim log = m.Run("lecteur média.exe", "AccountTests.LoggedOut", seconds:=120)
-            Assert.Contains("menu enabled: False", log)
-            Dim compte = Path.Combine(m.PlayerData, "compte")
-            Assert.Equal("0", File.ReadAllText(Path.Combine(compte, "compte.txt")).Trim())
-            Assert.Equal("0", File.ReadAllText(Path.Combine(compte, "connecter.txt")).Trim())
-            Assert.False(File.Exists(Path.Combine(compte, "passtemps.txt")), "passtemps.txt")
-            Assert.False(File.Exists(mark), "pc folder")
-            m.WaitForWindow("lecteur média")
-        End Using
+        For Each registered In {True, False}
+            If registered Then
+                Directory.CreateDirectory(PcFolder())
+                File.WriteAllText(mark, "")
+            ElseIf Directory.Exists(PcFolder()) Then
+                Directory.Delete(PcFolder(), True)
+            End If
+            Using m = LoggedIn()
+                m.Put("programme/lecteur média/compte/passtemps.txt", "ancien mots de passe")
+                Dim log = m.Run("lecteur média.exe", "AccountTests.LoggedOut", seconds:=120)
+                Assert.Contains("menu enabled: False", log)
+                Dim compte = Path.Combine(m.PlayerData, "compte")
+                Assert.Equal("0", File.ReadAllText(Path.Combine(compte, "compte.txt")).Trim())
+                Assert.Equal("0", File.ReadAllText(Path.Combine(compte, "connecter.txt")).Trim())
+                Assert.False(File.Exists(Path.Combine(compte, "passtemps.txt")), "passtemps.txt")
+                Assert.False(File.Exists(mark), "pc folder")
+                m.WaitForWindow("lecteur média")
+            End Using
+        Next
     End Sub
 
     <Fact>

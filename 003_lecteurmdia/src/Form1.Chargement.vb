@@ -276,11 +276,10 @@ Partial Public Class Form1
             ftpinfoDi.Method = WebRequestMethods.Ftp.RemoveDirectory
             ftpinfoDi.Credentials = New NetworkCredential("ftpuser", passftp)
             Dim ftpinfo As FtpWebResponse = ftpinfoDi.GetResponse
-            ' deco3, and through it decofini, only runs if the directory removal succeeded. Any
-            ' failure there ends the logout silently.
-            deco3()
         Catch ex As Exception
         End Try
+        ' The logout ends (deco3, then decofini) even when the folder could not be removed.
+        deco3()
     End Sub
     Public Sub deco3()
 
